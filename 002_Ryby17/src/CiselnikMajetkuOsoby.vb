@@ -1,0 +1,138 @@
+Imports System.Threading
+
+Public Class CiselnikMajetkuOsoby
+
+    Private TempCiselnikMajetekOsobyDataTable As New CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyDataTable
+
+#Region "Ukládání databází"
+    ' Update the database
+    Private Sub UpdateDatabase()
+
+        ' Commits the pending text box edit into the row; without it, the last typed value is not
+        ' saved.
+        Me.Validate()
+        CiselnikMajetekOsobyBindingSource.EndEdit()
+
+        Try
+            CiselnikMajetekOsobyTableAdapter.Update(CiselnikmajetekOsobyDataSet.CiselnikMajetekOsoby)
+            LabelUlozeno.Visible = True
+            ' Sleep blocks the UI thread, so the label must be repainted now or it never shows.
+            LabelUlozeno.Refresh()
+            System.Threading.Thread.Sleep(1000)
+            LabelUlozeno.Visible = False
+
+        Catch ex As System.Data.DBConcurrencyException
+
+            'Error handling
+            Dim response As DialogResult = _
+                    MessageBox.Show(CreateMessage(CType(ex.Row, CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow)), _
+                    "Varování: Původní data byla před uložení změněna!", _
+                    MessageBoxButtons.YesNo)
+            ProcessDialogResult(response)
+
+        Catch ex As Exception
+
+            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+
+        End Try
+    End Sub
+#End Region
+
+#Region "Ošetření problémů při současné úpravě dat (DBConcurrencyException)"
+    ' Navrhuji hlášku o problému souběžného přístupu při ukládání
+    Private Function CreateMessage(ByVal cr As CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow) As String
+        ' GetCurrentRowInDB fills the temp table here, and ProcessDialogResult later merges that
+        ' same table, so this message must be built first.
+        Return "Aktuální stav databáze: " + _
+                GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) + Chr(13) + Chr(10) + _
+                "Původní stav databáze: " + _
+                GetRowData(cr, DataRowVersion.Original) + Chr(13) + Chr(10) + _
+                "Požadovaná změna: " + _
+                GetRowData(cr, DataRowVersion.Current) + Chr(13) + Chr(10) + _
+                "Chcete data uložit, i když byla data během vaší editace změněna?"
+    End Function
+
+    ' Load the current Database row into the temp dataset
+    Private Function GetCurrentRowInDB(ByVal RowWithError As CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow) As CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow
+
+        ' ClearBeforeFill is True on this adapter, so the temp table is emptied before each refill
+        ' and holds only the current database rows.
+        CiselnikMajetekOsobyTableAdapter.Fill(TempCiselnikMajetekOsobyDataTable)
+        Return TempCiselnikMajetekOsobyDataTable.FindByID(RowWithError.ID)
+
+    End Function
+
+    ' Load the values in Database row into one variable
+    Private Function GetRowData(ByVal custRow As CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow, ByVal RowVersion As DataRowVersion) As String
+
+        Dim rowData As String = ""
+        For i As Integer = 0 To custRow.ItemArray.Length - 1
+
+            rowData = rowData + custRow(i, RowVersion).ToString() + " "
+
+        Next
+
+        Return rowData
+
+    End Function
+
+    ' Discover what user decided
+    Private Sub ProcessDialogResult(ByVal response As DialogResult)
+        Select Case response
+
+            ' Merging with preserveChanges True keeps the user's values but takes the database
+            ' values as original, so the retried Update passes the concurrency check. Another
+            ' conflict asks again.
+            Case Windows.Forms.DialogResult.Yes
+
+                ' Merge database data into the current dataset
+                CiselnikmajetekOsobyDataSet.CiselnikMajetekOsoby.Merge(TempCiselnikMajetekOsobyDataTable, True)
+
+                ' And update the database again
+                UpdateDatabase()
+
+            ' Without preserveChanges, rows with matching ID take the database values, which drops
+            ' the user's edits.
+            Case Windows.Forms.DialogResult.No
+
+                ' Stornuju ale neroztřeďuju data
+                CiselnikmajetekOsobyDataSet.CiselnikMajetekOsoby.Merge(TempCiselnikMajetekOsobyDataTable)
+
+                MsgBox("Uložení dta bylo zrušeno!")
+
+        End Select
+
+    End Sub
+#End Region
+
+    Private Sub ZavriTo()
+        Me.Validate()
+        CiselnikMajetekOsobyBindingSource.EndEdit()
+
+        ' If the user answers No, the form still closes and the changes are lost.
+        If CiselnikmajetekOsobyDataSet.HasChanges AndAlso MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", vbYesNo) = vbYes Then
+            UpdateDatabase()
+        End If
+
+    End Sub
+
+    Private Sub CiselnikMajetkuOsoby_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        ZavriTo()
+    End Sub
+
+    Private Sub CiselnikMajetekOsobyBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CiselnikMajetekOsobyBindingNavigatorSaveItem.Click
+        UpdateDatabase()
+    End Sub
+
+    Private Sub CiselnikMajetkuOsoby_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try 'Načtení dat do tabulky.
+            CiselnikMajetekOsobyBindingSource.DataMember = "CiselnikMajetekOsoby"
+            ' The connection string must be set before Fill.
+            Me.CiselnikMajetekOsobyTableAdapter.Connection.ConnectionString = "PROVIDER=Microsoft.Jet.OLEDB.4.0; Data Source = " & AdresaDatabaze
+            Me.CiselnikMajetekOsobyTableAdapter.Fill(Me.CiselnikmajetekOsobyDataSet.CiselnikMajetekOsoby)
+        Catch ex As Exception
+            MsgBox("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!" & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+End Class

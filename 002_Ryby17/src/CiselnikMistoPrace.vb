@@ -1,0 +1,96 @@
+Public Class CiselnikMistoPrace
+
+    Dim TempMistoPraceDataTable As New MistoPraceDataSet.CiselnikMistoPraceDataTable
+    Private Sub UpdateDatabase()
+        ' Validate and EndEdit push a pending text box edit into the row, otherwise Update would
+        ' miss it.
+        Me.Validate()
+        Me.CiselnikMistoPraceBindingSource.EndEdit()
+        Try
+            Me.CiselnikMistoPraceTableAdapter.Update(Me.MistoPraceDataSet.CiselnikMistoPrace)
+            LabelUlozeno.Visible = True
+            ' Refresh paints the label now, because the Sleep below blocks the UI thread and no
+            ' paint message would run before it is hidden again.
+            LabelUlozeno.Refresh()
+            System.Threading.Thread.Sleep(1000)
+            LabelUlozeno.Visible = False
+        Catch ex As DBConcurrencyException
+            Dim response = MessageBox.Show(CreateMessage(CType(ex.Row, MistoPraceDataSet.CiselnikMistoPraceRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
+            Call ProcessDialogResult(response)
+        Catch ex As Exception
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+        End Try
+    End Sub
+
+    Private Function CreateMessage(ByVal cr As MistoPraceDataSet.CiselnikMistoPraceRow) As String
+        Return "Aktuální stav databáze: " &
+        GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf &
+        "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf &
+        "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf &
+            "Chcete data uložit, i když byla data během vaší editace změněna?"
+    End Function
+    Private Function GetCurrentRowInDB(ByVal RowWithError As MistoPraceDataSet.CiselnikMistoPraceRow) As MistoPraceDataSet.CiselnikMistoPraceRow
+        ' This fills the shared table that ProcessDialogResult later merges, so CreateMessage must
+        ' run before ProcessDialogResult.
+        Me.CiselnikMistoPraceTableAdapter.Fill(TempMistoPraceDataTable)
+        Return TempMistoPraceDataTable.FindByID(RowWithError.ID)
+    End Function
+
+    Private Function GetRowData(ByVal custRow As MistoPraceDataSet.CiselnikMistoPraceRow, ByVal RowVersion As DataRowVersion) As String
+
+        Dim strTemp As String = ""
+        For idx As Integer = 0 To custRow.ItemArray.Length - 1
+            strTemp = strTemp & custRow(idx, RowVersion).ToString & " "
+        Next
+
+        Return strTemp
+
+    End Function
+    Private Sub ProcessDialogResult(ByVal response As DialogResult)
+
+        Select Case response
+            Case DialogResult.Yes
+                ' Merge with preserveChanges keeps the user's current values but takes the
+                ' database values as Original, so the retried Update's concurrency check compares
+                ' against the fresh state.
+                Me.MistoPraceDataSet.CiselnikMistoPrace.Merge(TempMistoPraceDataTable, True)
+                ' If the row changed yet again, this raises the conflict dialog once more.
+                Call UpdateDatabase()
+            Case DialogResult.No
+                ' Without preserveChanges the database values replace the user's edits for the
+                ' merged rows.
+                Me.MistoPraceDataSet.CiselnikMistoPrace.Merge(TempMistoPraceDataTable)
+                MsgBox("Uložení dta bylo zrušeno!")
+        End Select
+    End Sub
+    Private Sub ZavriTo()
+
+        Me.Validate()
+        Me.CiselnikMistoPraceBindingSource.EndEdit()
+
+        If Me.MistoPraceDataSet.HasChanges Then
+            If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                Call UpdateDatabase()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub CiselnikMistoPrace_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Call ZavriTo()
+    End Sub
+
+    Private Sub CiselnikMistoPrace_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            CiselnikMistoPraceBindingSource.DataMember = "CiselnikMistoPrace"
+            Me.CiselnikMistoPraceTableAdapter.Connection.ConnectionString = "PROVIDER=Microsoft.Jet.OLEDB.4.0; Data Source = " & AdresaDatabaze
+            Me.CiselnikMistoPraceTableAdapter.Fill(Me.MistoPraceDataSet.CiselnikMistoPrace)
+        Catch ex As Exception
+            MsgBox("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!" & vbCrLf & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub CiselnikMistoPraceBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles CiselnikMistoPraceBindingNavigatorSaveItem.Click
+        Call UpdateDatabase()
+    End Sub
+End Class

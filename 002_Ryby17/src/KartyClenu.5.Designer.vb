@@ -1,0 +1,4 @@
+Partial Class KartyClenu
+    Inherits System.Windows.Forms.Form
+
+End Class

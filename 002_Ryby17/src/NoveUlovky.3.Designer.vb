@@ -1,0 +1,54 @@
+Partial Class NoveUlovky
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PodoustevKgTextBox As TextBox
+    Friend WithEvents PodoustevKsTextBox As TextBox
+    Friend WithEvents OstroretkaKgTextBox As TextBox
+    Friend WithEvents OstroretkaKsTextBox As TextBox
+    Friend WithEvents ParmaKgTextBox As TextBox
+    Friend WithEvents ParmaKsTextBox As TextBox
+    Friend WithEvents OkounKgTextBox As TextBox
+    Friend WithEvents OkounKsTextBox As TextBox
+    Friend WithEvents TloustKgTextBox As TextBox
+    Friend WithEvents TloustKsTextBox As TextBox
+    Friend WithEvents CejnKgTextBox As TextBox
+    Friend WithEvents CejnKsTextBox As TextBox
+    Friend WithEvents LinKgTextBox As TextBox
+    Friend WithEvents LinKsTextBox As TextBox
+    Friend WithEvents KaprKgTextBox As TextBox
+    Friend WithEvents KaprKsTextBox As TextBox
+    Friend WithEvents Kupon_PovolenkyTextBox As TextBox
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents UložitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ZavřítToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents UložitAZáznamZDalšíhoVýkazuToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents JesenKgTextBox As TextBox
+    Friend WithEvents JesenKsTextBox As TextBox
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Obsluha
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBoxBrigady2 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxText6 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxText5 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxText4 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxText3 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ComboBoxText2 As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxText1 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelPrispevky As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxPrispevky As System.Windows.Forms.CheckBox
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents LabelLegitimace As System.Windows.Forms.Label
+    Friend WithEvents LabelAdresa As System.Windows.Forms.Label
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxVydej6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVydej5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVydej4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVydej3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVydej2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxVydej1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrijem1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxDoklad As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxPotiskPovolenek As System.Windows.Forms.CheckBox
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+End Class

@@ -1940,12 +1940,12 @@ Public Class Form1
                     ' For admin, the existing target row is overwritten with the source password
                     ' and the P1 to P5 values. The user name and description in the target stay as
                     ' they were.
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("Heslo") = dtab.Rows(PocetL).Item("Heslo")
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("P1") = dtab.Rows(PocetL).Item("P1")
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("P2") = dtab.Rows(PocetL).Item("P2")
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("P3") = dtab.Rows(PocetL).Item("P3")
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("P4") = dtab.Rows(PocetL).Item("P4")
-                    adoset.Tables("Uzivatele").Rows(PocetL).Item("P5") = dtab.Rows(PocetL).Item("P5")
+                    adoset.Tables("Uzivatele").Rows(0).Item("Heslo") = dtab.Rows(PocetL).Item("Heslo")
+                    adoset.Tables("Uzivatele").Rows(0).Item("P1") = dtab.Rows(PocetL).Item("P1")
+                    adoset.Tables("Uzivatele").Rows(0).Item("P2") = dtab.Rows(PocetL).Item("P2")
+                    adoset.Tables("Uzivatele").Rows(0).Item("P3") = dtab.Rows(PocetL).Item("P3")
+                    adoset.Tables("Uzivatele").Rows(0).Item("P4") = dtab.Rows(PocetL).Item("P4")
+                    adoset.Tables("Uzivatele").Rows(0).Item("P5") = dtab.Rows(PocetL).Item("P5")
                     Try
                         ' A failed admin update counts as an error but writes no log line.
                         Adoadap.Update(adoset, "Uzivatele")

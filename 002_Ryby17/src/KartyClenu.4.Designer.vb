@@ -1,4 +1,0 @@
-Partial Class KartyClenu
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class ZaznamyUlovku
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -437,6 +437,10 @@ Partial Public Class NahraniDat
         e.Handled = True
     End Sub
 
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
+
     ''' <summary>
     ''' The title and first log line depend on the mode. For any other value they keep their
     ''' designer defaults.

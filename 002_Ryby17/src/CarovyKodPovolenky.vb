@@ -33,7 +33,9 @@ Public Class CarovyKodPovolenky
         Dim foundFile As String
         ' All old JPEGs are removed first, so the folder holds only the labels of this run.
         For Each foundFile In My.Computer.FileSystem.GetFiles(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")
-            My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            ' File.Delete: Mono's My.Computer.FileSystem.DeleteFile with UI and recycle options
+            ' treats the file as a folder and fails.
+            System.IO.File.Delete(foundFile)
         Next
         settings = New BarcodeSettings
         Dim BarCodeTyp As String
@@ -71,7 +73,11 @@ Public Class CarovyKodPovolenky
             image_ = generator.GenerateImage
             ' Each image is named by its full code, so a run never overwrites one of its own
             ' files.
-            image_.Save(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode\" & Kupon & ".jpg")
+            ' Saved through a file stream, as only the .NET file functions map the backslashes of the
+            ' path on Mono (Image.Save with a path does not); PNG is what Save with a path writes.
+            Using soubor = System.IO.File.Create(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode\" & Kupon & ".jpg")
+                image_.Save(soubor, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
             ' Releases each image right after saving, since the loop may produce dozens of them.
             image_.Dispose()
         Next

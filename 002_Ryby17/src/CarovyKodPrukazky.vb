@@ -91,7 +91,9 @@ Public Class CarovyKodPrukazky
 
         ' Old .jpg files are removed so the folder holds only images from this run.
         For Each run As String In My.Computer.FileSystem.GetFiles(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode", FileIO.SearchOption.SearchTopLevelOnly, "*.jpg")
-            My.Computer.FileSystem.DeleteFile(run, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            ' File.Delete: Mono's My.Computer.FileSystem.DeleteFile with UI and recycle options
+            ' treats the file as a folder and fails.
+            System.IO.File.Delete(run)
         Next
 
         Dim Spojeni1 As New OleDb.OleDbConnection
@@ -146,7 +148,11 @@ Public Class CarovyKodPrukazky
             settings.Data = CStr(TiskLegitimaceStitky(id))
             Dim image As System.Drawing.Image = generator1.GenerateImage()
             ' Each file is named after the card number, so a repeated number overwrites its file.
-            image.Save(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode\" & CStr(TiskLegitimaceStitky(id)) & ".jpg")
+            ' Saved through a file stream, as only the .NET file functions map the backslashes of the
+            ' path on Mono (Image.Save with a path does not); PNG is what Save with a path writes.
+            Using soubor = System.IO.File.Create(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode\" & CStr(TiskLegitimaceStitky(id)) & ".jpg")
+                image.Save(soubor, System.Drawing.Imaging.ImageFormat.Png)
+            End Using
             ' Releases each bitmap before the next one is generated.
             image.Dispose()
         Next

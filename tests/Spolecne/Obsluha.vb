@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 ''' Answers the dialogs that open while a test drives a form, as a user would: a message box gets the
 ''' button whose caption is next in Odpovedi (Mono captions them OK, Yes, No, Cancel), a file dialog gets
 ''' the next path typed into its file-name box and Open or Save pressed. The texts of the message boxes
-''' are kept in Zpravy. With no answer left a message box gets OK, or No where it has no OK.
+''' are kept in Zpravy. With no answer left a message box gets OK, or No where it has no OK. Pri gives
+''' what to do in a form of the program once it shows (e.g. type a password and press Enter).
 ''' </summary>
 Friend Class Obsluha
     Implements IDisposable
@@ -13,6 +14,7 @@ Friend Class Obsluha
     Private ReadOnly _casovac As New Timer With {.Interval = 100}
     Public ReadOnly Odpovedi As New Queue(Of String)
     Public ReadOnly Zpravy As New List(Of String)
+    Private ReadOnly _akce As New Dictionary(Of String, Action(Of Form))
 
     Public Sub New(ParamArray odpovedi() As String)
         For Each odpoved In odpovedi
@@ -26,10 +28,24 @@ Friend Class Obsluha
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Vse(x)))
     End Function
 
+    ''' <summary>Runs the action in the first form of that name that shows.</summary>
+    Public Sub Pri(formular As String, akce As Action(Of Form))
+        _akce(formular) = akce
+    End Sub
+
+    ''' <summary>Calls a handler of the form as the control's event would (e.g. Enter in a text box).</summary>
+    Friend Shared Sub Udalost(okno As Form, obsluha As String, odesilatel As Object, argumenty As EventArgs)
+        okno.GetType().GetMethod(obsluha, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(okno, {odesilatel, argumenty})
+    End Sub
+
     Private Sub Tik(sender As Object, e As EventArgs)
         For Each okno In Application.OpenForms.Cast(Of Form)().ToList()
             Dim typ = okno.GetType().FullName
-            If typ = "System.Windows.Forms.MessageBox+MessageBoxForm" AndAlso okno.Visible Then
+            Dim akce As Action(Of Form) = Nothing
+            If okno.Visible AndAlso _akce.TryGetValue(okno.GetType().Name, akce) Then
+                _akce.Remove(okno.GetType().Name)
+                akce(okno)
+            ElseIf typ = "System.Windows.Forms.MessageBox+MessageBoxForm" AndAlso okno.Visible Then
                 Zpravy.Add(CStr(okno.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(okno)))
                 Dim tlacitka = okno.Controls.OfType(Of Button)().ToList()
                 Dim odpoved = If(Odpovedi.Count > 0, Odpovedi.Dequeue(), If(tlacitka.Any(Function(b) b.Text = "OK"), "OK", "No"))

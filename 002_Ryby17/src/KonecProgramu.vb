@@ -40,7 +40,8 @@ Public Class KonecProgramu
         Odpojeni()
         JakSifrovat = "S"c
         DialogSifrovani.ShowDialog()
-        Me.DestroyHandle()
+        ' Hide, not DestroyHandle: on Mono a destroyed modal form ends the file dialog below at once.
+        Me.Hide()
         'zálohovat s dialogem
 
         Try

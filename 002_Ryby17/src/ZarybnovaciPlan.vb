@@ -171,8 +171,6 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
 
         Next
 
-        RybaComboBox.Text = RybaComboBox.Items.Item(0)
-
     End Sub
 
     Private Sub FiltrToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FiltrToolStripMenuItem.Click

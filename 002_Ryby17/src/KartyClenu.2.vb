@@ -26,9 +26,10 @@ Partial Public Class KartyClenu
         Dim radekNalezen As Long
         For radek = 0 To DataTableModified.Rows.Count - 1 Step 1
             ' Rows are matched by Legitimace, so the stamp is written to the live row in the
-            ' dataset and not to the detached copy from GetChanges.
+            ' dataset and not to the detached copy from GetChanges. A card removed before the save
+            ' cannot be read, so deleted rows are passed over.
             For radekVdata = 0 To KartyClenuDataSet.Tables("Cleni").Rows.Count - 1 Step 1
-                If KartyClenuDataSet.Tables("Cleni").Rows(radekVdata)("Legitimace") = DataTableModified.Rows(radek)("Legitimace") Then
+                If KartyClenuDataSet.Tables("Cleni").Rows(radekVdata).RowState <> DataRowState.Deleted AndAlso KartyClenuDataSet.Tables("Cleni").Rows(radekVdata)("Legitimace") = DataTableModified.Rows(radek)("Legitimace") Then
                     radekNalezen = radekVdata
                     Exit For
                 End If

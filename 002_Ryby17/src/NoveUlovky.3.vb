@@ -232,7 +232,7 @@ Partial Public Class NoveUlovky
 
     Private Sub Vycisti()
         Dim Okno As TextBox
-        For Each Okno In Me.Controls
+        For Each Okno In Me.Controls.OfType(Of TextBox)()
             Okno.Clear()
         Next
         PodrevirTextBox.Text = "0"

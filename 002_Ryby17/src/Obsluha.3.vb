@@ -409,6 +409,16 @@ Partial Public Class Obsluha
 
         ' Permit printing needs both a filled coupon row and the print checkbox ticked.
         If Povoleni > 0 And CheckBoxPotiskPovolenek.Checked = True Then
+            ' PotiskPovolenek prints the coupons it is given (two at most): the first two filled rows.
+            Dim MistoPotisku As Integer = 0
+            For i = 1 To 4
+                Dim KuponPotisku As String = Trim(CType(Me.Controls.Find("TextBoxKupon" & i.ToString, True).SingleOrDefault, TextBox).Text)
+                If KuponPotisku <> "" And MistoPotisku < 2 Then
+                    MistoPotisku += 1
+                    PotiskPovolenek.Controls.Find("Button" & MistoPotisku, True)(0).Visible = True
+                    PotiskPovolenek.Controls.Find("LabelKupon" & MistoPotisku, True)(0).Text = KuponPotisku
+                End If
+            Next
             PotiskPovolenek.ShowDialog()
         End If
 

@@ -1,0 +1,410 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class NastaveniPotiskuPovolenkyCRS
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Je vyžadována metodou Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'Poznámka: následující postup je vyžadován pro Návrháře Windows Forms
+    'Může být upraven pomocí Návrháře Windows Forms.  
+    'Neupravovat pomocí editoru kódu.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.TxtPlatnostOD_X = New System.Windows.Forms.TextBox()
+        Me.TxtPlatnostOD_Y = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.TxtPlatnostDO_X = New System.Windows.Forms.TextBox()
+        Me.TxtPlatnostDO_Y = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.TxtDrzitel_X = New System.Windows.Forms.TextBox()
+        Me.TxtDrzitel_Y = New System.Windows.Forms.TextBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.TxtDatumNarozeni_X = New System.Windows.Forms.TextBox()
+        Me.TxtDatumNarozeni_Y = New System.Windows.Forms.TextBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.TxtAdresa_X = New System.Windows.Forms.TextBox()
+        Me.TxtAdresa_Y = New System.Windows.Forms.TextBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.TxtClenMO_X = New System.Windows.Forms.TextBox()
+        Me.TxtClenMO_Y = New System.Windows.Forms.TextBox()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.TxtVydal_X = New System.Windows.Forms.TextBox()
+        Me.TxtVydal_Y = New System.Windows.Forms.TextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.TxtDne_X = New System.Windows.Forms.TextBox()
+        Me.TxtDne_Y = New System.Windows.Forms.TextBox()
+        Me.LabelInfo = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label1.Location = New System.Drawing.Point(11, 7)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(225, 44)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Tištěná kolonka"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label2.Location = New System.Drawing.Point(250, 7)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(100, 44)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "Vodorovná pozice"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label3
+        '
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Label3.Location = New System.Drawing.Point(369, 7)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(100, 44)
+        Me.Label3.TabIndex = 2
+        Me.Label3.Text = "Svislá pozice"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(11, 57)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(225, 20)
+        Me.Label4.TabIndex = 3
+        Me.Label4.Text = "Doba platnosti od"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtPlatnostOD_X
+        '
+        Me.TxtPlatnostOD_X.Location = New System.Drawing.Point(250, 55)
+        Me.TxtPlatnostOD_X.MaxLength = 5
+        Me.TxtPlatnostOD_X.Name = "TxtPlatnostOD_X"
+        Me.TxtPlatnostOD_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtPlatnostOD_X.TabIndex = 4
+        Me.TxtPlatnostOD_X.Tag = "10"
+        '
+        'TxtPlatnostOD_Y
+        '
+        Me.TxtPlatnostOD_Y.Location = New System.Drawing.Point(369, 55)
+        Me.TxtPlatnostOD_Y.MaxLength = 5
+        Me.TxtPlatnostOD_Y.Name = "TxtPlatnostOD_Y"
+        Me.TxtPlatnostOD_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtPlatnostOD_Y.TabIndex = 5
+        Me.TxtPlatnostOD_Y.Tag = "11"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(11, 84)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(225, 20)
+        Me.Label5.TabIndex = 6
+        Me.Label5.Text = "Doba platnosti do"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtPlatnostDO_X
+        '
+        Me.TxtPlatnostDO_X.Location = New System.Drawing.Point(250, 82)
+        Me.TxtPlatnostDO_X.MaxLength = 5
+        Me.TxtPlatnostDO_X.Name = "TxtPlatnostDO_X"
+        Me.TxtPlatnostDO_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtPlatnostDO_X.TabIndex = 7
+        Me.TxtPlatnostDO_X.Tag = "12"
+        '
+        'TxtPlatnostDO_Y
+        '
+        Me.TxtPlatnostDO_Y.Location = New System.Drawing.Point(369, 82)
+        Me.TxtPlatnostDO_Y.MaxLength = 5
+        Me.TxtPlatnostDO_Y.Name = "TxtPlatnostDO_Y"
+        Me.TxtPlatnostDO_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtPlatnostDO_Y.TabIndex = 8
+        Me.TxtPlatnostDO_Y.Tag = "13"
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(11, 111)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(225, 20)
+        Me.Label6.TabIndex = 9
+        Me.Label6.Text = "Jméno, příjmení, titul držitele"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtDrzitel_X
+        '
+        Me.TxtDrzitel_X.Location = New System.Drawing.Point(250, 109)
+        Me.TxtDrzitel_X.MaxLength = 5
+        Me.TxtDrzitel_X.Name = "TxtDrzitel_X"
+        Me.TxtDrzitel_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDrzitel_X.TabIndex = 10
+        Me.TxtDrzitel_X.Tag = "14"
+        '
+        'TxtDrzitel_Y
+        '
+        Me.TxtDrzitel_Y.Location = New System.Drawing.Point(369, 109)
+        Me.TxtDrzitel_Y.MaxLength = 5
+        Me.TxtDrzitel_Y.Name = "TxtDrzitel_Y"
+        Me.TxtDrzitel_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDrzitel_Y.TabIndex = 11
+        Me.TxtDrzitel_Y.Tag = "15"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(11, 138)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(225, 20)
+        Me.Label7.TabIndex = 12
+        Me.Label7.Text = "Datum narození"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtDatumNarozeni_X
+        '
+        Me.TxtDatumNarozeni_X.Location = New System.Drawing.Point(250, 136)
+        Me.TxtDatumNarozeni_X.MaxLength = 5
+        Me.TxtDatumNarozeni_X.Name = "TxtDatumNarozeni_X"
+        Me.TxtDatumNarozeni_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDatumNarozeni_X.TabIndex = 13
+        Me.TxtDatumNarozeni_X.Tag = "16"
+        '
+        'TxtDatumNarozeni_Y
+        '
+        Me.TxtDatumNarozeni_Y.Location = New System.Drawing.Point(369, 136)
+        Me.TxtDatumNarozeni_Y.MaxLength = 5
+        Me.TxtDatumNarozeni_Y.Name = "TxtDatumNarozeni_Y"
+        Me.TxtDatumNarozeni_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDatumNarozeni_Y.TabIndex = 14
+        Me.TxtDatumNarozeni_Y.Tag = "17"
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(11, 165)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(225, 20)
+        Me.Label8.TabIndex = 15
+        Me.Label8.Text = "Adresa"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtAdresa_X
+        '
+        Me.TxtAdresa_X.Location = New System.Drawing.Point(250, 163)
+        Me.TxtAdresa_X.MaxLength = 5
+        Me.TxtAdresa_X.Name = "TxtAdresa_X"
+        Me.TxtAdresa_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtAdresa_X.TabIndex = 16
+        Me.TxtAdresa_X.Tag = "18"
+        '
+        'TxtAdresa_Y
+        '
+        Me.TxtAdresa_Y.Location = New System.Drawing.Point(369, 163)
+        Me.TxtAdresa_Y.MaxLength = 5
+        Me.TxtAdresa_Y.Name = "TxtAdresa_Y"
+        Me.TxtAdresa_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtAdresa_Y.TabIndex = 17
+        Me.TxtAdresa_Y.Tag = "19"
+        '
+        'Label9
+        '
+        Me.Label9.Location = New System.Drawing.Point(11, 192)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(225, 20)
+        Me.Label9.TabIndex = 18
+        Me.Label9.Text = "Člen MO ČRS"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtClenMO_X
+        '
+        Me.TxtClenMO_X.Location = New System.Drawing.Point(250, 190)
+        Me.TxtClenMO_X.MaxLength = 5
+        Me.TxtClenMO_X.Name = "TxtClenMO_X"
+        Me.TxtClenMO_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtClenMO_X.TabIndex = 19
+        Me.TxtClenMO_X.Tag = "20"
+        '
+        'TxtClenMO_Y
+        '
+        Me.TxtClenMO_Y.Location = New System.Drawing.Point(369, 190)
+        Me.TxtClenMO_Y.MaxLength = 5
+        Me.TxtClenMO_Y.Name = "TxtClenMO_Y"
+        Me.TxtClenMO_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtClenMO_Y.TabIndex = 20
+        Me.TxtClenMO_Y.Tag = "21"
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(11, 219)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(225, 20)
+        Me.Label10.TabIndex = 21
+        Me.Label10.Text = "Vydal"
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtVydal_X
+        '
+        Me.TxtVydal_X.Location = New System.Drawing.Point(250, 217)
+        Me.TxtVydal_X.MaxLength = 5
+        Me.TxtVydal_X.Name = "TxtVydal_X"
+        Me.TxtVydal_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtVydal_X.TabIndex = 22
+        Me.TxtVydal_X.Tag = "22"
+        '
+        'TxtVydal_Y
+        '
+        Me.TxtVydal_Y.Location = New System.Drawing.Point(369, 217)
+        Me.TxtVydal_Y.MaxLength = 5
+        Me.TxtVydal_Y.Name = "TxtVydal_Y"
+        Me.TxtVydal_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtVydal_Y.TabIndex = 23
+        Me.TxtVydal_Y.Tag = "23"
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(11, 246)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(225, 20)
+        Me.Label11.TabIndex = 24
+        Me.Label11.Text = "Dne"
+        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TxtDne_X
+        '
+        Me.TxtDne_X.Location = New System.Drawing.Point(250, 244)
+        Me.TxtDne_X.MaxLength = 5
+        Me.TxtDne_X.Name = "TxtDne_X"
+        Me.TxtDne_X.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDne_X.TabIndex = 25
+        Me.TxtDne_X.Tag = "24"
+        '
+        'TxtDne_Y
+        '
+        Me.TxtDne_Y.Location = New System.Drawing.Point(369, 244)
+        Me.TxtDne_Y.MaxLength = 5
+        Me.TxtDne_Y.Name = "TxtDne_Y"
+        Me.TxtDne_Y.Size = New System.Drawing.Size(100, 26)
+        Me.TxtDne_Y.TabIndex = 26
+        Me.TxtDne_Y.Tag = "25"
+        '
+        'LabelInfo
+        '
+        Me.LabelInfo.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.LabelInfo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LabelInfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.LabelInfo.Location = New System.Drawing.Point(15, 277)
+        Me.LabelInfo.Name = "LabelInfo"
+        Me.LabelInfo.Size = New System.Drawing.Size(454, 91)
+        Me.LabelInfo.TabIndex = 27
+        Me.LabelInfo.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Button1.Location = New System.Drawing.Point(15, 373)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(151, 32)
+        Me.Button1.TabIndex = 28
+        Me.Button1.Text = "Uložit nastavení"
+        Me.Button1.UseVisualStyleBackColor = False
+        '
+        'Button2
+        '
+        Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Button2.Location = New System.Drawing.Point(318, 373)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(151, 32)
+        Me.Button2.TabIndex = 29
+        Me.Button2.Text = "Storno"
+        Me.Button2.UseVisualStyleBackColor = False
+        '
+        'NastaveniPotiskuPovolenkyCRS
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(480, 411)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.LabelInfo)
+        Me.Controls.Add(Me.TxtDne_Y)
+        Me.Controls.Add(Me.TxtDne_X)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.TxtVydal_Y)
+        Me.Controls.Add(Me.TxtVydal_X)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.TxtClenMO_Y)
+        Me.Controls.Add(Me.TxtClenMO_X)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.TxtAdresa_Y)
+        Me.Controls.Add(Me.TxtAdresa_X)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.TxtDatumNarozeni_Y)
+        Me.Controls.Add(Me.TxtDatumNarozeni_X)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.TxtDrzitel_Y)
+        Me.Controls.Add(Me.TxtDrzitel_X)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.TxtPlatnostDO_Y)
+        Me.Controls.Add(Me.TxtPlatnostDO_X)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.TxtPlatnostOD_Y)
+        Me.Controls.Add(Me.TxtPlatnostOD_X)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.Name = "NastaveniPotiskuPovolenkyCRS"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Nastavení potisku povolenky ČRS"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TxtPlatnostOD_X As TextBox
+    Friend WithEvents TxtPlatnostOD_Y As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TxtPlatnostDO_X As TextBox
+    Friend WithEvents TxtPlatnostDO_Y As TextBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents TxtDrzitel_X As TextBox
+    Friend WithEvents TxtDrzitel_Y As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents TxtDatumNarozeni_X As TextBox
+    Friend WithEvents TxtDatumNarozeni_Y As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents TxtAdresa_X As TextBox
+    Friend WithEvents TxtAdresa_Y As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents TxtClenMO_X As TextBox
+    Friend WithEvents TxtClenMO_Y As TextBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents TxtVydal_X As TextBox
+    Friend WithEvents TxtVydal_Y As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TxtDne_X As TextBox
+    Friend WithEvents TxtDne_Y As TextBox
+    Friend WithEvents LabelInfo As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+End Class

@@ -44,10 +44,15 @@ Friend Class ProgramVProcesu
         End Using
     End Function
 
-    ''' <summary>Waits until a window with this exact title shows; returns its id.</summary>
+    ''' <summary>The title as xdotool's pattern: it compares bytes, so a letter with a diacritic matches any bytes.</summary>
+    Private Shared Function Vzor(titulek As String) As String
+        Return """^" & String.Concat(titulek.Select(Function(z) If(AscW(z) < 128, z.ToString(), ".+"))) & "$"""
+    End Function
+
+    ''' <summary>Waits until a window with this title shows; returns its id.</summary>
     Public Function CekejNaOkno(titulek As String) As String
         For pokus = 1 To 150
-            Dim okna = Xdotool("search --onlyvisible --name ""^" & titulek & "$""")
+            Dim okna = Xdotool("search --onlyvisible --name " & Vzor(titulek))
             If okna <> "" Then
                 Threading.Thread.Sleep(700)
                 Return okna.Split(ControlChars.Lf).Last()
@@ -57,6 +62,16 @@ Friend Class ProgramVProcesu
         Next
         Throw New TimeoutException("Okno """ & titulek & """ se neukázalo.")
     End Function
+
+    ''' <summary>Waits for a message box with this title, confirms it with Enter and waits until it is gone.</summary>
+    Public Sub Potvrd(titulek As String)
+        Dim okno = CekejNaOkno(titulek)
+        Stiskni("Return")
+        For pokus = 1 To 50
+            If Not Xdotool("search --onlyvisible --name " & Vzor(titulek)).Split(ControlChars.Lf).Contains(okno) Then Return
+            Threading.Thread.Sleep(200)
+        Next
+    End Sub
 
     ''' <summary>Clicks the point of a window (client coordinates).</summary>
     Public Sub Klikni(okno As String, bod As Drawing.Point)

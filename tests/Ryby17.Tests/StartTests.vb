@@ -20,6 +20,19 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Start_LicenceKteraNeprojdeKontrolouNechaDemoverzi()
+        ' Number, MO, cards, year, date, holder, then 15 check characters that do not fit the line.
+        Dim licence = "00127" & "7127" & "00500" & "2025" & "01.01.2020" & "ČRS MO Testov".PadRight(42) & "000000000000000"
+        Using program As New ProgramVProcesu(licence)
+            program.Spust()
+            program.Potvrd("Ryby17")
+            ' A valid licence would go straight to the choice of data; the demo's message comes first.
+            program.Potvrd("Ryby17")
+            program.CekejNaOkno("Volba datového úložiště")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Hlavni_PracovniRokDrziMezeDemoverze()
         Pripoj().Dispose()
         Dim hlavni = Formulare.Hlavni
@@ -31,6 +44,110 @@ Public Class StartTests
         Assert.Equal(2019, Letopocet)
         Assert.False(hlavni.Button1.Visible)
         Assert.True(hlavni.Button2.Visible)
+    End Sub
+
+    ''' <summary>Sets the admin's password through the program's own form, as a first login does.</summary>
+    Private Sub NastavHesloAdmina(heslo As String)
+        AdresaDatabaze = Databaze
+        Using obsluha As New Obsluha()
+            Dim okno = Formulare.NastavitNoveHeslo
+            okno.LabelUzivatel.Text = "admin"
+            okno.Show()
+            okno.TextBox2.Text = heslo
+            okno.TextBox3.Text = heslo
+            okno.Button1.PerformClick()
+        End Using
+        Proved(Databaze, "UPDATE Uzivatele SET P2 = 1 WHERE Uzivatel = 'admin'")
+    End Sub
+
+    <Fact>
+    Public Sub Pripojeni_ZasifrovanaDatabazeSeDesifrujeAProgramPokracuje()
+        AdresaDatabaze = Databaze
+        JakSifrovat = "S"c
+        Formulare.DialogSifrovani.ShowDialog()
+        Assert.Equal("DBSIFRA1", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(Databaze), 0, 8))
+        Pripoj().Dispose()
+        Assert.True(Formulare.Hlavni.Visible)
+        Assert.Equal("admin", Hodnota(Databaze, "SELECT Uzivatel FROM Uzivatele"))
+    End Sub
+
+    <Fact>
+    Public Sub Prihlaseni_PrvniPrihlaseniVyzadaNoveHeslo()
+        Proved(Databaze, "UPDATE Uzivatele SET P2 = 1 WHERE Uzivatel = 'admin'")
+        Dim obsluha As New Obsluha("OK", "OK", Databaze)
+        obsluha.Pri("OveritUzivatele", Sub(okno)
+                                           Dim prihlaseni = CType(okno, OveritUzivatele)
+                                           Obsluha.Udalost(prihlaseni, "PohybFocusu", prihlaseni.TextBox1, New KeyEventArgs(Keys.Enter))
+                                       End Sub)
+        obsluha.Pri("NastavitNoveHeslo", Sub(okno)
+                                             Dim nove = CType(okno, NastavitNoveHeslo)
+                                             nove.TextBox2.Text = "kratke"
+                                             nove.TextBox3.Text = "jine"
+                                             nove.Button1.PerformClick()
+                                             nove.TextBox2.Text = "rybar123"
+                                             nove.TextBox3.Text = "rybar123"
+                                             nove.Button1.PerformClick()
+                                         End Sub)
+        Using obsluha
+            Formulare.VolbaDatabaze.Show()
+            Formulare.VolbaDatabaze.RadioButton2.Checked = True
+            Formulare.VolbaDatabaze.PřipojitDataToolStripMenuItem.PerformClick()
+            Assert.Contains("Nyní je nutné nastavit vaše přístupové heslo!", obsluha.Zpravy)
+            Assert.Contains("Nové heslo a potvrzení hesla se neshodují!", obsluha.Zpravy)
+            Assert.Contains("Při příštím příhlášení se přihlašte novým heslem!", obsluha.Zpravy)
+        End Using
+        Assert.NotEqual(0L, Hodnota(Databaze, "SELECT Heslo FROM Uzivatele WHERE Uzivatel = 'admin'"))
+        Assert.Equal("admin|A", Hodnota(Databaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
+        Assert.True(Formulare.Hlavni.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Prihlaseni_SpatneHesloOdmitneSpravnePustiSpravce()
+        NastavHesloAdmina("rybar123")
+        Dim obsluha As New Obsluha("OK", "OK", Databaze)
+        obsluha.Pri("OveritUzivatele", Sub(okno)
+                                           Dim prihlaseni = CType(okno, OveritUzivatele)
+                                           prihlaseni.TextBox1.Text = "rybar12"
+                                           Obsluha.Udalost(prihlaseni, "PohybFocusu", prihlaseni.TextBox1, New KeyEventArgs(Keys.Enter))
+                                           prihlaseni.TextBox1.Text = "rybar123"
+                                           Obsluha.Udalost(prihlaseni, "PohybFocusu", prihlaseni.TextBox1, New KeyEventArgs(Keys.Enter))
+                                       End Sub)
+        Using obsluha
+            Formulare.VolbaDatabaze.Show()
+            Formulare.VolbaDatabaze.RadioButton2.Checked = True
+            Formulare.VolbaDatabaze.PřipojitDataToolStripMenuItem.PerformClick()
+            Assert.Contains("Neplatné heslo!", obsluha.Zpravy)
+        End Using
+        Assert.Equal("admin", PrihlasenyUzivatel)
+        Assert.Equal("A"c, Spravce)
+        Assert.True(Formulare.Hlavni.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Konec_ZasifrujeDatabaziAZapiseOdhlaseni()
+        Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
+        Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
+        Dim bezZalohy = ProgramVProcesu.StredPrvku(New KonecProgramu().Button1)
+        Dim heslo = ProgramVProcesu.StredPrvku(New OveritUzivatele().TextBox1)
+        NastavHesloAdmina("rybar123")
+        Using program As New ProgramVProcesu()
+            IO.File.Copy(Databaze, program.Databaze, True)
+            program.Spust()
+            program.Potvrd("Ryby17")
+            program.Potvrd("Ryby17")
+            program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
+            program.Klikni(program.CekejNaOkno("Přihlášení"), heslo)
+            program.Napis("rybar123")
+            program.Stiskni("Return")
+            program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
+            program.Klikni(program.CekejNaOkno("Ukončení programu"), bezZalohy)
+            Assert.True(program.Proces.WaitForExit(30000), "Program po Konec běží dál.")
+            Assert.Equal("DBSIFRA1", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(program.Databaze), 0, 8))
+            AdresaDatabaze = program.Databaze
+        End Using
+        JakSifrovat = "D"c
+        Formulare.DialogSifrovani.ShowDialog()
+        Assert.Equal("admin|N", Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
     End Sub
 
 End Class

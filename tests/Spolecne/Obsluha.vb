@@ -44,7 +44,8 @@ Friend Class Obsluha
             Dim akce As Action(Of Form) = Nothing
             If okno.Visible AndAlso _akce.TryGetValue(okno.GetType().Name, akce) Then
                 _akce.Remove(okno.GetType().Name)
-                akce(okno)
+                ' Posted, not run here: a dialog the action opens must find the timer free to answer it.
+                okno.BeginInvoke(akce, okno)
             ElseIf typ = "System.Windows.Forms.MessageBox+MessageBoxForm" AndAlso okno.Visible Then
                 Zpravy.Add(CStr(okno.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(okno)))
                 Dim tlacitka = okno.Controls.OfType(Of Button)().ToList()

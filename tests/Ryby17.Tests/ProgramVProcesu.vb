@@ -51,7 +51,7 @@ Friend Class ProgramVProcesu
 
     ''' <summary>Waits until a window with this title shows; returns its id.</summary>
     Public Function CekejNaOkno(titulek As String) As String
-        For pokus = 1 To 150
+        For pokus = 1 To 300
             Dim okna = Xdotool("search --onlyvisible --name " & Vzor(titulek))
             If okna <> "" Then
                 Threading.Thread.Sleep(700)
@@ -66,10 +66,13 @@ Friend Class ProgramVProcesu
     ''' <summary>Waits for a message box with this title, confirms it with Enter and waits until it is gone.</summary>
     Public Sub Potvrd(titulek As String)
         Dim okno = CekejNaOkno(titulek)
-        Stiskni("Return")
-        For pokus = 1 To 50
-            If Not Xdotool("search --onlyvisible --name " & Vzor(titulek)).Split(ControlChars.Lf).Contains(okno) Then Return
-            Threading.Thread.Sleep(200)
+        ' Enter is pressed again until the box is gone: one pressed before it takes the focus is lost.
+        For pokus = 1 To 10
+            Stiskni("Return")
+            For cekani = 1 To 25
+                Threading.Thread.Sleep(200)
+                If Not Xdotool("search --onlyvisible --name " & Vzor(titulek)).Split(ControlChars.Lf).Contains(okno) Then Return
+            Next
         Next
     End Sub
 

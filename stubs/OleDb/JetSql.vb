@@ -1,8 +1,9 @@
 ' Stand-in for the Jet 4.0 OLE DB provider (System.Data.OleDb): what Jet does that SQLite does not.
 ' Translates the Jet SQL the program sends (DELETE *, True/False, #m/d/yyyy#, + and & joining text,
-' ORDER BY in Czech order), registers Jet's functions (SWITCH, STR, INSTR, MID, CHR, YEAR, MONTH,
-' DATEDIFF, FORMAT) and a case-insensitive Czech NOCASE collation, converts values both ways (Yes/No as
-' 1/0, dates as "yyyy-MM-dd HH:mm:ss" text) and gives result columns the types Jet would.
+' ORDER BY in Czech order, text set into a Date/Time column), registers Jet's functions (SWITCH, STR,
+' INSTR, MID, CHR, YEAR, MONTH, DATEDIFF, FORMAT, CDATE) and a case-insensitive Czech NOCASE
+' collation, converts values both ways (Yes/No as 1/0, dates as "yyyy-MM-dd HH:mm:ss" text) and gives
+' result columns the types Jet would.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -19,7 +20,7 @@ Namespace Global.System.Data.OleDb
         Friend Sub Registrovat()
             If _registrovano Then Return
             For Each typ In {GetType(CeskeRazeni), GetType(JetSwitch), GetType(JetStr), GetType(JetInStr2), GetType(JetInStr3),
-                             GetType(JetMid), GetType(JetChr), GetType(JetYear), GetType(JetMonth), GetType(JetDateDiff), GetType(JetFormat)}
+                             GetType(JetMid), GetType(JetChr), GetType(JetYear), GetType(JetMonth), GetType(JetDateDiff), GetType(JetFormat), GetType(JetCDate)}
                 SqliteFunction.RegisterFunction(typ)
             Next
             _registrovano = True
@@ -186,6 +187,44 @@ Namespace Global.System.Data.OleDb
                 i += 1
             End While
         End Sub
+
+        ''' <summary>
+        ''' Jet stores text assigned to a Date/Time column as a date (e.g. SET DatumNarozeni = '1.1.' &amp;
+        ''' YEAR(DatumNarozeni)), so in an UPDATE such an assignment goes through CDATE.
+        ''' </summary>
+        Friend Function DatumyVUpdate(sql As String, spojeni As OleDbConnection) As String
+            Dim t = Tokeny(sql)
+            Dim slova = t.Where(Function(x) x.Druh <> Druh.Mezera).ToList()
+            If slova.Count < 2 OrElse Not slova(0).Je("UPDATE") Then Return sql
+            Dim datumy = SloupceTabulky(spojeni, slova(1).Text).Where(Function(s) CilovyTyp(s.Typ) Is GetType(DateTime)).Select(Function(s) s.Jmeno).ToArray()
+            Dim hloubka = 0, vSet = False, i = 0
+            While i < t.Count
+                Dim x = t(i)
+                If x.Text = "(" Then hloubka += 1
+                If x.Text = ")" Then hloubka -= 1
+                If hloubka = 0 AndAlso x.Je("SET") Then vSet = True
+                If hloubka = 0 AndAlso x.Je("WHERE") Then Exit While
+                If vSet AndAlso hloubka = 0 AndAlso x.Druh = Druh.Slovo AndAlso x.Je(datumy) Then
+                    Dim rovnitko = i + 1
+                    While rovnitko < t.Count AndAlso t(rovnitko).Druh = Druh.Mezera
+                        rovnitko += 1
+                    End While
+                    If rovnitko < t.Count AndAlso t(rovnitko).Text = "=" Then
+                        Dim konec = rovnitko + 1, h = 0
+                        While konec < t.Count AndAlso Not (h = 0 AndAlso (t(konec).Text = "," OrElse t(konec).Je("WHERE")))
+                            If t(konec).Text = "(" Then h += 1
+                            If t(konec).Text = ")" Then h -= 1
+                            konec += 1
+                        End While
+                        t.Insert(konec, New Token(Druh.Znak, ")"))
+                        t.Insert(rovnitko + 1, New Token(Druh.Znak, " CDATE("))
+                        i = konec + 1
+                    End If
+                End If
+                i += 1
+            End While
+            Return String.Concat(t.Select(Function(y) y.Text))
+        End Function
 
         ''' <summary>A Jet date literal, #m/d/yyyy# with an optional time.</summary>
         Private Function JetDatum(text As String) As DateTime
@@ -445,6 +484,15 @@ Namespace Global.System.Data.OleDb
             Dim od = JetSql.NaDatum(args(1)), doDne = JetSql.NaDatum(args(2))
             If od Is Nothing OrElse doDne Is Nothing Then Return DBNull.Value
             Return DateDiff(CStr(args(0)), CDate(od), CDate(doDne))
+        End Function
+    End Class
+
+    <SqliteFunction(Name:="CDATE", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class JetCDate
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(args() As Object) As Object
+            Dim d = JetSql.NaDatum(args(0))
+            Return If(d Is Nothing, args(0), JetSql.HodnotaProSqlite(d))
         End Function
     End Class
 

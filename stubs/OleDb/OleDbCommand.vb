@@ -77,7 +77,7 @@ Namespace Global.System.Data.OleDb
         Friend Function PrikazSqlite() As SqliteCommand
             If _connection Is Nothing Then Throw New InvalidOperationException("ExecuteReader: Connection property has not been initialized.")
             Dim prikaz = _connection.Sqlite.CreateCommand()
-            prikaz.CommandText = JetSql.Preloz(CommandText)
+            prikaz.CommandText = JetSql.DatumyVUpdate(JetSql.Preloz(CommandText), _connection)
             For Each parametr As OleDbParameter In _parameters
                 prikaz.Parameters.Add(New SqliteParameter() With {.Value = JetSql.HodnotaProSqlite(parametr.Value)})
             Next

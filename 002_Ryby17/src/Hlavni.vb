@@ -529,13 +529,23 @@ Partial Public Class Hlavni
     End Sub
 
     Private Sub OtevřiWebToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OtevřiWebToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("www.vyvojar.example")
+        ' Without a program to open the address Process.Start throws; the user gets a message.
+        Try
+            System.Diagnostics.Process.Start("www.vyvojar.example")
+        Catch ex As Exception
+            MsgBox("Nepodařilo se otevřít webové stránky www.vyvojar.example!" & vbCr & ex.Message)
+        End Try
     End Sub
 
     Private Sub OtevřiPříručkuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OtevřiPříručkuToolStripMenuItem.Click
         ' The relative path is resolved against the current working directory, and the file opens
-        ' in its associated program.
-        System.Diagnostics.Process.Start("Manual.pdf")
+        ' in its associated program. Without the file or such a program Process.Start throws; the
+        ' user gets a message.
+        Try
+            System.Diagnostics.Process.Start("Manual.pdf")
+        Catch ex As Exception
+            MsgBox("Nepodařilo se otevřít příručku Manual.pdf!" & vbCr & ex.Message)
+        End Try
     End Sub
 
     Private Sub PovolenkaČRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PovolenkaČRToolStripMenuItem.Click

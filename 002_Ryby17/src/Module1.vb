@@ -101,11 +101,12 @@ Module Module1
         Dim TempString2 = ";Jet OLEDB:Engine Type=5"
         objJetEngine = New JRO.JetEngine
         Pozice = Len(AdresaDatabaze)
-        ' Walks back from the last character to the last backslash. Pozice stops on the backslash,
-        ' so the folder part keeps its trailing "\". For example, "C:\Ryby\Data.mdb" stops at 8
-        ' and gives "C:\Ryby\". With no backslash the loop stops at 1 and only the first character
-        ' is kept. An empty path gives Pozice 0, and Mid raises an error for a start below 1.
-        Do Until Mid(AdresaDatabaze, Pozice, 1) = "\" Or Pozice = 1
+        ' Walks back from the last character to the last backslash, or slash (the separator of a
+        ' path on Linux). Pozice stops on the separator, so the folder part keeps its trailing one.
+        ' For example, "C:\Ryby\Data.mdb" stops at 8 and gives "C:\Ryby\". With no separator the
+        ' loop stops at 1 and only the first character is kept. An empty path gives Pozice 0, and
+        ' Mid raises an error for a start below 1.
+        Do Until Mid(AdresaDatabaze, Pozice, 1) = "\" Or Mid(AdresaDatabaze, Pozice, 1) = "/" Or Pozice = 1
             Pozice = Pozice - 1
         Loop
         AdresaDatabazeShort = Mid(AdresaDatabaze, 1, Pozice)

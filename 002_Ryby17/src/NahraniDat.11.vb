@@ -316,6 +316,9 @@ Partial Public Class NahraniDat
                     If DataB(12) = 1 Then
                         NahrajZarybnovaciPlan()
                     End If
+                    ' The fishing grounds have no editor and no choice of their own: every load
+                    ' takes them from the chosen file.
+                    NahrajCiselnikReviry()
 
                     TextBox1.Text = TextBox1.Text & vbCrLf & "Načtení dat dokončeno!"
 

@@ -66,8 +66,10 @@ Friend Class ProgramVProcesu
     ''' <summary>Waits for a message box with this title, confirms it with Enter and waits until it is gone.</summary>
     Public Sub Potvrd(titulek As String)
         Dim okno = CekejNaOkno(titulek)
-        ' Enter is pressed again until the box is gone: one pressed before it takes the focus is lost.
+        ' The keys go to the window under the pointer, so the pointer is put into the box first; Enter
+        ' is pressed again until the box is gone, as one pressed before it takes the focus is lost.
         For pokus = 1 To 10
+            Klikni(okno, New Drawing.Point(5, 5))
             Stiskni("Return")
             For cekani = 1 To 25
                 Threading.Thread.Sleep(200)

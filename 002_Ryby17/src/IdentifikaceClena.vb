@@ -17,6 +17,8 @@ Public Class IdentifikaceClena
 
         If AkceIdentifikace = "M" Then
             Platby.IDClenaLabel1.Text = 0
+            ' The label is bound to the payment; text set by code reaches it only when written.
+            Platby.IDClenaLabel1.DataBindings("Text").WriteValue()
         End If
 
         Close()
@@ -44,7 +46,8 @@ Public Class IdentifikaceClena
 
     End Sub
 
-    Private Sub CleniDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles CleniDataGridView.CellContentDoubleClick
+    ' A double click anywhere in the row's cells: Mono raises CellContentDoubleClick for no text cell.
+    Private Sub CleniDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles CleniDataGridView.CellDoubleClick
 
 
         If AkceIdentifikace = "P" Then
@@ -59,6 +62,7 @@ Public Class IdentifikaceClena
 
         If AkceIdentifikace = "M" Then
             Platby.IDClenaLabel1.Text = CleniDataGridView.Rows(CleniDataGridView.CurrentRow.Index).Cells(0).Value
+            Platby.IDClenaLabel1.DataBindings("Text").WriteValue()
         End If
 
         Close()

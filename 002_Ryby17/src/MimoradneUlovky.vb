@@ -2,11 +2,11 @@ Public Class MimoradneUlovky
     Private TempMimoradneUlovkyDataTable As New MimoradneUlovkyDataSet.MimoradneUlovkyDataTable
 
     ''' <summary>
-    ''' Validate and EndEdit push any pending edit from the bound controls into the row before
-    ''' Update reads it.
+    ''' Writing the focused control (Mono's Validate does nothing) and EndEdit push any pending
+    ''' edit from the bound controls into the row before Update reads it.
     ''' </summary>
     Private Sub UpdateDatabase()
-        Me.Validate()
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         MimoradneUlovkyBindingSource.EndEdit()
 
         Try
@@ -138,6 +138,11 @@ Public Class MimoradneUlovky
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         VlozitLovce.Show()
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub MimoradneUlovkyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles MimoradneUlovkyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then MimoradneUlovkyBindingSource.Position = e.NewIndex
     End Sub
     ''' <summary>
     ''' Moves focus among the five editors by their Tag values 10 to 14: Enter, Down and Right go to

@@ -26,7 +26,8 @@ Public Class NactiHostaPovolenky
 
     End Sub
 
-    Private Sub PovolenkyDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PovolenkyDataGridView.CellContentDoubleClick
+    ' A double click anywhere in the row's cells: Mono raises CellContentDoubleClick for no text cell.
+    Private Sub PovolenkyDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PovolenkyDataGridView.CellDoubleClick
 
         ' Cell indexes follow the designer column order: 0 Drzitel, 1 Adresa, 2 DatumNarozeni, 3
         ' ZMO, 4 Legitimace, 5 ListekCislo, 6 ListekVydal, 7 ListekPlatnost; reordering the

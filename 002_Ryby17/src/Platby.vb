@@ -6,9 +6,9 @@ Public Class Platby
     Private DTCiselnikPlatby As DataTable   'datová tabulka č-ku plateb
 
     Private Sub UpdateDatabase()    'Podprogram pro UPDATE databáze pomocí  technologie dataset
-        ' Validate and EndEdit push whatever is still being typed into the current row; without
-        ' them the last edit is not saved.
-        Me.Validate()
+        ' Writing the focused control (Mono's Validate does nothing) and EndEdit push whatever is
+        ' still being typed into the current row; without them the last edit is not saved.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.PlatbyBindingSource.EndEdit()
         Try
             Me.PlatbyTableAdapter.Update(Me.PlatbyDataSet.Platby)
@@ -169,6 +169,10 @@ Konec:
             End If
         Next
 Konec:
+        ' Values set by code reach the record only when written.
+        For Each Pole As Control In {CastkaPrijemTextBox, CastkaVydejTextBox, HotovostCheckBox}
+            Pole.DataBindings(0).WriteValue()
+        Next
     End Sub
 
     Private Sub PohybFocusu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CastkaVydejTextBox.KeyDown, DatumTextBox.KeyDown, _
@@ -204,8 +208,10 @@ Skok:   ' výběr prvku na základě jeho pozice - určuje se nastaveným "tag"
     End Sub
 
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
-        ' "0" marks a guest instead of a member.
+        ' "0" marks a guest instead of a member. Text set by code reaches the record only when
+        ' written.
         Me.IDClenaLabel1.Text = "0"
+        Me.IDClenaLabel1.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
@@ -230,6 +236,11 @@ Skok:   ' výběr prvku na základě jeho pozice - určuje se nastaveným "tag"
             TiskoveSestavy.ShowDialog()
         End If
 Konec:
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub PlatbyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PlatbyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then PlatbyBindingSource.Position = e.NewIndex
     End Sub
 
     Private Sub PokladniComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PokladniComboBox.KeyPress

@@ -546,7 +546,7 @@ Partial Class PovolenkyVydane
         '
         'HostCheckBox
         '
-        Me.HostCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.PovolenkyBindingSource, "Host", True))
+        Me.HostCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.PovolenkyBindingSource, "Host", True))
         Me.HostCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.HostCheckBox.Location = New System.Drawing.Point(565, 19)
         Me.HostCheckBox.Name = "HostCheckBox"
@@ -578,7 +578,7 @@ Partial Class PovolenkyVydane
         '
         'VracenoCheckBox
         '
-        Me.VracenoCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.PovolenkyBindingSource, "Vraceno", True))
+        Me.VracenoCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.PovolenkyBindingSource, "Vraceno", True))
         Me.VracenoCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.VracenoCheckBox.Location = New System.Drawing.Point(291, 22)
         Me.VracenoCheckBox.Name = "VracenoCheckBox"

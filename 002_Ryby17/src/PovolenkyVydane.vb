@@ -5,9 +5,10 @@ Public Class PovolenkyVydane
     Private TempMistoPraceDataTable As New PovolenkyDataSet.PovolenkyDataTable
 
     Private Sub UpdateDatabase()
-        ' Validate and EndEdit push the edit still open in the focused control into the row;
-        ' without them the last typed value would not be sent by Update.
-        Me.Validate()
+        ' Writing the focused control (Mono's Validate does nothing) and EndEdit push the edit
+        ' still open in it into the row; without them the last typed value would not be sent by
+        ' Update.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.PovolenkyBindingSource.EndEdit()
         Try
             Me.PovolenkyTableAdapter.Update(Me.PovolenkyDataSet.Povolenky)
@@ -235,7 +236,7 @@ Public Class PovolenkyVydane
     Private Sub AnonymizaceDržiteleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AnonymizaceDržiteleToolStripMenuItem.Click
         If MsgBox("Při anonymizaci budou přepsány údaje Držitel, Drvalé bydliště a Datum narození anonymními údaji. Pokračovat?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         If MsgBox("Poslední varování před anonymizací držitele povolenky. Dokončit anonymizaci?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        ' Only the bound text boxes change here; the database keeps the old values until the
+        ' Only the record on screen changes here; the database keeps the old values until the
         ' record is saved.
         DrzitelTextBox.Text = "Držitel"
         AdresaTextBox.Text = "Trvalé bydliště"
@@ -246,6 +247,11 @@ Public Class PovolenkyVydane
         Catch ex As Exception
             DatumNarozeniTextBox.Text = "1.1." & Now.Year
         End Try
+        ' Text set by code reaches the record only when written explicitly; nothing else pushes it
+        ' before the save.
+        For Each Pole As TextBox In {DrzitelTextBox, AdresaTextBox, DatumNarozeniTextBox}
+            Pole.DataBindings("Text").WriteValue()
+        Next
         MsgBox("Anonymizace bude dokončena uložením změn...")
     End Sub
 

@@ -17,9 +17,19 @@ Public Class VlozitLovce
 
     End Sub
 
+    ''' <summary>
+    ''' The two labels of MimoradneUlovky are bound to the catch record; text set by code reaches the
+    ''' record only when written.
+    ''' </summary>
+    Private Sub ZapisDoZaznamu()
+        MimoradneUlovky.IDClenaLabel1.DataBindings("Text").WriteValue()
+        MimoradneUlovky.LovecLabel2.DataBindings("Text").WriteValue()
+    End Sub
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         MimoradneUlovky.IDClenaLabel1.Text = 0
         MimoradneUlovky.LovecLabel2.Text = TextBox1.Text & " - host"
+        ZapisDoZaznamu()
         Me.Close()
     End Sub
 
@@ -29,6 +39,7 @@ Public Class VlozitLovce
             MimoradneUlovky.IDClenaLabel1.Text = Me.DataGridViewLovec.Rows(e.RowIndex).Cells("Legitimace").Value
             ' Surname comes first and the result is cut to 40 characters.
             MimoradneUlovky.LovecLabel2.Text = Mid(DataGridViewLovec.Rows(e.RowIndex).Cells("Prijmeni").Value & " " & DataGridViewLovec.Rows(e.RowIndex).Cells("Jmeno").Value, 1, 40)
+            ZapisDoZaznamu()
             Me.Close()
     End Sub
 
@@ -39,6 +50,7 @@ Public Class VlozitLovce
         If MsgBox(Zprava, 4) = MsgBoxResult.Yes Then
             MimoradneUlovky.IDClenaLabel1.Text = 0
         End If
+        ZapisDoZaznamu()
 
         Me.Close()
 
@@ -47,6 +59,7 @@ Public Class VlozitLovce
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         MimoradneUlovky.LovecLabel2.Text = "Host"
         MimoradneUlovky.IDClenaLabel1.Text = 0
+        ZapisDoZaznamu()
         Me.Close()
 
     End Sub

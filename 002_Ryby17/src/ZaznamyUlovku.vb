@@ -17,10 +17,12 @@ Partial Public Class ZaznamyUlovku
     ''' </summary>
 
     Private Sub UpdateDatabase()
-        ' Validate commits the focused box and EndEdit commits the pending row. Without them the
-        ' last typed value never reaches the data set, so it is neither saved nor counted by
-        ' HasChanges.
-        Validate()
+        ' Writing the focused box (Mono's Validate does nothing) and the totals that SouctyRyb
+        ' sets by code, then EndEdit, commit the pending row. Without them the last typed value
+        ' never reaches the data set, so it is neither saved nor counted by HasChanges.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+        CelkemKsLabel.DataBindings("Text").WriteValue()
+        CelkemKgLabel.DataBindings("Text").WriteValue()
         UlovkyBindingSource.EndEdit()
 
         Try

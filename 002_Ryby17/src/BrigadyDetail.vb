@@ -3,7 +3,8 @@ Public Class BrigadyDetail
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push the edit still in progress into the table; without them the
         ' last typed value is not saved.
-        Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.BrigadyBindingSource.EndEdit()
         Try
             Me.BrigadyTableAdapter.Update(Me.KartyClenuDataSet.Brigady)
@@ -153,5 +154,10 @@ Public Class BrigadyDetail
         e.Handled = True
 
 
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub BrigadyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles BrigadyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(BrigadyBindingSource(e.NewIndex), DataRowView).IsNew Then BrigadyBindingSource.Position = e.NewIndex
     End Sub
 End Class

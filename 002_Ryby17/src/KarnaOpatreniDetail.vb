@@ -6,7 +6,8 @@ Public Class KarnaOpatreniDetail
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push an unfinished text box edit into the row; without them the
         ' last typed value would not be saved.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         KarnaOpatreniBindingSource.EndEdit()
         Try
             KarnaOpatreniTableAdapter.Update(KartyClenuDataSet.KarnaOpatreni)
@@ -79,6 +80,8 @@ Public Class KarnaOpatreniDetail
         ' Rows added through the navigator get the current member's ID.
         KartyClenuDataSet.KarnaOpatreni.Columns("IDClena").DefaultValue = HledanyClenID
         GroupBox1.Text = "Kárná opatření člena " + PrenosClena
+        ' Mono parses an empty date box as 1.1.0001; empty means no date, as on .NET.
+        AddHandler PlatiDoTextBox.DataBindings("Text").Parse, Sub(s, a) If CStr(a.Value) = "" Then a.Value = DBNull.Value
 
         Dim con As New OleDbConnection
         Dim prov As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
@@ -99,6 +102,8 @@ Public Class KarnaOpatreniDetail
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         OdkladTextBox.Text = "bez odkladu"
+        ' Written into the row at once, as Mono's EndEdit does not read a box that never had the focus.
+        OdkladTextBox.DataBindings("Text").WriteValue()
     End Sub
 
 
@@ -132,5 +137,10 @@ Public Class KarnaOpatreniDetail
         Dim dalsiPrvek As Control = GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = cislo)
         dalsiPrvek.Focus()
         e.Handled = True
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub KarnaOpatreniBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles KarnaOpatreniBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(KarnaOpatreniBindingSource(e.NewIndex), DataRowView).IsNew Then KarnaOpatreniBindingSource.Position = e.NewIndex
     End Sub
 End Class

@@ -65,7 +65,8 @@ Partial Public Class KartyClenu
     ''' Modified, and the stamps are added before Update so they are saved in the same call.
     ''' </summary>
     Public Sub UpdateDatabase()
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CleniBindingSource.EndEdit()
         PridejRazitko()
         Try
@@ -91,7 +92,8 @@ Partial Public Class KartyClenu
     ''' Same save as UpdateDatabase but without change stamps.
     ''' </summary>
     Public Sub UpdateDatabaseObsluha()
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CleniBindingSource.EndEdit()
         Try
             CleniTableAdapter.Update(Me.KartyClenuDataSet.Cleni)
@@ -226,6 +228,8 @@ Partial Public Class KartyClenu
         Dim adresaDB As String = "Data Source" & " = " & AdresaDatabaze
         cn.ConnectionString = provider & adresaDB
         Me.Text = "Karty členů - " & Letopocet
+        ' Mono parses an empty date box as 1.1.0001; empty means no birth date, as on .NET.
+        AddHandler DatumNarozeniTextBox.DataBindings("Text").Parse, Sub(s, a) If CStr(a.Value) = "" Then a.Value = DBNull.Value
         'Aktualizace dat tabulek
         Try
             'Načtení Členů
@@ -422,7 +426,12 @@ Partial Public Class KartyClenu
         ' Cards added in this session but not yet saved are not in this count. A new card is
         ' allowed only while the stored count is below LicencePocetClenuMO.
         If LicencePocetClenuMO > CelyClen.Rows.Count Then
-            CleniBindingSource.AddNew()
+            ' The value still in the focused box goes to the card it was typed on (Mono's Validate does
+            ' nothing). Mono adds the row but keeps the old card current, so the new card is ended and shown.
+            ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+            Dim NovaKarta As DataRowView = CType(CleniBindingSource.AddNew(), DataRowView)
+            NovaKarta.EndEdit()
+            CleniBindingSource.Position = CleniBindingSource.IndexOf(NovaKarta)
         Else
             MsgBox("Lituji, ale v současné chvíli je naplněn licenční počet karet členů!" & vbCr _
                    & "Nemohu proto založit další kartu!")

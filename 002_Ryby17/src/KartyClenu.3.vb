@@ -267,4 +267,12 @@ Partial Public Class KartyClenu
 
     End Sub
 
+    ''' <summary>
+    ''' Mono gives the grid of a tab page not shown yet no cell values, so the totals are worked out
+    ''' again once a tab is shown.
+    ''' </summary>
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
+        Vypocty()
+    End Sub
+
 End Class

@@ -105,7 +105,9 @@ Partial Public Class KartyClenu
         End Try
         PictureBox1.Image = Nothing
         Try
-            PictureBox1.ImageLocation = Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & Me.KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position)("Legitimace") & ".jpg"
+            ' Loaded at once: Mono's background load of ImageLocation never finishes on the first card
+            ' shown, and its image loader needs the system's own path separators.
+            PictureBox1.Load((Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & Me.KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position)("Legitimace") & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
 
         End Try

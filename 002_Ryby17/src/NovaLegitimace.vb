@@ -182,8 +182,10 @@ Public Class NovaLegitimace
         Dim i, k As Long
         Dim l As Short
         TextBox1.Clear()
-        ' In swap mode the suggestions are hidden but still computed.
-        If NoveCisloLegitimace = "N" Then GroupBox1.Visible = False
+        ' The dialog is shown again and again on one instance, so Zapsat (hidden once a number is
+        ' written) comes back each time. In swap mode the suggestions are hidden but still computed.
+        Button1.Visible = True
+        GroupBox1.Visible = (NoveCisloLegitimace <> "N")
         tabulka2 = New DataTable
         Try
             ' On an empty Cleni, MAX returns one Null row, not zero rows. Adding 1 to it fails,

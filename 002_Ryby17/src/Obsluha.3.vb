@@ -301,7 +301,8 @@ Partial Public Class Obsluha
             Dim PrikazovyBrigady1 As New OleDbCommandBuilder(AdapterSqlBrigady1)
             RadkyBrigady1 = DataSetBrigady1.Tables("Brigady").NewRow
             RadkyBrigady1.Item("IDClena") = LabelLegitimace.Text
-            RadkyBrigady1.Item("Rok") = Letopocet
+            ' The hours paid for last year count to last year, the year this block reads.
+            RadkyBrigady1.Item("Rok") = Letopocet - 1
             RadkyBrigady1.Item("Hodiny") = CSng(TextBoxBrigady1.Text)
             RadkyBrigady1.Item("Datum") = CDate(TextBoxDatum.Text)
             RadkyBrigady1.Item("FormaPlneni") = "platba"

@@ -6,7 +6,8 @@ Public Class PlatbyDetail
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push the value still being edited into the row, so Update and
         ' HasChanges see it.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.PlatbyBindingSource.EndEdit()
 
         Try
@@ -102,13 +103,16 @@ Public Class PlatbyDetail
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Dát dnešní datum
+        ' Dát dnešní datum; written into the payment at once, as Mono's EndEdit does not read a box
+        ' that never had the focus.
         DatumTextBox.Text = Today.Date
+        DatumTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Dát datum včera
         DatumTextBox.Text = DateAdd("d", -1, Today.Date)
+        DatumTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub PlatbyDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
@@ -175,5 +179,10 @@ Public Class PlatbyDetail
     ''' </summary>
     Private Sub PokladniComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PokladniComboBox.KeyPress
         e.Handled = True
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub PlatbyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PlatbyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(PlatbyBindingSource(e.NewIndex), DataRowView).IsNew Then PlatbyBindingSource.Position = e.NewIndex
     End Sub
 End Class

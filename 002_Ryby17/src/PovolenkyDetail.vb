@@ -3,7 +3,8 @@ Public Class PovolenkyDetail
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push pending control edits into the row so that Update and
         ' HasChanges see them.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.PovolenkyBindingSource.EndEdit()
 
         Try
@@ -136,35 +137,46 @@ Public Class PovolenkyDetail
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' The date buttons write their date into the permit at once: Mono's EndEdit does not read a box
+    ''' that never had the focus, as .NET does.
+    ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         DatumVydaniTextBox.Text = Today.Date
+        DatumVydaniTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' One day before today.
         DatumVydaniTextBox.Text = DateAdd("d", -1, Today.Date)
+        DatumVydaniTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         PlatnostOdTextBox.Text = Today.Date
+        PlatnostOdTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' The year is appended to the button caption and parsed under the current culture: "1.1."
         ' with Letopocet 2024 gives "1.1.2024".
         PlatnostOdTextBox.Text = CDate(Button4.Text & Letopocet)
+        PlatnostOdTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         PlatnostOdTextBox.Text = CDate(Button5.Text & Letopocet)
+        PlatnostOdTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         PlatnostDoTextBox.Text = CDate(Button7.Text & Letopocet)
+        PlatnostDoTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         PlatnostDoTextBox.Text = CDate(Button6.Text & Letopocet)
+        PlatnostDoTextBox.DataBindings("Text").WriteValue()
     End Sub
 
     Private Sub PohybFocusu(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PlatnostOdTextBox.KeyDown, PlatnostDoTextBox.KeyDown, DatumVydaniTextBox.KeyDown, PovolenkuVydalComboBox.KeyDown, KuponTextBox.KeyDown
@@ -229,5 +241,8 @@ Public Class PovolenkyDetail
         End If
     End Sub
 
-
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub PovolenkyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PovolenkyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(PovolenkyBindingSource(e.NewIndex), DataRowView).IsNew Then PovolenkyBindingSource.Position = e.NewIndex
+    End Sub
 End Class

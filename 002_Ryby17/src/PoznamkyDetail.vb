@@ -12,7 +12,8 @@ Public Class PoznamkyDetail
     Private Sub UpdateDatabase()
         ' Commits the pending text box edit into the row first, or Update would miss the last
         ' typed change.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.PoznamkyBindingSource.EndEdit()
         Try
             'Update Data in database 
@@ -159,5 +160,10 @@ Public Class PoznamkyDetail
         GroupBox1.Controls.OfType(Of Control).Where(Function(XX) XX.Tag = Otag).SingleOrDefault.Focus()
         e.Handled = True
 
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub PoznamkyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PoznamkyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(PoznamkyBindingSource(e.NewIndex), DataRowView).IsNew Then PoznamkyBindingSource.Position = e.NewIndex
     End Sub
 End Class

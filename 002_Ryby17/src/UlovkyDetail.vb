@@ -7,7 +7,8 @@ Public Class UlovkyDetail
     Private Sub UpdateDatabase()
         ' This pushes the edit in progress into the row; without it the last typed value would be
         ' neither detected nor saved.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.UlovkyBindingSource.EndEdit()
         Try
             Me.UlovkyTableAdapter.Update(Me.KartyClenuDataSet.Ulovky)
@@ -41,6 +42,9 @@ Public Class UlovkyDetail
     Private Sub UlovkyBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles UlovkyBindingNavigatorSaveItem.Click
         ' The totals are recomputed first so the labels are current at save time.
         SouctyKsKg()
+        ' The totals go into their labels; Mono's EndEdit does not read them into the catch, as .NET does.
+        CelkemKSLabel1.DataBindings("Text").WriteValue()
+        CelkemKGLabel1.DataBindings("Text").WriteValue()
         UpdateDatabase()
     End Sub
 

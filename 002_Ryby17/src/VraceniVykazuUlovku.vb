@@ -27,7 +27,12 @@ Public Class VraceniVykazuUlovku
             Dim tabulka As New DataTable
 
             nastaveni.ConnectionString = pol1 + pol2
-            adapter1.Fill(tabulka)
+            ' The per-year table Povolenky<year> is not in Data17 (its name stays as written); a failed
+            ' read leaves no row, so the user gets the message below instead of an unhandled error.
+            Try
+                adapter1.Fill(tabulka)
+            Catch ex As Exception
+            End Try
 
             ' Exactly one matching row is required; on zero or more the dialog stays open.
             If tabulka.Rows.Count <> 1 Then

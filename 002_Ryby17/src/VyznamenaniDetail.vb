@@ -3,7 +3,8 @@ Public Class VyznamenaniDetail
 
     Private Sub UpdateDatabase()
         ' Pushes pending edits from the bound controls into the row before saving.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.VyznamenaniBindingSource.EndEdit()
         Try
             Me.VyznamenaniTableAdapter.Update(Me.KartyClenuDataSet.Vyznamenani)
@@ -115,5 +116,10 @@ Public Class VyznamenaniDetail
         ' put.
         GroupBox1.Controls.OfType(Of Control).Where(Function(XX) XX.Tag = ControlTag).SingleOrDefault.Focus()
         e.Handled = True
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub VyznamenaniBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles VyznamenaniBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(VyznamenaniBindingSource(e.NewIndex), DataRowView).IsNew Then VyznamenaniBindingSource.Position = e.NewIndex
     End Sub
 End Class

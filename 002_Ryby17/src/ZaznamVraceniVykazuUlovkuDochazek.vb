@@ -6,7 +6,8 @@ Public Class ZaznamVraceniVykazuUlovkuDochazek
 
     Private Sub UpdateDatabase()
         ' Uložení změněných dat do databáze
-        Me.Validate()
+        ' Mono's Validate does nothing, so a box ticked in the grid is written to its permit here.
+        PovolenkyDataGridView.EndEdit()
         ' Validate and EndEdit push a pending checkbox edit into the row; without them the last
         ' tick is neither saved nor seen by HasChanges.
         Me.PovolenkyBindingSource.EndEdit()
@@ -43,7 +44,8 @@ Public Class ZaznamVraceniVykazuUlovkuDochazek
     End Sub
 
     Private Sub ZavriTo()
-        Me.Validate()
+        ' Mono's Validate does nothing, so a box ticked in the grid is written to its permit here.
+        PovolenkyDataGridView.EndEdit()
         Me.PovolenkyBindingSource.EndEdit()
 
         If KartyClenuDataSet.HasChanges Then

@@ -26,10 +26,17 @@ Public MustInherit Class TestProgramu
         Return obsluha
     End Function
 
-    ''' <summary>Closes what the test opened; the main window is only disposed, since closing it asks to end the program.</summary>
+    ''' <summary>
+    ''' Disposes every window the test opened, hidden default instances too, so that the next test gets
+    ''' new ones; disposing asks nothing, where closing the main window would ask to end the program.
+    ''' </summary>
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         For Each okno In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf okno Is Hlavni OrElse TypeOf okno Is OveritUzivatele Then okno.Dispose() Else okno.Close()
+            okno.Dispose()
+        Next
+        For Each pole In GetType(MyProject.MyForms).GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim okno = TryCast(pole.GetValue(Formulare), Form)
+            If okno IsNot Nothing Then okno.Dispose()
         Next
     End Sub
 End Class

@@ -50,6 +50,12 @@ Friend Class Obsluha
                 Zpravy.Add(CStr(okno.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(okno)))
                 Dim tlacitka = okno.Controls.OfType(Of Button)().ToList()
                 Dim odpoved = If(Odpovedi.Count > 0, Odpovedi.Dequeue(), If(tlacitka.Any(Function(b) b.Text = "OK"), "OK", "No"))
+                ' An answer the box does not offer is noted among the messages (the test then fails on
+                ' them) and the box gets its first button, so that nothing waits for ever.
+                If Not tlacitka.Any(Function(b) b.Text = odpoved) Then
+                    Zpravy.Add("(bez tlačítka " & odpoved & ")")
+                    odpoved = tlacitka(0).Text
+                End If
                 tlacitka.First(Function(b) b.Text = odpoved).PerformClick()
             ElseIf typ = "System.Windows.Forms.CommonDialog+DialogForm" AndAlso okno.Visible AndAlso Odpovedi.Count > 0 Then
                 Dim nazev = Vse(okno).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList AndAlso c.GetType() Is GetType(ComboBox))

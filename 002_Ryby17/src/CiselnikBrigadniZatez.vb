@@ -5,7 +5,8 @@ Public Class CiselnikBrigadniZatez
     Private Sub UpdateDatabase()
         ' Pushes the value still being typed into the row. Without this, the last edited field
         ' would not be saved.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.NastaveniBindingSource.EndEdit()
         Try
             Me.NastaveniTableAdapter.Update(Me.BrigadniZatezDataSet.Nastaveni)
@@ -87,6 +88,11 @@ Public Class CiselnikBrigadniZatez
     End Sub
 
     Private Sub CiselnikBrigadniZatez_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's binding cannot turn an empty text into a number, so it keeps the focus in the field
+        ' and refuses to close the window; an emptied field stands for no value, as in .NET.
+        For Each pole In Controls.OfType(Of TextBox)()
+            AddHandler pole.DataBindings(0).Parse, Sub(s, a) If CStr(a.Value) = "" Then a.Value = DBNull.Value
+        Next
         Try
             Me.NastaveniBindingSource.DataMember = "Nastaveni"
             ' Must run before Fill, because the path comes from AdresaDatabaze at run time.

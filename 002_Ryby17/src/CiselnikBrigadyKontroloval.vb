@@ -1,9 +1,10 @@
 Public Class CiselnikBrigadyKontroloval
     Private TempKontrolovalDataTable As New KontrolovalDataSet.CiselnikKontrolovalDataTable()
     Private Sub UpdateDatabase()
-        ' Validate and EndEdit push an edit still pending in the text box into the row; otherwise
+        ' This and EndEdit push an edit still pending in the text box into the row; otherwise
         ' Update would not see it.
-        Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CiselnikKontrolovalBindingSource.EndEdit()
         Try
             'uložení do databáze
@@ -103,5 +104,18 @@ Public Class CiselnikBrigadyKontroloval
         Catch ex As Exception
             MsgBox("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!" & vbCrLf & ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikKontrolovalBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikKontrolovalBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikKontrolovalBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

@@ -1,8 +1,9 @@
 Public Class CiselnikMajetekSkupiny
 
     Private Sub UpdateDatabase()
-        ' Validate and EndEdit commit a pending text box edit into the row so that Update sees it.
-        Me.Validate()
+        ' This and EndEdit commit a pending text box edit into the row so that Update sees it.
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CiselnikMajetekSkupinyBindingSource.EndEdit()
 
         'If data are changed then update database:
@@ -107,5 +108,18 @@ Public Class CiselnikMajetekSkupiny
             MsgBox("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!" & vbNewLine & ex.Message)
         End Try
 
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikMajetekSkupinyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikMajetekSkupinyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikMajetekSkupinyBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

@@ -6,7 +6,8 @@ Public Class CiselnikMajetkuMista
     Private Sub UpdateDatabase()
         ' --- Následující 4 řádky slouží k označení / uložení dat v bindingsource a tím je zajištěno jejich
         ' okamžité update v zobrazeném datagridview - jinak by bylo nutné uložené řádky ještě jednou na datagridview dát klik... 
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         ' EndEdit pushes the pending text box edit into the table; otherwise Update misses the
         ' last change.
         CiselnikMajetekMistaBindingSource.EndEdit()
@@ -113,4 +114,17 @@ Public Class CiselnikMajetkuMista
     End Sub
 
 #End Region
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikMajetekMistaBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikMajetekMistaBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikMajetekMistaBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+    End Sub
 End Class

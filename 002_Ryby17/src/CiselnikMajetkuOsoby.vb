@@ -10,7 +10,8 @@ Public Class CiselnikMajetkuOsoby
 
         ' Commits the pending text box edit into the row; without it, the last typed value is not
         ' saved.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         CiselnikMajetekOsobyBindingSource.EndEdit()
 
         Try
@@ -135,4 +136,16 @@ Public Class CiselnikMajetkuOsoby
         End Try
     End Sub
 
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikMajetekOsobyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikMajetekOsobyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikMajetekOsobyBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+    End Sub
 End Class

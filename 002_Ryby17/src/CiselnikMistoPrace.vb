@@ -2,9 +2,10 @@ Public Class CiselnikMistoPrace
 
     Dim TempMistoPraceDataTable As New MistoPraceDataSet.CiselnikMistoPraceDataTable
     Private Sub UpdateDatabase()
-        ' Validate and EndEdit push a pending text box edit into the row, otherwise Update would
+        ' This and EndEdit push a pending text box edit into the row, otherwise Update would
         ' miss it.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CiselnikMistoPraceBindingSource.EndEdit()
         Try
             Me.CiselnikMistoPraceTableAdapter.Update(Me.MistoPraceDataSet.CiselnikMistoPrace)
@@ -92,5 +93,18 @@ Public Class CiselnikMistoPrace
 
     Private Sub CiselnikMistoPraceBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles CiselnikMistoPraceBindingNavigatorSaveItem.Click
         Call UpdateDatabase()
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikMistoPraceBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikMistoPraceBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikMistoPraceBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

@@ -10,7 +10,8 @@ Public Class CiselnikPlateb
     Private Sub UpdateDatabase()
         ' Pushes pending edits from the bound controls into the row, so Update sees the last
         ' edited field.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         CiselnikPlatbyBindingSource.EndEdit()
         Try
             CiselnikPlatbyTableAdapter.Update(Me.CiselnikPlatebDataSet.CiselnikPlatby)
@@ -87,6 +88,9 @@ Public Class CiselnikPlateb
     End Sub
 
     Private Sub CiselnikPlateb_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's binding cannot turn an empty text into a number, so it keeps the focus in the field
+        ' and refuses to close the window; an empty amount stands for no value, as in .NET.
+        AddHandler CastkaTextBox.DataBindings(0).Parse, Sub(s, a) If CStr(a.Value) = "" Then a.Value = DBNull.Value
         Try
             Me.CiselnikPlatbyBindingSource.DataMember = "CiselnikPlatby"
             ' The connection string must be set before any Fill.
@@ -157,4 +161,16 @@ Public Class CiselnikPlateb
         e.Handled = True
     End Sub
 
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikPlatbyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikPlatbyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikPlatbyBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+    End Sub
 End Class

@@ -4,7 +4,8 @@ Public Class CiselnikPovolenkuVydal
     Dim TempPovolenkuVydalDataTable As New PovolenkuVydalDataSet.CiselnikPovolenkuVydalDataTable
     Private Sub UpdateDatabase()
         ' Commits a pending text box edit into the row, or Update would miss the last typed value.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         Me.CiselnikPovolenkuVydalBindingSource.EndEdit()
         Try
             Me.CiselnikPovolenkuVydalTableAdapter.Update(Me.PovolenkuVydalDataSet.CiselnikPovolenkuVydal)
@@ -97,5 +98,18 @@ Public Class CiselnikPovolenkuVydal
         If MsgBox("Chystáte se odstranit záznam číselníku! Jednou pro vždy. Opravdu odstranit?", MsgBoxStyle.YesNo) <> MsgBoxResult.No Then
             CiselnikPovolenkuVydalBindingSource.RemoveCurrent()
         End If
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikPovolenkuVydalBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikPovolenkuVydalBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikPovolenkuVydalBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

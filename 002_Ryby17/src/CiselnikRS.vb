@@ -8,7 +8,8 @@ Public Class CiselnikRS
         ' Tato metoda provede kontrolu existence původních dat před jejich aktualizací
         ' pokud během editace uživatele do db přibudou změny, je navázaná kontrola připravena.
 
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         ' EndEdit pushes the pending edit from the bound controls into the DataTable, so Update
         ' sees the last field the user changed.
         CiselnikRSBindingSource.EndEdit()
@@ -104,6 +105,11 @@ Public Class CiselnikRS
     Private Sub CiselnikRS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' nastaveni default hodnot pro sloupec Pusobnost
         Me.CiselnikRSDataSet.Tables(0).Columns("Pusobnost").DefaultValue = "místní"
+        ' Mono's binding cannot turn an empty text into a number, so it keeps the focus in the field
+        ' and refuses to close the window; an empty number field stands for no value, as in .NET.
+        For Each pole In {CisloRSTextBox, PlatiOdTextBox, PlatiDoTextBox}
+            AddHandler pole.DataBindings(0).Parse, Sub(s, a) If CStr(a.Value) = "" Then a.Value = DBNull.Value
+        Next
 
         Dim nactiDataCon As OleDbConnection = New OleDbConnection()
         Dim Provider As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
@@ -175,5 +181,18 @@ Public Class CiselnikRS
     Private Sub PusobnostComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PusobnostComboBox.KeyPress
         ' Typed characters are dropped, so the scope can only be picked from the list.
         e.Handled = True
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikRSBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikRSBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikRSBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

@@ -7,9 +7,10 @@ Public Class CiselnikSkupinyClenu
     ''' </summary>
     Private TempSkupinyClenuDataTable As New SkupinyClenuDataSet.CiselnikSkupinyClenuDataTable
     Private Sub UpdateDatabase()
-        ' Validate and EndEdit push a pending text box edit into the row. Without them, that edit
+        ' This and EndEdit push a pending text box edit into the row. Without them, that edit
         ' would be missing from Update and HasChanges.
-        Me.Validate()
+        ' Mono's Validate does nothing, so the focused control's bindings are written here.
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
         CiselnikSkupinyClenuBindingSource.EndEdit()
 
 
@@ -125,7 +126,7 @@ Public Class CiselnikSkupinyClenu
         End Try
     End Sub
 
-    Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs)
+    Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorDeleteItem.Click
         If MsgBox("Chystáte se odstranit záznam číselníku! Jednou pro vždy. Opravdu odstranit?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -172,5 +173,18 @@ Public Class CiselnikSkupinyClenu
         ' This only marks the row as deleted in the dataset. The database row is deleted on the
         ' next save or on close.
         Me.CiselnikSkupinyClenuBindingSource.RemoveCurrent()
+    End Sub
+
+    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+    Private Sub CiselnikSkupinyClenuBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikSkupinyClenuBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikSkupinyClenuBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
 End Class

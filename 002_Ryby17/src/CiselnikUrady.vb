@@ -4,9 +4,9 @@ Public Class CiselnikUrady
 
    Private Sub UpdateDatabase()
 
-      ' Validate and EndEdit push a pending text box edit into the row, otherwise Update would not
-      ' see it.
-      Me.Validate()
+      ' Writing the focused control's bindings (Mono's Validate does nothing) and EndEdit push a
+      ' pending text box edit into the row, otherwise Update would not see it.
+      ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
       CiselnikUradyBindingSource.EndEdit()
       Try
          Me.CiselnikUradyTableAdapter.Update(Me.UradyDataSet.CiselnikUrady)
@@ -95,7 +95,20 @@ Public Class CiselnikUrady
       ZavriTo()
    End Sub
 
+   ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>
+   Private Sub CiselnikUradyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles CiselnikUradyBindingSource.ListChanged
+      If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then CiselnikUradyBindingSource.Position = e.NewIndex
+   End Sub
+
    Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs)
       MsgBox("Je připraveno odstranění tohoto záznamu z číselníku. Opravdu odstranit?", MsgBoxStyle.YesNo)
+   End Sub
+
+   ''' <summary>
+   ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+   ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+   ''' </summary>
+   Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+      ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
    End Sub
 End Class

@@ -47,7 +47,7 @@ Public Class CisteniCiselniku
         ' This is the index of the last row; an empty table gives -1 and the loop runs no times.
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikUrady).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl1.Text = "Čistění číselníku Úřady - prověřuji záznam " & polozka + 1
             ' The loop runs on the UI thread, so Refresh is needed to repaint the label before the
             ' next query blocks it.
@@ -83,11 +83,7 @@ Public Class CisteniCiselniku
                     ' even if a later step fails.
                     objDataAdapter.Update(dataSet, TabulkaCiselnikUrady)
                     ' After a successful Update the deleted row drops out of Rows and later rows
-                    ' move down one index; the count is lowered to match.
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
+                    ' move down one index, so the loop runs from the last row to the first.
                 End If
             End If
         Next
@@ -128,7 +124,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikKontroloval).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl2.Text = "Čistění číselníku brigády kontroloval - prověřuji záznam " & polozka + 1
             lbl2.Refresh()
             pricitac = 0
@@ -147,10 +143,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikKontroloval).Rows(polozka).Item("Kontroloval") & " z číselníku Brigády - kontroloval nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Brigády - kontroloval?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikKontroloval).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikKontroloval)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -191,7 +183,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikMistoPrace).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl3.Text = "Čistění číselníku brigády - místo práce prověřuji záznam " & polozka + 1
             lbl3.Refresh()
             pricitac = 0
@@ -208,10 +200,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikMistoPrace).Rows(polozka).Item("MistoPrace") & " z číselníku Brigády - místo práce nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Brigády - místo práce?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikMistoPrace).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikMistoPrace)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -252,7 +240,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaPopisPrace).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl4.Text = "Čistění číselníku Brigády - popis práce - prověřuji záznam " & polozka + 1
             lbl4.Refresh()
             pricitac = 0
@@ -269,10 +257,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaPopisPrace).Rows(polozka).Item("Prace") & " z číselníku Brigády - popis práce nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Brigády - popis práce?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaPopisPrace).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaPopisPrace)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -315,7 +299,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaPovolenkuVydal).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl5.Text = "Čistění číselníku Povolenku vydal - prověřuji záznam " & polozka + 1
             Me.lbl5.Refresh()
             pricitac = 0
@@ -332,10 +316,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaPovolenkuVydal).Rows(polozka).Item("PovolenkuVydal") & " z číselníku Povolenku vydal nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Povolenku vydal?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaPovolenkuVydal).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaPovolenkuVydal)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -377,7 +357,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaSkupinyClenu).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl6.Text = "Čistění číselníku Skupiny členů - prověřuji záznam " & polozka + 1
             lbl6.Refresh()
             pricitac = 0
@@ -400,10 +380,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaSkupinyClenu).Rows(polozka).Item("SkupinaClenu") & " z číselníku Skupiny členů nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Skupiny členů?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaSkupinyClenu).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaSkupinyClenu)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -445,7 +421,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaPlatby).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl7.Text = "Čistění číselníku Platby - prověřuji záznam " & polozka + 1
             lbl7.Refresh()
             pricitac = 0
@@ -464,10 +440,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaPlatby).Rows(polozka).Item("TextPopis") & " z číselníku Platby za rok " & dataSet.Tables(TabulkaPlatby).Rows(polozka).Item("PlatnostRok") & " nebyl zatím použit! Chcete ho odstranit z číselníku Platby?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaPlatby).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaPlatby)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -508,7 +480,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikRS).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl8.Text = "Čistění číselníku Členi RS - prověřuji záznam " & polozka + 1
             lbl8.Refresh()
             pricitac = 0
@@ -525,10 +497,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikRS).Rows(polozka).Item("CisloRS") & ", " & Trim(dataSet.Tables(TabulkaCiselnikRS).Rows(polozka).Item("JmenoRS")) & " z číselníku Členi RS nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Členi RS?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikRS).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikRS)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -569,7 +537,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikMajetekOsoby).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl9.Text = "Čistění číselníku Majetek - osoby - prověřuji záznam " & polozka + 1
             lbl9.Refresh()
             pricitac = 0
@@ -586,10 +554,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikMajetekOsoby).Rows(polozka).Item("Osoba") & " z číselníku Majetek - osoby nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Majetek - osoby?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikMajetekOsoby).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikMajetekOsoby)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -630,7 +594,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikMajetekMista).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl10.Text = "Čistění číselníku Majetek - místa - prověřuji záznam " & polozka + 1
             lbl10.Refresh()
             pricitac = 0
@@ -647,10 +611,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikMajetekMista).Rows(polozka).Item("Misto") & " z číselníku Majetek - místa nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Majetek - místa?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikMajetekMista).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikMajetekMista)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next
@@ -692,7 +652,7 @@ Public Class CisteniCiselniku
         objCommandBuilder = New OleDbCommandBuilder(objDataAdapter)
         pocetZaznamu = dataSet.Tables(TabulkaCiselnikSkupiny).Rows.Count - 1
 
-        For polozka = 0 To pocetZaznamu
+        For polozka = pocetZaznamu To 0 Step -1
             lbl11.Text = "Čistění číselníku Majetek - skupiny - prověřuji záznam " & polozka + 1
             lbl11.Refresh()
             pricitac = 0
@@ -709,10 +669,6 @@ Public Class CisteniCiselniku
                 If MsgBox("Údaj " & dataSet.Tables(TabulkaCiselnikSkupiny).Rows(polozka).Item("Skupina") & " z číselníku Majetek - skupiny nebyl zatím použit!" & vbCrLf & "Chcete ho odstranit z číselníku Majetek - skupiny?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     dataSet.Tables(TabulkaCiselnikSkupiny).Rows(polozka).Delete()
                     objDataAdapter.Update(dataSet, TabulkaCiselnikSkupiny)
-                    pocetZaznamu = pocetZaznamu - 1
-                    If polozka >= pocetZaznamu Then
-                        Exit For
-                    End If
                 End If
             End If
         Next

@@ -1,7 +1,8 @@
 ' Stand-in for the Jet 4.0 OLE DB provider (System.Data.OleDb): the data adapter and the command builder.
 ' Fill (inherited) opens and closes the connection itself and also runs DELETE and UPDATE texts. Update
 ' writes the changed rows with the INSERT, UPDATE and DELETE the command builder makes from the
-' adapter's SELECT; a row that is no longer in the table raises DBConcurrencyException.
+' adapter's SELECT; a row that is no longer in the table, or whose stored values are no longer those
+' it was read with, raises DBConcurrencyException (as the real builder's WHERE on the original values).
 Imports System.Data.Common
 
 Namespace Global.System.Data.OleDb
@@ -103,7 +104,7 @@ Namespace Global.System.Data.OleDb
                             nastaveni.CommandText = "UPDATE " & tabulka & " SET " & String.Join(", ", menene.Select(Function(s) "[" & s.Jmeno & "] = ?")) & " WHERE " & podminka
                             prikaz = nastaveni
                         End If
-                        If prikaz.ExecuteNonQuery() = 0 Then
+                        If Not PuvodniVDatabazi(radek, sloupce, klic, tabulka, spojeni) OrElse prikaz.ExecuteNonQuery() = 0 Then
                             Dim popis = If(radek.RowState = DataRowState.Deleted, "DeleteCommand", "UpdateCommand")
                             radek.RowError = "Concurrency violation: the " & popis & " affected 0 of the expected 1 records."
                             Throw New DBConcurrencyException(radek.RowError, Nothing, {radek})
@@ -115,6 +116,43 @@ Namespace Global.System.Data.OleDb
                 pocet += 1
             Next
             Return pocet
+        End Function
+
+        ''' <summary>
+        ''' Whether the stored row still holds the values the row was read with, as the real builder's
+        ''' WHERE compares them (Memo columns, declared TEXT, are not compared there either). Values are
+        ''' compared as SQLite stores them, so a date to the second; text without case, as in Jet.
+        ''' </summary>
+        Private Shared Function PuvodniVDatabazi(radek As DataRow, sloupce As List(Of JetSql.Sloupec), klic As JetSql.Sloupec, tabulka As String, spojeni As OleDbConnection) As Boolean
+            ' Without a key the WHERE itself compares every original value.
+            If klic Is Nothing OrElse Not radek.Table.Columns.Contains(klic.Jmeno) Then Return True
+            Dim cteni As New OleDbCommand("SELECT * FROM " & tabulka & " WHERE [" & klic.Jmeno & "] = ?", spojeni)
+            cteni.Parameters.AddWithValue("?", radek(klic.Jmeno, DataRowVersion.Original))
+            Using ctenar = cteni.ExecuteReader()
+                ' A row that is gone is caught by the command affecting no row.
+                If Not ctenar.Read() Then Return True
+                For Each sloupec In sloupce.FindAll(Function(s) radek.Table.Columns.Contains(s.Jmeno) AndAlso Not s.Typ.Trim().Equals("TEXT", StringComparison.OrdinalIgnoreCase))
+                    Dim ulozena = ctenar(sloupec.Jmeno)
+                    Dim typ = radek.Table.Columns(sloupec.Jmeno).DataType
+                    ' The stored value as the row's column holds it, so both pass the same conversion.
+                    If Not IsDBNull(ulozena) AndAlso typ IsNot GetType(Object) AndAlso TypeOf ulozena Is IConvertible Then
+                        Try
+                            ulozena = Convert.ChangeType(ulozena, typ, Globalization.CultureInfo.InvariantCulture)
+                        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException
+                        End Try
+                    End If
+                    Dim a = JetSql.HodnotaProSqlite(sloupec.Hodnota(ulozena))
+                    Dim b = JetSql.HodnotaProSqlite(sloupec.Hodnota(radek(sloupec.Jmeno, DataRowVersion.Original)))
+                    If IsDBNull(a) OrElse IsDBNull(b) Then
+                        If IsDBNull(a) <> IsDBNull(b) Then Return False
+                    ElseIf TypeOf a Is String AndAlso TypeOf b Is String Then
+                        If Not String.Equals(CStr(a), CStr(b), StringComparison.CurrentCultureIgnoreCase) Then Return False
+                    ElseIf Not a.Equals(b) Then
+                        Return False
+                    End If
+                Next
+            End Using
+            Return True
         End Function
 
         ''' <summary>WHERE for the row as it was read: its key, or every original value where there is none.</summary>

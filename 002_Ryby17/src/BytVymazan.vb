@@ -19,14 +19,20 @@ Public Class BytVymazan
         Return cn
     End Function
 
+    ''' <summary>
+    ''' The member of the card as this window opened. HledanaLegitimace follows the card, which moves
+    ''' to another member when this one's card is removed (to the one before, when it was the last).
+    ''' </summary>
+    Private Vymazavany As Long
+
     ''' <summary>The member's photo, where the card shows it from.</summary>
     Private Function AdresaFotografie() As String
-        Return Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & HledanaLegitimace & ".jpg"
+        Return Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & Vymazavany & ".jpg"
     End Function
 
     Private Function KartaVDatabazi() As DataTable
         Dim da As New OleDbDataAdapter("SELECT TitulPred, Jmeno, Prijmeni, TitulZa, DatumNarozeni FROM Cleni WHERE Legitimace = ?", Spojeni())
-        da.SelectCommand.Parameters.AddWithValue("?", HledanaLegitimace)
+        da.SelectCommand.Parameters.AddWithValue("?", Vymazavany)
         Dim dt As New DataTable
         da.Fill(dt)
         Return dt
@@ -35,6 +41,7 @@ Public Class BytVymazan
     Private Sub BytVymazan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' HledanaLegitimace keeps the last saved member when the card shows one not saved yet, so
         ' it must match the number on the card.
+        Vymazavany = HledanaLegitimace
         Dim dtClen As DataTable = KartaVDatabazi()
         If KartyClenu.CisloLegitimaceLabel.Text <> HledanaLegitimace.ToString Or dtClen.Rows.Count = 0 Then
             LabelClen.Text = "Aktuální karta člena nemá dokončené založení (uložení), není co vymazat."

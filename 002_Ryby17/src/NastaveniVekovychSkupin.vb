@@ -237,7 +237,10 @@ Public Class NastaveniVekovychSkupin
         ' runs.
         If RadioButton2.Checked Then
             ' The card form is closed while the table is rewritten and shown again after the
-            ' update.
+            ' update, so that it cannot later save its old age groups over the new ones. This
+            ' dialog closes first: the card it was opened from cannot be closed while the dialog
+            ' still holds it (Mono ignores that Close).
+            Me.Close()
             KartyClenu.Close()
             Dim spojeni As New System.Data.OleDb.OleDbConnection
             Dim Provider As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"

@@ -168,6 +168,8 @@ Namespace Global.CrystalDecisions.Windows.Forms
         End Property
 
         Public Sub RefreshReport()
+            ' Back to the first column first: Mono's grid fails when the columns shrink under a scrolled view.
+            If _mrizka.ColumnCount > 0 Then _mrizka.HorizontalScrollingOffset = 0
             _mrizka.DataSource = Nothing
             _mrizka.Columns.Clear()
             For Each obrazek In _obrazky.Values

@@ -269,7 +269,7 @@ Partial Class EditaceUzivatelu
         '
         'P1CheckBox
         '
-        Me.P1CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.UzivateleBindingSource, "P1", True))
+        Me.P1CheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.UzivateleBindingSource, "P1", True))
         Me.P1CheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.P1CheckBox.Location = New System.Drawing.Point(295, 21)
         Me.P1CheckBox.Name = "P1CheckBox"

@@ -5,9 +5,9 @@ Public Class EditaceUzivatelu
     'HandleDBConcurrency      17. 03. 2021
     Private Sub UpdateDatabase() 'Pokud se záznam v databázi mezitím změnil, program nabídne uživateli možnost uložit vlastní editaci nebo zrušit
 
-        ' Both steps must run before Update, otherwise an edit still in a text box never reaches
-        ' the dataset.
-        Me.Validate() 'aktivuje následující příkazy
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        Me.ValidateChildren(ValidationConstraints.None)
         Me.UzivateleBindingSource.EndEdit() 'všechny změny v prohlížecím objektu předát objektu holding Source
         Try
             Me.UzivateleTableAdapter.Update(Me.UzivateleDataSet.Uzivatele) 'předání dat do tabulkového objektu
@@ -161,5 +161,22 @@ Public Class EditaceUzivatelu
         ' the same field.
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = CisloPolicka).Focus()
         e.Handled = True
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub UzivateleBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles UzivateleBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(UzivateleBindingSource(e.NewIndex), DataRowView).IsNew Then UzivateleBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
     End Sub
 End Class

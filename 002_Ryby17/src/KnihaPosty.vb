@@ -1,7 +1,9 @@
 Public Class KnihaPosty
 
     Private Sub UpdateDatabase()
-        Me.Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        Me.ValidateChildren(ValidationConstraints.None)
         Me.PostaBindingSource.EndEdit()
 
         Try
@@ -90,6 +92,8 @@ Public Class KnihaPosty
     End Sub
 
     Private Sub KnihaPosty_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
         Dim OleConnection As New OleDb.OleDbConnection
 
         ' Vytvoření řetězce ConnectionString
@@ -207,5 +211,22 @@ Public Class KnihaPosty
     Private Sub VložitObsahToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VložitObsahToolStripMenuItem.Click
         VlozitObsahDoZaznamu.ShowDialog()
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub PostaBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PostaBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(PostaBindingSource(e.NewIndex), DataRowView).IsNew Then PostaBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
     End Sub
 End Class

@@ -22,7 +22,8 @@ Public Class VložitAdresuDoZaznamu
         Me.Close() ' zavře formulář
     End Sub
 
-    Private Sub PostaDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PostaDataGridView.CellContentDoubleClick
+    ' A double click anywhere in the row's cells: Mono raises CellContentDoubleClick for no text cell.
+    Private Sub PostaDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PostaDataGridView.CellDoubleClick
         If KnihaPosty.Adresa1TextBox.Text <> "" Or KnihaPosty.Adresa2TextBox.Text <> "" Or KnihaPosty.Adresa3TextBox.Text <> "" Or _
             KnihaPosty.Adresa4TextBox.Text <> "" Or KnihaPosty.PSCTextBox.Text <> "" Then
             ' Answering No leaves the mail form unchanged and this dialog open.

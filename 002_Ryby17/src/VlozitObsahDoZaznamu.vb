@@ -22,7 +22,8 @@ Public Class VlozitObsahDoZaznamu
         Me.Close()
     End Sub
 
-    Private Sub PostaDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PostaDataGridView.CellContentDoubleClick
+    ' A double click anywhere in the row's cells: Mono raises CellContentDoubleClick for no text cell.
+    Private Sub PostaDataGridView_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles PostaDataGridView.CellDoubleClick
         ' OrElse asks only when the field has text; any answer but No overwrites it, and No leaves
         ' the dialog open.
         If KnihaPosty.ObsahTextBox.Text = "" OrElse MsgBox("Kolonka Obsah pošty není prázdná! Chcete stávající údaj přepsat?", MsgBoxStyle.YesNo) <> MsgBoxResult.No Then

@@ -5,9 +5,9 @@ Public Class ZarybnovaciPlan
 
     Private Sub UpdateDatabase()
 
-        ' Validate and EndEdit push a pending edit from the bound controls into the row. Without
-        ' them Update would miss the last change.
-        Me.Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        Me.ValidateChildren(ValidationConstraints.None)
 
         Me.ZarybnovaciPlanBindingSource.EndEdit()
 
@@ -134,6 +134,8 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
     End Sub
 
     Private Sub ZarybnovaciPlan_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
 
         Me.Text = "Zarybňovací plán na rok " & Letopocet
 
@@ -225,6 +227,14 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
         ' Rows added after this take Rok = Letopocet. No edit control is bound to Rok.
         ZarybnovaciPlanDataSet.Tables(0).Columns("Rok").DefaultValue = Letopocet
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub ZarybnovaciPlanBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles ZarybnovaciPlanBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(ZarybnovaciPlanBindingSource(e.NewIndex), DataRowView).IsNew Then ZarybnovaciPlanBindingSource.Position = e.NewIndex
     End Sub
 
     Private Sub NačístkopieToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NačístkopieToolStripMenuItem.Click
@@ -350,4 +360,12 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
 
     End Sub
 
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
+    End Sub
 End Class

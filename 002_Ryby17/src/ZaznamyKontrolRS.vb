@@ -3,9 +3,9 @@ Imports System.Data.OleDb
 
 Public Class ZaznamyKontrolRS
     Private Sub UpdateDatabase()    'Uložení dat do databáze
-        ' Validate and EndEdit push the value still being typed into the dataset; without them the
-        ' last edit is not written.
-        Me.Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        Me.ValidateChildren(ValidationConstraints.None)
         KontrolyRSBindingSource.EndEdit()
         Try
             Me.KontrolyRSTableAdapter.Update(Me.KontrolyRSDataSet.KontrolyRS)
@@ -38,6 +38,8 @@ Public Class ZaznamyKontrolRS
     End Sub
 
     Private Sub ZaznamyKontrolRS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
         Me.Text = "Záznamy kontrol RS za rok " & Letopocet
         Dim DatabazoveSpojeni As New OleDbConnection
         Dim CastA As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
@@ -209,5 +211,22 @@ Public Class ZaznamyKontrolRS
 
     Private Sub DoplnUdajToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DoplnUdajToolStripMenuItem.Click
         NajdiCisloIDRS.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub KontrolyRSBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles KontrolyRSBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(KontrolyRSBindingSource(e.NewIndex), DataRowView).IsNew Then KontrolyRSBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
     End Sub
 End Class

@@ -9,7 +9,9 @@ Public Class ZaznamyMajetku
 
     Private Sub UpdateDatabase()
         ' validace řádku na datové vazbě
-        Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        ValidateChildren(ValidationConstraints.None)
         ' rozhodnutí o akci databází - původně bez tohoto byl problém s editací dat na poslední řádce
         ' a při uložení dat se na poslední řádku zkopírovaly data z řádku předešlého
         MajetekBindingSource.EndEdit()
@@ -112,6 +114,8 @@ Public Class ZaznamyMajetku
     End Sub
 
     Private Sub ZaznamyMajetku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
 
         ' Výčtový režim pro OsobaComboBox
 
@@ -247,5 +251,22 @@ Public Class ZaznamyMajetku
 
     Private Sub MernaJednotkaComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles MernaJednotkaComboBox.KeyPress
         e.Handled = True
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub MajetekBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles MajetekBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(MajetekBindingSource(e.NewIndex), DataRowView).IsNew Then MajetekBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
     End Sub
 End Class

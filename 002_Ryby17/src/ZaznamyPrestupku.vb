@@ -10,8 +10,9 @@ Public Class ZaznamyPrestupku
     Dim TempPrestupkyDataTable As New PrestupkyRSDataSet.PrestupkyDataTable
     Private Sub UpdateDatabase()
 
-        ' Validate the changes in the controls on the form.
-        Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        ValidateChildren(ValidationConstraints.None)
 
         ' End the edit on the form and the binding source.
         PrestupkyBindingSource.EndEdit()
@@ -140,6 +141,8 @@ Public Class ZaznamyPrestupku
     End Sub
 
     Private Sub ZaznamyPrestupku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
         Dim strProvider As String
         Dim strDataSource As String
         Dim cn As New OleDb.OleDbConnection
@@ -236,5 +239,22 @@ Public Class ZaznamyPrestupku
         CisloSestavy = 710
         SQLPrestupekTisk = "SELECT * FROM Prestupky WHERE ID = " & Me.PrestupkyRSDataSet.Prestupky.Rows(PrestupkyBindingSource.Position).Item("ID")
         TiskoveSestavy.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub PrestupkyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles PrestupkyBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(PrestupkyBindingSource(e.NewIndex), DataRowView).IsNew Then PrestupkyBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
     End Sub
 End Class

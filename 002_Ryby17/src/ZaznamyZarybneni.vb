@@ -4,9 +4,9 @@ Public Class ZaznamyZarybneni
     Private TempZarybneniDataTable As New ZarybneniDataSet.ZarybneniDataTable
 
     Private Sub UpdateDatabase()
-        ' Commits the value still being typed in a bound control, which would otherwise not be
-        ' saved.
-        Validate()
+        ' Mono's Validate and EndEdit take no value from the controls; validating every control
+        ' writes each bound value into the record before it is saved.
+        ValidateChildren(ValidationConstraints.None)
         Me.ZarybneniBindingSource.EndEdit()
         Try
             Me.ZarybneniTableAdapter.Update(Me.ZarybneniDataSet.Zarybneni)
@@ -75,6 +75,8 @@ Public Class ZaznamyZarybneni
     End Sub
 
     Private Sub ZaznamyZarybneni_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' On Mono an empty date or number box would otherwise be read as a value or not at all.
+        PrazdnaPoleJakoNull(Me)
         Me.Text = "Záznamy zarybnění na rok " & Letopocet
 
         ' Nastaveni Ryby
@@ -185,4 +187,20 @@ Public Class ZaznamyZarybneni
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' Mono keeps the position where it was when a record is added to a list that has rows; the new
+    ''' record becomes the current one, as the navigator makes it on Windows.
+    ''' </summary>
+    Private Sub ZarybneniBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles ZarybneniBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(ZarybneniBindingSource(e.NewIndex), DataRowView).IsNew Then ZarybneniBindingSource.Position = e.NewIndex
+    End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons take no value from the boxes before they move or add, as .NET's do,
+    ''' so the values are written into the record here first (this runs before the navigator's own
+    ''' handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ValidateChildren(ValidationConstraints.None)
+    End Sub
 End Class

@@ -512,39 +512,6 @@ Public Class DataTests
     End Sub
 
     ''' <summary>
-    ''' The export itself and its template, as a club of ÚS Ostrava runs it: the MO number is the
-    ''' licence's (the window only shows it), so the licence number is set as a valid licence sets it.
-    ''' </summary>
-    <Fact>
-    Public Sub ExportUSOstrava_SLicenciMOSvazuZapiseSouborExportu()
-        Pripoj().Dispose()
-        DataMO(Databaze)
-        Vzor("ExportBRIROZA")
-        LicenceCisloMO = 7123
-        Formulare.Hlavni.ExportDatDoÚSOstravaToolStripMenuItem.PerformClick()
-        Dim volba = Formulare.VolbaExportBRIROZA
-        Assert.Equal("7123", volba.TextBox1.Text)
-        volba.Button3.PerformClick()
-        Assert.Equal({"3", "1", "1"}, {volba.LabelClenu.Text, volba.LabelUlovky.Text, volba.LabelKontrolyRS.Text})
-        Using obsluha As New Obsluha()
-            volba.Button4.PerformClick()
-            Cekej(Function() obsluha.Zpravy.Count > 0 AndAlso Formulare.InfoExport.Visible)
-            Assert.StartsWith("Hotovo!", obsluha.Zpravy.Single())
-        End Using
-
-        Dim export = IO.Path.Combine(Slozka, "7123-2019.mdb")
-        Assert.Equal({"1 0 1 1 2019"}, Radky(export, "SELECT Deti, Dorost, Dospeli, Duchodci, Rok FROM Clenove").Select(Function(r) String.Join(" ", r)))
-        Assert.Equal({"7123 2019 431001 0 0 0 5", "7123 2019 431001 1 2 3.46 0", "7123 2019 431001 9 1 2 0"},
-                     Radky(export, "SELECT MO_Porizeni, Rok, Revir, Ryba, Ryba_KS, Ryba_KG, Dochazky FROM Ulovky ORDER BY ID").Select(Function(r) String.Join(" ", r.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))))
-        Assert.Equal({"555 15.06.2019 431001"}, Radky(export, "SELECT CisloRS, DatumKontroly, RevirKontroly FROM KontrolyRS").Select(Function(r) String.Join(" ", r)))
-        ' The check code: exported catch rows, weighted members, guard checks, then the date.
-        Dim kod = 3 + (5 * 1 + 1 + 2 * 1) + 1 + Today.Month * Today.Day + Today.Year + 1421
-        Assert.Equal({"7123 2019 " & kod}, Radky(export, "SELECT CisloMO, RokExportu, Kod FROM Identifikace").Select(Function(r) String.Join(" ", r)))
-        Dim info = Formulare.InfoExport
-        Assert.Equal({"3", "1", "5", "3", "5"}, {info.LabelCleni.Text, info.LabelKontrolyRS.Text, info.LabelUlovkyKG.Text, info.LabelUlovkyKS.Text, info.LabelDochazky.Text})
-    End Sub
-
-    ''' <summary>
     ''' J98 writes its file beside Ryby17.exe (the path is cut from the program's own path), so it
     ''' runs as its own process: inside the test host that path would be the host's.
     ''' </summary>

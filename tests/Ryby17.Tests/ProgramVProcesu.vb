@@ -15,7 +15,7 @@ Friend Class ProgramVProcesu
     Public Sub New(Optional licence As String = Nothing)
         For Each soubor In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             Dim jmeno = IO.Path.GetFileName(soubor)
-            If jmeno.StartsWith("Ryby17.exe") OrElse jmeno = "Mono.Data.Sqlite.dll" OrElse jmeno.StartsWith("zxing", StringComparison.OrdinalIgnoreCase) Then
+            If jmeno.StartsWith("Ryby17.exe") OrElse jmeno.EndsWith(".dll") Then
                 IO.File.Copy(soubor, IO.Path.Combine(Slozka, jmeno))
             End If
         Next

@@ -523,11 +523,13 @@ Public Class DataTests
             ' Data › ÚS Ostrava › Kontrolní hlášení.
             VyberZMenu(program, hlavni, Formulare.Hlavni.DataToolStripMenuItem, "Up", "Right", "Down", "Down", "Return")
             program.CekejNaOkno("Kontroln.*")
-            ' Each digit is written as one of its own letters: "0", MO, "0", year, members, guards,
-            ' permits, catch records, checks, then their sum.
-            Dim cislice = {"CFGKOPRT", "ADI", "BEL", "HJZ", "MSX", "NQV", "179", "258", "036", "4UY"}
-            Dim obsah = String.Concat(IO.File.ReadAllText(IO.Path.Combine(program.Slozka, "Hlaseni-0-2019.hus")).Select(Function(z) Array.FindIndex(cislice, Function(c) c.Contains(z)).ToString()))
-            Assert.Equal("0" & "0" & "0" & "2019" & "00003" & "00002" & "00001" & "00001" & "00001" & "002027", obsah)
+            ' The file writes each digit as one of the characters the code gives that digit: "0", MO,
+            ' "0", year, members, guards, permits, catch records, checks, then their sum.
+            Dim znaky = {"CFGKOPRT", "ADI", "BEL", "HJZ", "MSX", "NQV", "179", "258", "036", "4UY"}
+            Dim ocekavano = "0" & "0" & "0" & "2019" & "00003" & "00002" & "00001" & "00001" & "00001" & "002027"
+            Dim obsah = IO.File.ReadAllText(IO.Path.Combine(program.Slozka, "Hlaseni-0-2019.hus"))
+            Assert.Equal(ocekavano.Length, obsah.Length)
+            Assert.All(Enumerable.Range(0, obsah.Length), Sub(i) Assert.Contains(CStr(obsah(i)), znaky(CInt(CStr(ocekavano(i))))))
         End Using
     End Sub
 

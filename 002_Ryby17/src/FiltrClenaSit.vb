@@ -71,11 +71,6 @@ Public Class FiltrClenaSit
         End If
 
         Me.Close()
-        ' An open card loads its rows only in Load, so it is closed first (offering to save its
-        ' changes) and opened again over the member found.
-        If Application.OpenForms.OfType(Of KartyClenu)().Any() Then KartyClenu.Close()
-        ZpracovaniDat.Show()
-        Application.DoEvents()
-        KartyClenu.Show()
+        ZobrazKartyClenu()
     End Sub
 End Class

@@ -127,21 +127,9 @@ Public Class FiltrClenuSmart
 
         ' The card reads its rows by binding position, so the order comes from the SQL and the card
         ' itself is never sorted. ORDER BY must come after every condition.
-        Select Case ComboBoxRazeni.SelectedIndex
-            Case 1
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY Legitimace"
-            Case 2
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY DatumNarozeni, Prijmeni, Jmeno"
-            Case Else
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY Prijmeni, Jmeno"
-        End Select
+        SQLKartyClenu = SQLKartyClenu & RazeniKaret(ComboBoxRazeni.SelectedIndex)
 
         Me.Close()
-        ' An open card loads its rows only in Load, so it is closed first (offering to save its
-        ' changes) and opened again over the new filter.
-        If Application.OpenForms.OfType(Of KartyClenu)().Any() Then KartyClenu.Close()
-        ZpracovaniDat.Show()
-        Application.DoEvents()
-        KartyClenu.Show()
+        ZobrazKartyClenu()
     End Sub
 End Class

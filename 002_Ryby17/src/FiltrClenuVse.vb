@@ -20,22 +20,9 @@ Public Class FiltrClenuVse
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ParametrRazeni = ComboBoxRazeni.Text
-        SQLKartyClenu = "SELECT * FROM Cleni"
-        Select Case ComboBoxRazeni.SelectedIndex
-            Case 1
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY Legitimace"
-            Case 2
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY DatumNarozeni, Prijmeni, Jmeno"
-            Case Else
-                SQLKartyClenu = SQLKartyClenu & " ORDER BY Prijmeni, Jmeno"
-        End Select
+        SQLKartyClenu = "SELECT * FROM Cleni" & RazeniKaret(ComboBoxRazeni.SelectedIndex)
 
         Me.Close()
-        ' An open card loads its rows only in Load, so it is closed first (offering to save its
-        ' changes) and opened again over all cards.
-        If Application.OpenForms.OfType(Of KartyClenu)().Any() Then KartyClenu.Close()
-        ZpracovaniDat.Show()
-        Application.DoEvents()
-        KartyClenu.Show()
+        ZobrazKartyClenu()
     End Sub
 End Class

@@ -18,29 +18,7 @@ Public Class FiltrTiskZarybnovaciPlan
             Me.Text = "Tisk zarybňovacího plánu"
         End If
         ComboBoxDataZaRok.Text = Letopocet
-
-        Dim MyConnection As New OleDb.OleDbConnection
-        Dim radka As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
-        Dim prihlaseni As String = "Data Source = " & AdresaDatabaze
-        MyConnection.ConnectionString = radka & prihlaseni
-
-        '***** Revír *****
-        Dim MyData As New OleDb.OleDbDataAdapter("SELECT DISTINCT Cislo, Nazev FROM CiselnikReviru ORDER BY Cislo", MyConnection)
-        Dim MyTable As New DataTable()
-        MyData.Fill(MyTable)
-        ComboBoxRevir.Items.Clear()
-        For i As Long = 0 To MyTable.Rows.Count - 1
-            ComboBoxRevir.Items.Add(MyTable.Rows(i).Item("Cislo") & " " & MyTable.Rows(i).Item("Nazev"))
-        Next
-
-        '***** Ryba *****
-        Dim MyData2 As New OleDb.OleDbDataAdapter("SELECT Ryba FROM CiselnikRybUlovky WHERE KodRyby > 0 ORDER BY KodRyby", MyConnection)
-        Dim MyTable2 As New DataTable()
-        MyData2.Fill(MyTable2)
-        ComboBoxRyba.Items.Clear()
-        For i As Long = 0 To MyTable2.Rows.Count - 1
-            ComboBoxRyba.Items.Add(MyTable2.Rows(i).Item("Ryba"))
-        Next
+        NactiReviryARyby(ComboBoxRevir, ComboBoxRyba)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -363,4 +363,52 @@ Module Module1
         KartyClenu.DataGridViewStaraData.Rows.Clear()
     End Sub
 
+    ''' <summary>The ORDER BY of the member cards for the sort order chosen in a member filter.</summary>
+    Public Function RazeniKaret(Razeni As Integer) As String
+        Select Case Razeni
+            Case 1
+                Return " ORDER BY Legitimace"
+            Case 2
+                Return " ORDER BY DatumNarozeni, Prijmeni, Jmeno"
+            Case Else
+                Return " ORDER BY Prijmeni, Jmeno"
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Shows KartyClenu over the cards SQLKartyClenu selects. An open card loads its rows only in
+    ''' Load, so it is closed first (offering to save its changes) and opened again.
+    ''' </summary>
+    Public Sub ZobrazKartyClenu()
+        If Application.OpenForms.OfType(Of KartyClenu)().Any() Then KartyClenu.Close()
+        ZpracovaniDat.Show()
+        Application.DoEvents()
+        KartyClenu.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the lists of a filter: the fishing grounds as "number name" and the fish of the catch
+    ''' list in their code order.
+    ''' </summary>
+    Public Sub NactiReviryARyby(ComboBoxRevir As ComboBox, ComboBoxRyba As ComboBox)
+        Dim MyConnection As New OleDb.OleDbConnection("PROVIDER=Microsoft.Jet.OLEDB.4.0;Data Source = " & AdresaDatabaze)
+
+        ' A fishing ground with several sub-grounds has one row for each, hence DISTINCT.
+        Dim MyData As New OleDb.OleDbDataAdapter("SELECT DISTINCT Cislo, Nazev FROM CiselnikReviru ORDER BY Cislo", MyConnection)
+        Dim MyTable As New DataTable()
+        MyData.Fill(MyTable)
+        ComboBoxRevir.Items.Clear()
+        For Each Radek As DataRow In MyTable.Rows
+            ComboBoxRevir.Items.Add(Radek.Item("Cislo") & " " & Radek.Item("Nazev"))
+        Next
+
+        Dim MyData2 As New OleDb.OleDbDataAdapter("SELECT Ryba FROM CiselnikRybUlovky WHERE KodRyby > 0 ORDER BY KodRyby", MyConnection)
+        Dim MyTable2 As New DataTable()
+        MyData2.Fill(MyTable2)
+        ComboBoxRyba.Items.Clear()
+        For Each Radek As DataRow In MyTable2.Rows
+            ComboBoxRyba.Items.Add(Radek.Item("Ryba"))
+        Next
+    End Sub
+
 End Module

@@ -38,6 +38,7 @@ Public Class NovaLegitimace
             Exit Sub
         End If
         KartyClenu.CisloLegitimaceLabel.Text = odesilane_cislo_legitimace
+        HledanaLegitimace = odesilane_cislo_legitimace
         ' Close does not end this handler. For a new member ("A") nothing else follows.
         Me.Close()
         If NoveCisloLegitimace <> "A" Then 'nedělat přejmenování v Kartách člena při přidání člena nového!

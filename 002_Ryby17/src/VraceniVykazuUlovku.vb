@@ -20,19 +20,15 @@ Public Class VraceniVykazuUlovku
         If Letopocet > 2018 Then 'je akceptovatelný pouze rok 2019 a výš
 
             'Zjištění, zda zadané číslo povolenky entitě je přidělena
-            Dim adapter1 As New OleDbDataAdapter("SELECT Kupon FROM Povolenky" & Letopocet - 1 & " WHERE Kupon = ? " & "AND IDClena = " & HledanyClenID, KartyClenu.CleniTableAdapter.Connection)
+            Dim adapter1 As New OleDbDataAdapter("SELECT Kupon FROM Povolenky WHERE Rok = ? AND Kupon = ? " & "AND IDClena = " & HledanyClenID, KartyClenu.CleniTableAdapter.Connection)
             ' OLE DB binds ? by position, so the parameter name does not matter, only the order.
+            adapter1.SelectCommand.Parameters.AddWithValue("@Rok", Letopocet - 1)
             adapter1.SelectCommand.Parameters.AddWithValue("@Kupon", TextBox1.Text)
             ' Naplnění tabulky rozkliknutého člena
             Dim tabulka As New DataTable
 
             nastaveni.ConnectionString = pol1 + pol2
-            ' The per-year table Povolenky<year> is not in Data17 (its name stays as written); a failed
-            ' read leaves no row, so the user gets the message below instead of an unhandled error.
-            Try
-                adapter1.Fill(tabulka)
-            Catch ex As Exception
-            End Try
+            adapter1.Fill(tabulka)
 
             ' Exactly one matching row is required; on zero or more the dialog stays open.
             If tabulka.Rows.Count <> 1 Then
@@ -42,16 +38,18 @@ Public Class VraceniVykazuUlovku
             'Konec zjištění, zda zadané číslo povolenky entitě je přidělena
 
             'Nastavení vráceného výkazu v databázi
-            Dim adapter2 = New OleDbDataAdapter("UPDATE Povolenky" & Letopocet - 1 & " SET Vraceno = 1 WHERE Kupon = ?" + _
+            Dim adapter2 = New OleDbDataAdapter("UPDATE Povolenky SET Vraceno = 1 WHERE Rok = ? AND Kupon = ?" + _
                 " AND IDClena = " & HledanyClenID, KartyClenu.CleniTableAdapter.Connection)
+            adapter2.SelectCommand.Parameters.AddWithValue("@Rok", Letopocet - 1)
             adapter2.SelectCommand.Parameters.AddWithValue("@Kupon", TextBox1.Text)
             tabulka = New DataTable
             ' Fill runs the UPDATE, which marks the coupon as returned and brings back no rows.
             adapter2.Fill(tabulka)
 
             'Zpětná kontrola
-            Dim adapter3 As New OleDbDataAdapter("SELECT Kupon FROM Povolenky" & Letopocet - 1 & " WHERE IDClena = " & HledanyClenID &
+            Dim adapter3 As New OleDbDataAdapter("SELECT Kupon FROM Povolenky WHERE Rok = ? AND IDClena = " & HledanyClenID &
                 " AND Vraceno = 0", KartyClenu.CleniTableAdapter.Connection)
+            adapter3.SelectCommand.Parameters.AddWithValue("@Rok", Letopocet - 1)
             ' Naplnění tabulky rozkliknutého člena
             tabulka = New DataTable
 
@@ -86,7 +84,7 @@ Public Class VraceniVykazuUlovku
 
     Private Sub VraceniVykazuUlovku_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' The previous year is used, as in the table names: Letopocet 2020 means Povolenky2019.
+        ' The previous year is used: Letopocet 2020 means the permits of 2019.
         Me.Text = "Vrácení výkazu ulovků a docházek za rok " + (Letopocet - 1).ToString
 
         TextBox1.Clear()

@@ -133,6 +133,15 @@ Public Class KartaClenaTests
             karta.CleniBindingNavigatorSaveItem.PerformClick()
             Assert.Equal({"101|Jan|Novák|15.06.1980", "102|Petr|Svoboda|01.02.1990"}, Zaznamy("SELECT Legitimace, Jmeno, Prijmeni, DatumNarozeni FROM Cleni ORDER BY Legitimace"))
             Assert.Equal("Mládež", Hodnota(Databaze, "SELECT Skupina2019 FROM Cleni WHERE Legitimace = 102"))
+            Detail(obsluha, karta.TabPage2, karta.Button1, "BrigadyDetail",
+                   Sub(f)
+                       Dim d = CType(f, BrigadyDetail)
+                       d.BindingNavigatorAddNewItem.PerformClick()
+                       NapisADal(d.DatumTextBox, "10.5.2019")
+                       Napis(d.HodinyTextBox, "4,5")
+                       d.BrigadyBindingNavigatorSaveItem.PerformClick()
+                   End Sub)
+            Assert.Equal("4,50", karta.lblBrigady2019.Text)
 
             Dim zprav = obsluha.Zpravy.Count
             Vyber(karta.ComboBoxHledejPrijmeni, "Novák")
@@ -753,12 +762,15 @@ Public Class KartaClenaTests
 
             obsluha.Pri("VraceniVykazuUlovku", Sub(v)
                                                    Dim d = CType(v, VraceniVykazuUlovku)
+                                                   d.TextBox1.Text = "101011900007"
+                                                   d.Button1.PerformClick()
                                                    d.TextBox1.Text = "100001181111"
                                                    d.Button1.PerformClick()
-                                                   d.Button2.PerformClick()
                                                End Sub)
             o.Button30.PerformClick()
             Assert.Equal("Povolenky s hledaným číslem kuponu nebyla danému člena vydána!", obsluha.Zpravy.Last())
+            Assert.Equal("Nevrácené výkazy - 0", o.LabelPovolenky.Text)
+            Assert.Equal("True", CStr(Hodnota(Databaze, "SELECT Vraceno FROM Povolenky WHERE Kupon = '100001181111'")))
             Assert.True(o.Visible)
             o.Button13.PerformClick()
             Assert.True(Formulare.KartyClenu.Visible)

@@ -33,8 +33,8 @@ Public Class FiltrTiskSumare
               "UhorKS, UhorKG, PObecnyKS, PObecnyKG, PDuhovyKS, PDuhovyKG, LipanKS, LipanKG, SivenKS, SivenKG, " &
               "BolenKS, BolenKG, MarenaKS, MarenaKG, HlavatkaKS, HlavatkaKG, AmurKS, AmurKG, TolstolobikKS, TolstolobikKG, " &
               "KarasKS, KarasKG, MnikKS, MnikKG, JesenKS, JesenKG, OstatniKS, OstatniKG, " &
-              "CiselnikReviru.Nazev AS NazevReviru FROM ((Ulovky LEFT JOIN Povolenky ON Ulovky.Kupon = Povolenky.Kupon) " &
-              "LEFT JOIN CiselnikReviru ON Ulovky.Revir = CiselnikReviru.Cislo) " &
+              "CiselnikReviru.Nazev AS NazevReviru FROM (((Ulovky LEFT JOIN Povolenky ON Ulovky.Kupon = Povolenky.Kupon) " &
+              "LEFT JOIN CiselnikReviru ON Ulovky.Revir = CiselnikReviru.Cislo) LEFT JOIN Cleni ON Ulovky.IDClena = Cleni.Legitimace) " &
           "WHERE Povolenky.Rok = " & RokTisku & " AND Ulovky.Rok = " & RokTisku
         End If
         'SQL PRO SUMÁŘ CELKOVÝ
@@ -54,7 +54,7 @@ Public Class FiltrTiskSumare
               "SUM(TolstolobikKS) AS TolstolobikKS, SUM(TolstolobikKG) AS TolstolobikKG, SUM(KarasKS) AS KarasKS, SUM(KarasKG) AS KarasKG, " &
               "SUM(MnikKS) AS MnikKS, SUM(MnikKG) AS MnikKG, SUM(JesenKS) AS JesenKS, SUM(JesenKG) AS JesenKG, " &
               "SUM(OstatniKS) AS OstatniKS, SUM(OstatniKG) AS OstatniKG " &
-              "FROM (Ulovky LEFT JOIN Povolenky ON Ulovky.Kupon = Povolenky.Kupon) " &
+              "FROM ((Ulovky LEFT JOIN Povolenky ON Ulovky.Kupon = Povolenky.Kupon) LEFT JOIN Cleni ON Ulovky.IDClena = Cleni.Legitimace) " &
           "WHERE Povolenky.Rok = " & RokTisku & " AND Ulovky.Rok = " & RokTisku
         End If
 

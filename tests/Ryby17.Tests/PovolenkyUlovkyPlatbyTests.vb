@@ -849,7 +849,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub SumareUlovku_ObdobiDetailniFiltrADrzitelskyFiltrHlasiChybuSestavy()
+    Public Sub SumareUlovku_ObdobiDetailniFiltrADrzitelskyFiltrVekoveSkupiny()
         Ulovky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.SumareUlovkuToolStripMenuItem.PerformClick()
@@ -874,16 +874,16 @@ Public Class PovolenkyUlovkyPlatbyTests
             f.TextBox2.Text = "411001"
             f.Button1.PerformClick()
             Assert.Equal({"113111900011"}, Sloupec(Sestava(), "Kupon"))
-            ' A known defect of the filter: the holder's age group is asked of Cleni, which the
-            ' query does not join; the report window reports the failed query and stays empty.
-            Formulare.Hlavni.SumareUlovkuToolStripMenuItem.PerformClick()
-            Formulare.FiltrTiskSumare.TabControl1.SelectedIndex = 2
-            Formulare.FiltrTiskSumare.RadioButtonDrzitelC4.Checked = True
-            Formulare.FiltrTiskSumare.Button1.PerformClick()
-            Assert.Equal(0, Sestava().Rows.Count)
-            Dim zpravy = Hlaseni(obsluha)
-            Assert.Equal({"Je třeba zadat první pětičíslí kupónů!", "Chyba v čísle revíru!", "Detailní filtr povolenek nelze kombinovat s výběrem dat pořízených jinou MO!"}, zpravy.Take(3))
-            Assert.StartsWith("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!", zpravy(3))
+            Proved(Databaze, "UPDATE Cleni SET VekovaSkupina2019 = 'Dospělí' WHERE Legitimace = 101; UPDATE Cleni SET VekovaSkupina2019 = 'Děti' WHERE Legitimace = 102")
+            For Each celkovy In {False, True}
+                Formulare.Hlavni.SumareUlovkuToolStripMenuItem.PerformClick()
+                Formulare.FiltrTiskSumare.TabControl1.SelectedIndex = 2
+                Formulare.FiltrTiskSumare.RadioButton3.Checked = celkovy
+                Formulare.FiltrTiskSumare.RadioButtonDrzitelC4.Checked = True
+                Formulare.FiltrTiskSumare.Button1.PerformClick()
+                Assert.Equal({"2"}, Sloupec(Sestava(), "KaprKS"))
+            Next
+            Assert.Equal({"Je třeba zadat první pětičíslí kupónů!", "Chyba v čísle revíru!", "Detailní filtr povolenek nelze kombinovat s výběrem dat pořízených jinou MO!"}, Hlaseni(obsluha))
         End Using
     End Sub
 

@@ -55,6 +55,7 @@ Public Class KonecProgramu
                 MsgBox("Záloha databáze vytvořena na adrese " & Chr(13) & SaveFileDialog1.FileName)
             Else
                 MsgBox("Akce zrušena!")
+                Me.Close()
                 Exit Sub
             End If
         Catch ex As Exception

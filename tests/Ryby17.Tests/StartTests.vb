@@ -150,4 +150,25 @@ Public Class StartTests
         Assert.Equal("admin|N", Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
     End Sub
 
+    <Fact>
+    Public Sub Konec_ZrusenaSifrovanaZaloha_HlavniOknoZustanePouzitelne()
+        Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
+        Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
+        Dim sifrovanaZaloha = ProgramVProcesu.StredPrvku(New KonecProgramu().Button3)
+        Using program As New ProgramVProcesu()
+            program.Spust()
+            program.Potvrd("Ryby17")
+            program.Potvrd("Ryby17")
+            program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
+            Dim hlavni = program.CekejNaOkno("Ryby 17.4")
+            program.Klikni(hlavni, konec)
+            program.Klikni(program.CekejNaOkno("Ukončení programu"), sifrovanaZaloha)
+            program.Klikni(program.CekejNaOkno("Žáloha databáze"), New Drawing.Point(5, 5))
+            program.Stiskni("Escape")
+            program.Potvrd("Ryby17")
+            program.Klikni(hlavni, konec)
+            program.CekejNaOkno("Ukončení programu")
+        End Using
+    End Sub
+
 End Class

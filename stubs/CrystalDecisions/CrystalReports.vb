@@ -168,8 +168,10 @@ Namespace Global.CrystalDecisions.Windows.Forms
         End Property
 
         Public Sub RefreshReport()
-            ' Back to the first column first: Mono's grid fails when the columns shrink under a scrolled view.
+            ' Back to the first cell first: Mono's grid fails when the columns shrink under a scrolled view
+            ' or a far-right current cell.
             If _mrizka.ColumnCount > 0 Then _mrizka.HorizontalScrollingOffset = 0
+            If _mrizka.RowCount > 0 AndAlso _mrizka.ColumnCount > 0 Then _mrizka.CurrentCell = _mrizka(0, 0)
             _mrizka.DataSource = Nothing
             _mrizka.Columns.Clear()
             For Each obrazek In _obrazky.Values

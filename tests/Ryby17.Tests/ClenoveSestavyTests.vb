@@ -118,6 +118,18 @@ Public Class ClenoveSestavyTests
             Dim r = Sestava().Rows.Cast(Of DataRow)().Single()
             Assert.Equal({"102", "Svoboda", "6,5", "3", "1", "1", "5", "", "0"},
                          {r("Legitimace"), r("Prijmeni"), r("Brigady2019"), r("Brigady2018"), r("Povolenky2019"), r("Povolenky2018"), r("Ulovky2019"), r("Ulovky2018"), r("Povolenky2020")}.Select(Function(v) CStr(If(IsDBNull(v), "", v))))
+            ' The user scrolls to the right and clicks a far-right cell, then prints a narrower report.
+            Dim mrizka = Formulare.TiskoveSestavy.CrystalReportViewer1.Mrizka
+            Application.DoEvents()
+            Dim posuvnik = CType(GetType(DataGridView).GetProperty("HorizontalScrollBar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(mrizka), ScrollBar)
+            Dim vpravo = posuvnik.Maximum - posuvnik.LargeChange + 1
+            GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(posuvnik, {New ScrollEventArgs(ScrollEventType.ThumbPosition, posuvnik.Value, vpravo, ScrollOrientation.HorizontalScroll)})
+            posuvnik.Value = vpravo
+            mrizka.CurrentCell = mrizka.Rows(0).Cells(mrizka.ColumnCount - 1)
+            karta.BýtInformovánToolStripMenuItem.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Tiskové sestavy - Být informován", Formulare.TiskoveSestavy.Text)
+            Assert.Same(Sestava(), mrizka.DataSource)
         End Using
     End Sub
 

@@ -160,4 +160,20 @@ Public Class BrigadyDetail
     Private Sub BrigadyBindingSource_ListChanged(sender As Object, e As System.ComponentModel.ListChangedEventArgs) Handles BrigadyBindingSource.ListChanged
         If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded AndAlso CType(BrigadyBindingSource(e.NewIndex), DataRowView).IsNew Then BrigadyBindingSource.Position = e.NewIndex
     End Sub
+
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+    End Sub
+
+    ''' <summary>
+    ''' Mono leaves a list's text as it was when the item picked is the one the list had selected
+    ''' already; the picked item is put into the text here, so that it is saved.
+    ''' </summary>
+    Private Sub ZapisVyber(sender As Object, e As EventArgs) Handles FormaPlneniComboBox.SelectionChangeCommitted, MistoComboBox.SelectionChangeCommitted, PraceComboBox.SelectionChangeCommitted, KontrolovalComboBox.SelectionChangeCommitted
+        CType(sender, ComboBox).Text = CStr(CType(sender, ComboBox).SelectedItem)
+    End Sub
 End Class

@@ -173,4 +173,12 @@ Public Class CiselnikPlateb
     Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
         ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
     End Sub
+
+    ''' <summary>
+    ''' Mono leaves a list's text as it was when the item picked is the one the list had selected
+    ''' already; the picked item is put into the text here, so that it is saved.
+    ''' </summary>
+    Private Sub ZapisVyber(sender As Object, e As EventArgs) Handles PohybComboBox.SelectionChangeCommitted
+        CType(sender, ComboBox).Text = CStr(CType(sender, ComboBox).SelectedItem)
+    End Sub
 End Class

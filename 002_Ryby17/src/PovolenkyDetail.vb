@@ -207,6 +207,22 @@ Public Class PovolenkyDetail
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' Mono's navigator buttons do not validate the focused field before they act, as .NET's do, so
+    ''' its pending edit is written into the row here first (this runs before the navigator's own handler).
+    ''' </summary>
+    Private Sub ZapisPole(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click, BindingNavigatorMoveFirstItem.Click, BindingNavigatorMovePreviousItem.Click, BindingNavigatorMoveNextItem.Click, BindingNavigatorMoveLastItem.Click
+        ActiveControl?.DataBindings.Cast(Of Binding)().ToList().ForEach(Sub(b) b.WriteValue())
+    End Sub
+
+    ''' <summary>
+    ''' Mono leaves a list's text as it was when the item picked is the one the list had selected
+    ''' already; the picked item is put into the text here, so that it is saved.
+    ''' </summary>
+    Private Sub ZapisVyber(sender As Object, e As EventArgs) Handles PovolenkuVydalComboBox.SelectionChangeCommitted
+        CType(sender, ComboBox).Text = CStr(CType(sender, ComboBox).SelectedItem)
+    End Sub
+
     Private Sub BindingNavigatorAddNewItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click
         Dim ConnectionString As String
         Dim Provider As String

@@ -159,19 +159,21 @@ Public Class CiselnikyTests
             Formulare.Hlavni.ToolStripMenuItem1.PerformClick()
             Dim f = Formulare.CiselnikPlateb
             Assert.Empty(Sloupec(f.CiselnikPlatbyDataGridView))
-            f.BindingNavigatorAddNewItem.PerformClick()
-            Napis(f.TextTextBox, "Povolenka MP")
-            Napis(f.PohybComboBox, "Příjem")
-            Napis(f.CastkaTextBox, "1500")
+            For Each polozka In {"Povolenka MP", "Povolenka P"}
+                f.BindingNavigatorAddNewItem.PerformClick()
+                Napis(f.TextTextBox, polozka)
+                Obsluha.Vyber(f.PohybComboBox, "Příjem")
+                Napis(f.CastkaTextBox, "1500")
+            Next
             Assert.Equal("2019", f.PlatnostRokLabel1.Text)
             f.CiselnikPlatbyBindingNavigatorSaveItem.PerformClick()
             f.PrevodNaNovyRokToolStripMenuItem.PerformClick()
             Formulare.KopieRokuCiselnikuPlateb.Button1.PerformClick()
             Assert.Contains("Do číselníku plateb pro rok 2019 bylo zkopírováno 2 položek.", obsluha.Zpravy)
-            Assert.Equal({"Členský příspěvek", "Povolenka MP", "Zápisné"}, Sloupec(Formulare.CiselnikPlateb.CiselnikPlatbyDataGridView))
+            Assert.Equal({"Členský příspěvek", "Povolenka MP", "Povolenka P", "Zápisné"}, Sloupec(Formulare.CiselnikPlateb.CiselnikPlatbyDataGridView))
             Formulare.CiselnikPlateb.Close()
         End Using
-        Assert.Equal({"Členský příspěvek 600 Příjem 2018", "Zápisné 1000 Příjem 2018", "Povolenka MP 1500 Příjem 2019", "Členský příspěvek 600 Příjem 2019", "Zápisné 1000 Příjem 2019"},
+        Assert.Equal({"Členský příspěvek 600 Příjem 2018", "Zápisné 1000 Příjem 2018", "Povolenka MP 1500 Příjem 2019", "Povolenka P 1500 Příjem 2019", "Členský příspěvek 600 Příjem 2019", "Zápisné 1000 Příjem 2019"},
                      Hodnoty("SELECT TextPopis || ' ' || Castka || ' ' || Pohyb || ' ' || PlatnostRok FROM CiselnikPlatby ORDER BY ID"))
     End Sub
 

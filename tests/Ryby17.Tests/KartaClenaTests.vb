@@ -75,12 +75,6 @@ Public Class KartaClenaTests
         pole.FindForm().SelectNextControl(pole, True, True, True, True)
     End Sub
 
-    ''' <summary>Picks the item of a drop-down list, the list having the focus.</summary>
-    Private Shared Sub Vyber(seznam As ComboBox, polozka As String)
-        seznam.Focus()
-        seznam.SelectedIndex = seznam.Items.Cast(Of Object)().ToList().FindIndex(Function(p) p.ToString() = polozka)
-    End Sub
-
     ''' <summary>Opens a record form from its tab of the card; the action runs in the form once it shows, then the form is closed.</summary>
     Private Shared Sub Detail(obsluha As Obsluha, zalozka As TabPage, tlacitko As Button, formular As String, akce As Action(Of Form))
         Dim chyba As Exception = Nothing
@@ -128,7 +122,7 @@ Public Class KartaClenaTests
             Assert.Equal("102", karta.CisloLegitimaceLabel.Text)
             Napis(karta.JmenoTextBox, "Petr")
             Napis(karta.PrijmeniTextBox, "Svoboda")
-            Vyber(karta.Skupina2019ComboBox, "Mládež")
+            Obsluha.Vyber(karta.Skupina2019ComboBox, "Mládež")
             Napis(karta.DatumNarozeniTextBox, "1.2.1990")
             karta.CleniBindingNavigatorSaveItem.PerformClick()
             Assert.Equal({"101|Jan|Novák|15.06.1980", "102|Petr|Svoboda|01.02.1990"}, Zaznamy("SELECT Legitimace, Jmeno, Prijmeni, DatumNarozeni FROM Cleni ORDER BY Legitimace"))
@@ -144,13 +138,13 @@ Public Class KartaClenaTests
             Assert.Equal("4,50", karta.lblBrigady2019.Text)
 
             Dim zprav = obsluha.Zpravy.Count
-            Vyber(karta.ComboBoxHledejPrijmeni, "Novák")
+            Obsluha.Vyber(karta.ComboBoxHledejPrijmeni, "Novák")
             Assert.Equal("101", karta.CisloLegitimaceLabel.Text)
             Napis(karta.TextBoxCtecka, "102")
             Obsluha.Udalost(karta, "TextBoxCtecka_KeyDown", karta.TextBoxCtecka, New KeyEventArgs(Keys.Enter))
             Assert.Equal("102", karta.CisloLegitimaceLabel.Text)
             Assert.Equal("", karta.TextBoxCtecka.Text)
-            Vyber(karta.ComboBoxHledejCisloLegitimace, "101")
+            Obsluha.Vyber(karta.ComboBoxHledejCisloLegitimace, "101")
             Assert.Equal("101", karta.CisloLegitimaceLabel.Text)
             Assert.Equal(zprav, obsluha.Zpravy.Count)
             karta.ComboBoxHledejPrijmeni.Text = "Dvořák"
@@ -220,7 +214,7 @@ Public Class KartaClenaTests
             karta.BindingNavigatorMoveNextItem.PerformClick()
             Assert.Equal("102", karta.CisloLegitimaceLabel.Text)
             Napis(karta.UliceTextBox, "Polní")
-            Vyber(karta.Skupina2019ComboBox, "Mládež")
+            Obsluha.Vyber(karta.Skupina2019ComboBox, "Mládež")
             karta.CleniBindingNavigatorSaveItem.PerformClick()
             karta.Close()
         End Using
@@ -350,9 +344,15 @@ Public Class KartaClenaTests
                        d.BindingNavigatorAddNewItem.PerformClick()
                        NapisADal(d.DatumTextBox, "10.5.2019")
                        NapisADal(d.HodinyTextBox, "4,5")
-                       Vyber(d.MistoComboBox, "Revír 1")
-                       Vyber(d.PraceComboBox, "Sekání trávy")
-                       Vyber(d.KontrolovalComboBox, "Hospodář")
+                       Obsluha.Vyber(d.MistoComboBox, "Revír 1")
+                       Obsluha.Vyber(d.PraceComboBox, "Sekání trávy")
+                       Obsluha.Vyber(d.KontrolovalComboBox, "Hospodář")
+                       d.BindingNavigatorAddNewItem.PerformClick()
+                       NapisADal(d.DatumTextBox, "11.5.2019")
+                       NapisADal(d.HodinyTextBox, "1")
+                       Obsluha.Vyber(d.MistoComboBox, "Revír 1")
+                       Obsluha.Vyber(d.PraceComboBox, "Sekání trávy")
+                       Obsluha.Vyber(d.KontrolovalComboBox, "Hospodář")
                        d.BrigadyBindingNavigatorSaveItem.PerformClick()
                        Na(d.BrigadyBindingSource, 1)
                        Napis(d.HodinyTextBox, "2,5")
@@ -361,12 +361,12 @@ Public Class KartaClenaTests
                        d.BindingNavigatorDeleteItem.PerformClick()
                        d.BrigadyBindingNavigatorSaveItem.PerformClick()
                    End Sub)
-            Assert.Equal("7,00", karta.LabelCelkemHodin.Text)
-            Assert.Equal("7,00", karta.lblBrigady2019.Text)
-            Assert.Equal(2, karta.BrigadyBindingSource.Count)
+            Assert.Equal("8,00", karta.LabelCelkemHodin.Text)
+            Assert.Equal("8,00", karta.lblBrigady2019.Text)
+            Assert.Equal(3, karta.BrigadyBindingSource.Count)
             karta.Close()
         End Using
-        Assert.Equal({"1|2,5|01.04.2019|práce|---|---|---", "4|4,5|10.05.2019|práce|Revír 1|Sekání trávy|Hospodář"},
+        Assert.Equal({"1|2,5|01.04.2019|práce|---|---|---", "4|4,5|10.05.2019|práce|Revír 1|Sekání trávy|Hospodář", "5|1|11.05.2019|práce|Revír 1|Sekání trávy|Hospodář"},
                      Zaznamy("SELECT ID, Hodiny, Datum, FormaPlneni, Misto, Prace, Kontroloval FROM Brigady WHERE IDClena = 101 AND Rok = 2019 ORDER BY ID"))
         Assert.Equal({"7"}, Zaznamy("SELECT Hodiny FROM Brigady WHERE IDClena = 102"))
     End Sub
@@ -387,9 +387,10 @@ Public Class KartaClenaTests
                        d.Button1.PerformClick()
                        d.Button4.PerformClick()
                        d.Button6.PerformClick()
-                       Vyber(d.PovolenkuVydalComboBox, "Pokladní Eva")
+                       Obsluha.Vyber(d.PovolenkuVydalComboBox, "Pokladní Eva")
                        d.PovolenkyBindingNavigatorSaveItem.PerformClick()
                        Na(d.PovolenkyBindingSource, 1)
+                       Obsluha.Vyber(d.PovolenkuVydalComboBox, "Pokladní Eva")
                        d.Button7.PerformClick()
                        d.VracenoCheckBox.Focus()
                        d.VracenoCheckBox.Checked = True
@@ -402,7 +403,7 @@ Public Class KartaClenaTests
             Assert.Equal(2, karta.PovolenkyBindingSource.Count)
             karta.Close()
         End Using
-        Assert.Equal({"1|100001190001||30.11.2019||True|", "3|100001190003|01.01.2019|31.12.2019|" & Today.ToString("dd.MM.yyyy") & "|False|Pokladní Eva"},
+        Assert.Equal({"1|100001190001||30.11.2019||True|Pokladní Eva", "3|100001190003|01.01.2019|31.12.2019|" & Today.ToString("dd.MM.yyyy") & "|False|Pokladní Eva"},
                      Zaznamy("SELECT ID, Kupon, PlatnostOd, PlatnostDo, DatumVydani, Vraceno, PovolenkuVydal FROM Povolenky ORDER BY ID"))
         Assert.Equal({"101|Jan Novák|Lesní 12, Frýdek, 73801|15.06.1980|A123|MěÚ Frýdek|31.12.2099|Demoverze|2019"},
                      Zaznamy("SELECT Legitimace, Drzitel, Adresa, DatumNarozeni, ListekCislo, ListekVydal, ListekPlatnost, ZMO, Rok FROM Povolenky WHERE ID = 3"))
@@ -449,7 +450,7 @@ Public Class KartaClenaTests
                        d.Button3.PerformClick()
                        d.Button1.PerformClick()
                        NapisADal(d.DokladTextBox, "201900002")
-                       Vyber(d.PokladniComboBox, "Pokladní Eva")
+                       Obsluha.Vyber(d.PokladniComboBox, "Pokladní Eva")
                        d.PlatbyBindingNavigatorSaveItem.PerformClick()
                        obsluha.Odpovedi.Enqueue("Yes")
                        obsluha.Pri("TiskoveSestavy", Sub(t)
@@ -607,7 +608,7 @@ Public Class KartaClenaTests
                    Sub(f)
                        Dim d = CType(f, VyznamenaniDetail)
                        d.BindingNavigatorAddNewItem.PerformClick()
-                       Vyber(d.VyznamenaniComboBox, "Odznak za dlouholeté členství")
+                       Obsluha.Vyber(d.VyznamenaniComboBox, "Odznak za dlouholeté členství")
                        NapisADal(d.DatumTextBox, "2.4.2019")
                        Napis(d.DuvodTextBox, "40 let v MO")
                        d.VyznamenaniBindingNavigatorSaveItem.PerformClick()
@@ -702,7 +703,7 @@ Public Class KartaClenaTests
             Assert.Equal({"Členská známka 2019", "Nevrácené výkazy : 100001181111, ", "Chybí hodin brigád - 6"}, {o.LabelZnamka.Text, o.LabelPovolenky.Text, o.LabelBrigady.Text})
             Napis(o.TextBoxKupon1, "101011900001")
             Assert.Equal({"1.1.2019", "31.12.2019"}, {o.TextBoxPlatiOd1.Text, o.TextBoxPlatiDo1.Text})
-            Vyber(o.ComboBoxText1, "Členský příspěvek")
+            Obsluha.Vyber(o.ComboBoxText1, "Členský příspěvek")
             Assert.Equal("500,00", o.LabelPrijem.Text)
             Napis(o.TextBoxDoklad, "201900001")
             o.CheckBoxPrispevky.Checked = True

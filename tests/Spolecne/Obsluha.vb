@@ -33,6 +33,13 @@ Friend Class Obsluha
         _akce(formular) = akce
     End Sub
 
+    ''' <summary>Picks the item of a drop-down list as a user does: the list has the focus, the item is selected and the pick committed.</summary>
+    Friend Shared Sub Vyber(seznam As ComboBox, polozka As String)
+        seznam.Focus()
+        seznam.SelectedIndex = seznam.Items.Cast(Of Object)().ToList().FindIndex(Function(p) p.ToString() = polozka)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(seznam, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Calls a handler of the form as the control's event would (e.g. Enter in a text box).</summary>
     Friend Shared Sub Udalost(okno As Form, obsluha As String, odesilatel As Object, argumenty As EventArgs)
         okno.GetType().GetMethod(obsluha, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(okno, {odesilatel, argumenty})

@@ -181,4 +181,18 @@ Partial Public Class KartyClenu
         ' Typed characters are discarded, so these dropdowns change only by picking from the list.
         e.Handled = True
     End Sub
+    ''' <summary>
+    ''' Mono leaves a list's text as it was when the item picked is the one the list had selected
+    ''' already (e.g. the group of the card shown before a new one); the picked item is put into the
+    ''' text here, so that it is saved.
+    ''' </summary>
+    Private Sub ZapisVyber(sender As Object, e As EventArgs) _
+        Handles Skupina2019ComboBox.SelectionChangeCommitted, Skupina2020ComboBox.SelectionChangeCommitted, Skupina2021ComboBox.SelectionChangeCommitted, Skupina2022ComboBox.SelectionChangeCommitted, Skupina2023ComboBox.SelectionChangeCommitted,
+        Skupina2024ComboBox.SelectionChangeCommitted, Skupina2025ComboBox.SelectionChangeCommitted, VekovaSkupina2019ComboBox.SelectionChangeCommitted, VekovaSkupina2020ComboBox.SelectionChangeCommitted, VekovaSkupina2021ComboBox.SelectionChangeCommitted,
+        VekovaSkupina2022ComboBox.SelectionChangeCommitted, VekovaSkupina2023ComboBox.SelectionChangeCommitted, VekovaSkupina2024ComboBox.SelectionChangeCommitted, VekovaSkupina2025ComboBox.SelectionChangeCommitted, StavClenstvi2019ComboBox.SelectionChangeCommitted,
+        StavClenstvi2020ComboBox.SelectionChangeCommitted, StavClenstvi2021ComboBox.SelectionChangeCommitted, StavClenstvi2022ComboBox.SelectionChangeCommitted, StavClenstvi2023ComboBox.SelectionChangeCommitted, StavClenstvi2024ComboBox.SelectionChangeCommitted,
+        StavClenstvi2025ComboBox.SelectionChangeCommitted, BrigadniOmezeni2019ComboBox.SelectionChangeCommitted, BrigadniOmezeni2020ComboBox.SelectionChangeCommitted, BrigadniOmezeni2021ComboBox.SelectionChangeCommitted, BrigadniOmezeni2022ComboBox.SelectionChangeCommitted,
+        BrigadniOmezeni2023ComboBox.SelectionChangeCommitted, BrigadniOmezeni2024ComboBox.SelectionChangeCommitted, BrigadniOmezeni2025ComboBox.SelectionChangeCommitted, ListekVydalComboBox.SelectionChangeCommitted
+        CType(sender, ComboBox).Text = CStr(CType(sender, ComboBox).SelectedItem)
+    End Sub
 End Class

@@ -122,11 +122,11 @@ Public Class KartaClenaTests
             Assert.Equal("102", karta.CisloLegitimaceLabel.Text)
             Napis(karta.JmenoTextBox, "Petr")
             Napis(karta.PrijmeniTextBox, "Svoboda")
-            Obsluha.Vyber(karta.Skupina2019ComboBox, "Mládež")
+            Obsluha.Vyber(karta.Skupina2019ComboBox, "Rybáři")
             Napis(karta.DatumNarozeniTextBox, "1.2.1990")
             karta.CleniBindingNavigatorSaveItem.PerformClick()
             Assert.Equal({"101|Jan|Novák|15.06.1980", "102|Petr|Svoboda|01.02.1990"}, Zaznamy("SELECT Legitimace, Jmeno, Prijmeni, DatumNarozeni FROM Cleni ORDER BY Legitimace"))
-            Assert.Equal("Mládež", Hodnota(Databaze, "SELECT Skupina2019 FROM Cleni WHERE Legitimace = 102"))
+            Assert.Equal("Rybáři", Hodnota(Databaze, "SELECT Skupina2019 FROM Cleni WHERE Legitimace = 102"))
             Detail(obsluha, karta.TabPage2, karta.Button1, "BrigadyDetail",
                    Sub(f)
                        Dim d = CType(f, BrigadyDetail)

@@ -178,10 +178,9 @@ Public Class DataTests
             program.CekejNaOkno("P.*datab.*ze")
             program.Napis(zaloha)
             program.Stiskni("Return")
-            For Each zprava In {"VAROVÁNÍ", "POSLEDNÍ VAROVÁNÍ", "dokončeno"}
-                program.Klikni(program.CekejNaOkno("Ryby17"), New Drawing.Point(5, 5))
-                program.Stiskni("Return")
-                Threading.Thread.Sleep(1000)
+            ' VAROVÁNÍ, POSLEDNÍ VAROVÁNÍ, dokončeno: each box is confirmed and gone before the next.
+            For zprava = 1 To 3
+                program.Potvrd("Ryby17")
             Next
             Assert.True(program.Proces.WaitForExit(20000))
             Assert.Equal(IO.File.ReadAllBytes(zaloha), IO.File.ReadAllBytes(program.Databaze))
@@ -234,21 +233,16 @@ Public Class DataTests
             program.CekejNaOkno("Na.*licence")
             program.Napis(licence)
             program.Stiskni("Return")
-            For Each zprava In {"POZOR", "dokončeno"}
-                program.Klikni(program.CekejNaOkno("Ryby17"), New Drawing.Point(5, 5))
-                program.Stiskni("Return")
-                Threading.Thread.Sleep(1000)
-            Next
+            ' POZOR, dokončeno: each box is confirmed and gone before the next.
+            program.Potvrd("Ryby17")
+            program.Potvrd("Ryby17")
             Assert.True(program.Proces.WaitForExit(20000))
             Assert.Equal(IO.File.ReadAllBytes(licence), IO.File.ReadAllBytes(IO.Path.Combine(program.Slozka, "Licence.17")))
 
             ' The copied file fails the check: after the update message the demo message shows again.
             program.Spust()
-            program.Klikni(program.CekejNaOkno("Ryby17"), New Drawing.Point(5, 5))
-            program.Stiskni("Return")
-            Threading.Thread.Sleep(1500)
-            program.Klikni(program.CekejNaOkno("Ryby17"), New Drawing.Point(5, 5))
-            program.Stiskni("Return")
+            program.Potvrd("Ryby17")
+            program.Potvrd("Ryby17")
             program.CekejNaOkno("Volba datov.*")
         End Using
     End Sub

@@ -1,4 +1,5 @@
 Public Class BrigadyDetail
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push the edit still in progress into the table; without them the
@@ -27,6 +28,7 @@ Public Class BrigadyDetail
         Catch ex As DBConcurrencyException
             MsgBox("S daty pracuje jiný uživatel, proto je nelze uložit!")
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
@@ -129,7 +131,9 @@ Public Class BrigadyDetail
     End Sub
 
     Private Sub BrigadyDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub PohybFocusu(ByVal sender As Object, e As KeyEventArgs) Handles DatumTextBox.KeyDown, HodinyTextBox.KeyDown, FormaPlneniComboBox.KeyDown, MistoComboBox.KeyDown, PraceComboBox.KeyDown, KontrolovalComboBox.KeyDown
@@ -150,8 +154,10 @@ Public Class BrigadyDetail
 
         ' Each field's Tag (10–15) sets its place in the arrow and Enter focus cycle. Every
         ' control in GroupBox1 matched here must have a unique numeric Tag, or this lookup fails.
-        GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = focusTag).Focus()
-        e.Handled = True
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up Then
+            GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = focusTag).Focus()
+            e.Handled = True
+        End If
 
 
     End Sub

@@ -18,6 +18,7 @@ Public Class CarovyKodPovolenky
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The code is read by position: characters 1 to 7 are the type prefix and 8 to 12 the
         ' five-digit serial. This holds only while Letopocet - 2000 gives exactly two digits.
+        If Not IsNumeric(Mid(Me.LabelKupon.Text, 8, 5)) Then Exit Sub
         DruhKuponu = Mid(Me.LabelKupon.Text, 1, 7)
         KuponTiskOd = CLng(Mid(Me.LabelKupon.Text, 8, 5))
         ' The run is inclusive. For example, start 1 with 33 labels prints 1 to 33.
@@ -25,10 +26,12 @@ Public Class CarovyKodPovolenky
         Dim Kupon As String
         Try
             ' The BarCode folder sits beside the database, reached by dropping the last 10
-            ' characters of AdresaDatabaze. A failure here is swallowed, so the first error then
-            ' comes from GetFiles.
+            ' characters of AdresaDatabaze. A failure here is shown to the user and the run
+            ' stops.
             My.Computer.FileSystem.CreateDirectory(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode")
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         Dim foundFile As String
         ' All old JPEGs are removed first, so the folder holds only the labels of this run.

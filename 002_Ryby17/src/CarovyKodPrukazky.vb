@@ -86,7 +86,8 @@ Public Class CarovyKodPrukazky
             ' the database only when those 10 characters are the separator plus the file name.
             My.Computer.FileSystem.CreateDirectory(Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "\BarCode")
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' Old .jpg files are removed so the folder holds only images from this run.
@@ -103,8 +104,8 @@ Public Class CarovyKodPrukazky
         Dim RetezecProvider1 As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         Dim RetezecZdroj1 As String = "Data Source = " & AdresaDatabaze
         Spojeni1.ConnectionString = RetezecProvider1 & RetezecZdroj1
-        ' Unlike the start-number list, this query does not filter on StavClenstvi.
-        Dim Dotaz1 As String = "SELECT Legitimace FROM Cleni WHERE Skupina" & Letopocet & " = ? ORDER BY Legitimace"
+        ' Like the start-number list, this query keeps only records with StavClenstvi 'člen'.
+        Dim Dotaz1 As String = "SELECT Legitimace FROM Cleni WHERE Skupina" & Letopocet & " = ? AND StavClenstvi" & Letopocet & " = 'člen' ORDER BY Legitimace"
         Dim Zdroj1 As New OleDb.OleDbDataAdapter(Dotaz1, Spojeni1)
         Zdroj1.SelectCommand.Parameters.AddWithValue("?", ComboBoxSkupina.Text)
         Dim TabulkaZiskanychDat1 As New DataTable

@@ -620,7 +620,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Zena2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Zena2022", True))
         Me.Zena2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Zena2022TextBox.Location = New System.Drawing.Point(309, 221)
-        Me.Zena2022TextBox.MaxLength = 30
+        Me.Zena2022TextBox.MaxLength = 2
         Me.Zena2022TextBox.Name = "Zena2022TextBox"
         Me.Zena2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Zena2022TextBox.TabIndex = 56
@@ -631,7 +631,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Funkcionar2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Funkcionar2022", True))
         Me.Funkcionar2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Funkcionar2022TextBox.Location = New System.Drawing.Point(309, 171)
-        Me.Funkcionar2022TextBox.MaxLength = 30
+        Me.Funkcionar2022TextBox.MaxLength = 2
         Me.Funkcionar2022TextBox.Name = "Funkcionar2022TextBox"
         Me.Funkcionar2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Funkcionar2022TextBox.TabIndex = 54
@@ -642,7 +642,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Dite2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Dite2022", True))
         Me.Dite2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Dite2022TextBox.Location = New System.Drawing.Point(309, 196)
-        Me.Dite2022TextBox.MaxLength = 30
+        Me.Dite2022TextBox.MaxLength = 2
         Me.Dite2022TextBox.Name = "Dite2022TextBox"
         Me.Dite2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Dite2022TextBox.TabIndex = 55
@@ -653,7 +653,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Sponzor2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Sponzor2022", True))
         Me.Sponzor2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Sponzor2022TextBox.Location = New System.Drawing.Point(309, 146)
-        Me.Sponzor2022TextBox.MaxLength = 30
+        Me.Sponzor2022TextBox.MaxLength = 2
         Me.Sponzor2022TextBox.Name = "Sponzor2022TextBox"
         Me.Sponzor2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Sponzor2022TextBox.TabIndex = 53
@@ -664,7 +664,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Duchodce2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Duchodce2022", True))
         Me.Duchodce2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Duchodce2022TextBox.Location = New System.Drawing.Point(309, 121)
-        Me.Duchodce2022TextBox.MaxLength = 30
+        Me.Duchodce2022TextBox.MaxLength = 2
         Me.Duchodce2022TextBox.Name = "Duchodce2022TextBox"
         Me.Duchodce2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Duchodce2022TextBox.TabIndex = 52
@@ -675,7 +675,7 @@ Partial Class CiselnikBrigadniZatez
         Me.ZTP2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "ZTP2022", True))
         Me.ZTP2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.ZTP2022TextBox.Location = New System.Drawing.Point(309, 96)
-        Me.ZTP2022TextBox.MaxLength = 30
+        Me.ZTP2022TextBox.MaxLength = 2
         Me.ZTP2022TextBox.Name = "ZTP2022TextBox"
         Me.ZTP2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.ZTP2022TextBox.TabIndex = 51
@@ -686,7 +686,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Invalida2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Invalida2022", True))
         Me.Invalida2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Invalida2022TextBox.Location = New System.Drawing.Point(309, 71)
-        Me.Invalida2022TextBox.MaxLength = 30
+        Me.Invalida2022TextBox.MaxLength = 2
         Me.Invalida2022TextBox.Name = "Invalida2022TextBox"
         Me.Invalida2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Invalida2022TextBox.TabIndex = 50
@@ -697,7 +697,7 @@ Partial Class CiselnikBrigadniZatez
         Me.Zadne2022TextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.NastaveniBindingSource, "Zadne2022", True))
         Me.Zadne2022TextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Zadne2022TextBox.Location = New System.Drawing.Point(309, 46)
-        Me.Zadne2022TextBox.MaxLength = 30
+        Me.Zadne2022TextBox.MaxLength = 2
         Me.Zadne2022TextBox.Name = "Zadne2022TextBox"
         Me.Zadne2022TextBox.Size = New System.Drawing.Size(35, 26)
         Me.Zadne2022TextBox.TabIndex = 49

@@ -2,6 +2,7 @@ Imports System.Threading
 
 Public Class CiselnikBrigadniZatez
     Dim TempNastaveniDataTable As New BrigadniZatezDataSet.NastaveniDataTable
+    Dim UlozeniSelhalo As Boolean
     Private Sub UpdateDatabase()
         ' Pushes the value still being typed into the row. Without this, the last edited field
         ' would not be saved.
@@ -22,8 +23,9 @@ Public Class CiselnikBrigadniZatez
             "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr &
-                    "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+                    "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -45,7 +47,8 @@ Public Class CiselnikBrigadniZatez
         ' Reloads the whole table into a separate table so the bound data stays untouched.
         Me.NastaveniTableAdapter.Fill(Me.TempNastaveniDataTable)
         Dim CustRow As BrigadniZatezDataSet.NastaveniRow
-        CustRow = Me.TempNastaveniDataTable.FindByID(RowWithError.ID)
+        CustRow = CType(Me.TempNastaveniDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)),
+                  BrigadniZatezDataSet.NastaveniRow)
         Return CustRow
     End Function
 
@@ -54,7 +57,8 @@ Public Class CiselnikBrigadniZatez
         Dim buildString As String = ""
         Dim i As Integer
         ' Lists every column in the requested version, separated by spaces.
-        For i = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return buildString
+        For i = 0 To custRow.Table.Columns.Count - 1
             buildString &= custRow(i, RowVersion).ToString & " "
         Next
         Return buildString
@@ -78,13 +82,15 @@ Public Class CiselnikBrigadniZatez
     Private Sub ZavriTo()
         Me.Validate()
         Me.NastaveniBindingSource.EndEdit()
-        ' Asks only when something changed. Closing goes ahead whatever the answer.
+        ' Asks only when something changed.
         If Me.BrigadniZatezDataSet.HasChanges Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then UpdateDatabase()
         End If
     End Sub
     Private Sub CiselnikBrigadniZatez_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikBrigadniZatez_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -153,6 +159,8 @@ Public Class CiselnikBrigadniZatez
                 Else
                     tagCislo = tagCislo - 10
                 End If
+            Case Else
+                Exit Sub
         End Select
         ' Only direct children of the form are searched. Each Tag 11–97 with units 1–7 belongs to
         ' exactly one text box.

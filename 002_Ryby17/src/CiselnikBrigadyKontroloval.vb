@@ -1,5 +1,6 @@
 Public Class CiselnikBrigadyKontroloval
     Private TempKontrolovalDataTable As New KontrolovalDataSet.CiselnikKontrolovalDataTable()
+    Private UlozeniSelhalo As Boolean
     Private Sub UpdateDatabase()
         ' This and EndEdit push an edit still pending in the text box into the row; otherwise
         ' Update would not see it.
@@ -24,7 +25,8 @@ Public Class CiselnikBrigadyKontroloval
             response = MessageBox.Show(msg, "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch es As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & Chr(13) & es.Message)
         End Try
     End Sub
     Private Function CreateMessage(ByVal cr As KontrolovalDataSet.CiselnikKontrolovalRow) As String
@@ -40,7 +42,7 @@ Public Class CiselnikBrigadyKontroloval
         Dim CurrRow As KontrolovalDataSet.CiselnikKontrolovalRow
         ' pomocná tabulka, která obsahuje označený záznam
         Me.CiselnikKontrolovalTableAdapter.Fill(TempKontrolovalDataTable)
-        CurrRow = TempKontrolovalDataTable.FindByID(RowWithError.ID)
+        CurrRow = CType(TempKontrolovalDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), KontrolovalDataSet.CiselnikKontrolovalRow)
         GetCurrentRowInDB = CurrRow
     End Function
 
@@ -48,8 +50,11 @@ Public Class CiselnikBrigadyKontroloval
         Dim n As Integer
         Dim s As String
         s = ""
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then
+            Return s
+        End If
         ' One value per column, in column order, each followed by a space.
-        For n = 0 To custRow.ItemArray.Length - 1
+        For n = 0 To custRow.Table.Columns.Count - 1
             s = s & custRow(n, RowVersion).ToString() & " "
         Next
         GetRowData = s
@@ -93,7 +98,9 @@ Public Class CiselnikBrigadyKontroloval
     End Sub
 
     Private Sub CiselnikBrigadyKontroloval_FormClosing(ByVal Sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikBrigadyKontroloval_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

@@ -1,4 +1,5 @@
 Public Class CiselnikMajetekSkupiny
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' This and EndEdit commit a pending text box edit into the row so that Update sees it.
@@ -28,8 +29,9 @@ Public Class CiselnikMajetekSkupiny
             ProcessDialogResult(response)
 
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) &
-                   "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+                   "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & Chr(13) & ex.Message)
         End Try
     End Sub
 
@@ -51,13 +53,15 @@ Public Class CiselnikMajetekSkupiny
         ' ClearBeforeFill is set on this adapter, so the temporary table holds only the fresh
         ' database state on each conflict.
         Me.CiselnikMajetekSkupinyTableAdapter.Fill(TempCiselnikMajetekSkupinyDataTable)
-        Return TempCiselnikMajetekSkupinyDataTable.FindByID(RowWithError.ID)
+        Dim verze As DataRowVersion = If(RowWithError.HasVersion(DataRowVersion.Original), DataRowVersion.Original, DataRowVersion.Default)
+        Return CType(TempCiselnikMajetekSkupinyDataTable.Rows.Find(RowWithError("ID", verze)), CiselnikMajetekSkupinyDataSet.CiselnikMajetekSkupinyRow)
     End Function
 
     Private Function GetRowData(ByVal custRow As CiselnikMajetekSkupinyDataSet.CiselnikMajetekSkupinyRow, ByVal RowVersion As DataRowVersion) _
         As String
         Dim s As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return s
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             s &= custRow(i, RowVersion).ToString & " "
         Next : Return s
     End Function
@@ -89,9 +93,9 @@ Public Class CiselnikMajetekSkupiny
     End Sub
 
     Private Sub CiselnikMajetkuSkupiny_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' The close is never cancelled, so unsaved changes are lost if the user answers No or the
-        ' save fails.
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikMajetekSkupinyBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles CiselnikMajetekSkupinyBindingNavigatorSaveItem.Click

@@ -2,6 +2,7 @@ Public Class CiselnikMajetkuMista
 
 #Region "Databaze - funkce pro ošetření konfliktu při editaci a uložení dat"
     Private TempCiselnikMajetekMistaDataTable As CiselnikMajetekMistaDataSet.CiselnikMajetekMistaDataTable = New CiselnikMajetekMistaDataSet.CiselnikMajetekMistaDataTable
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' --- Následující 4 řádky slouží k označení / uložení dat v bindingsource a tím je zajištěno jejich
@@ -29,7 +30,8 @@ Public Class CiselnikMajetkuMista
             MessageBoxButtons.YesNo)
             ProcessDialogResult(DialogResponse)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
         End Try
     End Sub
     Private Function CreateMessage(ByVal cr As CiselnikMajetekMistaDataSet.CiselnikMajetekMistaRow) As String
@@ -49,15 +51,17 @@ Public Class CiselnikMajetkuMista
         ' ClearBeforeFill is True on this adapter, so each conflict reloads the temp table from
         ' scratch rather than piling up rows.
         CiselnikMajetekMistaTableAdapter.Fill(TempCiselnikMajetekMistaDataTable)
-        Return TempCiselnikMajetekMistaDataTable.FindByID(RowWithError.ID)
+        Dim verzeID As DataRowVersion = If(RowWithError.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Default)
+        Return DirectCast(TempCiselnikMajetekMistaDataTable.Rows.Find(RowWithError("ID", verzeID)), CiselnikMajetekMistaDataSet.CiselnikMajetekMistaRow)
     End Function
     Private Function GetRowData _
        (ByVal custRow As CiselnikMajetekMistaDataSet.CiselnikMajetekMistaRow, _
         ByVal RowVersion As DataRowVersion) As String
         Dim sData As String = ""
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return sData
         ' Joins every column of the chosen version with a trailing space, e.g. ID 3 and "Sklad"
         ' give "3 Sklad ".
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             sData = sData & custRow(i, RowVersion).ToString & " "
         Next
         Return sData
@@ -93,8 +97,9 @@ Public Class CiselnikMajetkuMista
     End Sub
 
     Private Sub CiselnikMajetkuMista_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        ' The form closes whatever the answer or the save result.
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikMajetekMistaBindingNavigatorSaveItem_Click_1(sender As Object, e As EventArgs) Handles CiselnikMajetekMistaBindingNavigatorSaveItem.Click

@@ -3,6 +3,7 @@ Imports System.Threading
 Public Class CiselnikMajetkuOsoby
 
     Private TempCiselnikMajetekOsobyDataTable As New CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyDataTable
+    Private UlozeniSelhalo As Boolean
 
 #Region "Ukládání databází"
     ' Update the database
@@ -33,7 +34,8 @@ Public Class CiselnikMajetkuOsoby
 
         Catch ex As Exception
 
-            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" + Chr(13) + ex.Message)
 
         End Try
     End Sub
@@ -59,7 +61,8 @@ Public Class CiselnikMajetkuOsoby
         ' ClearBeforeFill is True on this adapter, so the temp table is emptied before each refill
         ' and holds only the current database rows.
         CiselnikMajetekOsobyTableAdapter.Fill(TempCiselnikMajetekOsobyDataTable)
-        Return TempCiselnikMajetekOsobyDataTable.FindByID(RowWithError.ID)
+        Dim verze As DataRowVersion = If(RowWithError.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Default)
+        Return CType(TempCiselnikMajetekOsobyDataTable.Rows.Find(RowWithError("ID", verze)), CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow)
 
     End Function
 
@@ -67,7 +70,8 @@ Public Class CiselnikMajetkuOsoby
     Private Function GetRowData(ByVal custRow As CiselnikmajetekOsobyDataSet.CiselnikMajetekOsobyRow, ByVal RowVersion As DataRowVersion) As String
 
         Dim rowData As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return rowData
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
 
             rowData = rowData + custRow(i, RowVersion).ToString() + " "
 
@@ -118,7 +122,9 @@ Public Class CiselnikMajetkuOsoby
     End Sub
 
     Private Sub CiselnikMajetkuOsoby_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikMajetekOsobyBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CiselnikMajetekOsobyBindingNavigatorSaveItem.Click

@@ -1,6 +1,7 @@
 Public Class CiselnikMistoPrace
 
     Dim TempMistoPraceDataTable As New MistoPraceDataSet.CiselnikMistoPraceDataTable
+    Dim UlozeniSelhalo As Boolean = False
     Private Sub UpdateDatabase()
         ' This and EndEdit push a pending text box edit into the row, otherwise Update would
         ' miss it.
@@ -19,28 +20,30 @@ Public Class CiselnikMistoPrace
             Dim response = MessageBox.Show(CreateMessage(CType(ex.Row, MistoPraceDataSet.CiselnikMistoPraceRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             Call ProcessDialogResult(response)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
         End Try
     End Sub
 
     Private Function CreateMessage(ByVal cr As MistoPraceDataSet.CiselnikMistoPraceRow) As String
+        Dim dbRow = GetCurrentRowInDB(cr)
         Return "Aktuální stav databáze: " &
-        GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf &
+        If(dbRow Is Nothing, "(záznam byl smazán) ", GetRowData(dbRow, DataRowVersion.Default)) & vbCrLf &
         "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf &
-        "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf &
+        "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "(smazání záznamu) ", GetRowData(cr, DataRowVersion.Current)) & vbCrLf &
             "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
     Private Function GetCurrentRowInDB(ByVal RowWithError As MistoPraceDataSet.CiselnikMistoPraceRow) As MistoPraceDataSet.CiselnikMistoPraceRow
         ' This fills the shared table that ProcessDialogResult later merges, so CreateMessage must
         ' run before ProcessDialogResult.
         Me.CiselnikMistoPraceTableAdapter.Fill(TempMistoPraceDataTable)
-        Return TempMistoPraceDataTable.FindByID(RowWithError.ID)
+        Return CType(TempMistoPraceDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), MistoPraceDataSet.CiselnikMistoPraceRow)
     End Function
 
     Private Function GetRowData(ByVal custRow As MistoPraceDataSet.CiselnikMistoPraceRow, ByVal RowVersion As DataRowVersion) As String
 
         Dim strTemp As String = ""
-        For idx As Integer = 0 To custRow.ItemArray.Length - 1
+        For idx As Integer = 0 To custRow.Table.Columns.Count - 1
             strTemp = strTemp & custRow(idx, RowVersion).ToString & " "
         Next
 
@@ -78,7 +81,9 @@ Public Class CiselnikMistoPrace
     End Sub
 
     Private Sub CiselnikMistoPrace_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         Call ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikMistoPrace_Load(sender As Object, e As EventArgs) Handles MyBase.Load

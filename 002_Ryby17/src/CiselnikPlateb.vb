@@ -7,6 +7,8 @@ Public Class CiselnikPlateb
     ''' </summary>
     Private TempCiselnikPlatebDataTable As New CiselnikPlatebDataSet.CiselnikPlatbyDataTable
 
+    Private UlozeniSelhalo As Boolean = False
+
     Private Sub UpdateDatabase()
         ' Pushes pending edits from the bound controls into the row, so Update sees the last
         ' edited field.
@@ -28,15 +30,17 @@ Public Class CiselnikPlateb
                         MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch E1 As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." + vbCr +
-            "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCrLf & E1.Message)
         End Try
     End Sub
 
     Private Function CreateMessage(ByVal cr As CiselnikPlatebDataSet.CiselnikPlatbyRow) As String
-        CreateMessage = "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), Data.DataRowVersion.Default) & vbCrLf
+        Dim DbRow As CiselnikPlatebDataSet.CiselnikPlatbyRow = GetCurrentRowInDB(cr)
+        CreateMessage = "Aktuální stav databáze: " & If(DbRow Is Nothing, "(záznam v databázi neexistuje)", GetRowData(DbRow, Data.DataRowVersion.Default)) & vbCrLf
         CreateMessage = CreateMessage & "Původní data v databázi: " & GetRowData(cr, Data.DataRowVersion.Original) & vbCrLf
-        CreateMessage = CreateMessage & "Požadovaná změna: " & GetRowData(cr, Data.DataRowVersion.Current) & vbCrLf
+        CreateMessage = CreateMessage & "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "(smazání záznamu)", GetRowData(cr, Data.DataRowVersion.Current)) & vbCrLf
         CreateMessage = CreateMessage & "Chcete data uložit, i když byla data během vaší editace změněna?"
         Return CreateMessage
     End Function
@@ -45,7 +49,7 @@ Public Class CiselnikPlateb
                                        As CiselnikPlatebDataSet.CiselnikPlatbyRow
         CiselnikPlatbyTableAdapter.Fill(TempCiselnikPlatebDataTable)
 
-        Return TempCiselnikPlatebDataTable.FindByID(RowWithError.ID)
+        Return CType(TempCiselnikPlatebDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), CiselnikPlatebDataSet.CiselnikPlatbyRow)
     End Function
 
     Private Function GetRowData(ByVal custRow As CiselnikPlatebDataSet.CiselnikPlatbyRow, _
@@ -53,7 +57,7 @@ Public Class CiselnikPlateb
         Dim Retval As String = ""
 
         Dim i As Integer
-        For i = 0 To custRow.ItemArray.Length - 1
+        For i = 0 To custRow.Table.Columns.Count - 1
             Retval &= custRow(i, RowVersion).ToString & " "
         Next
         Return Retval
@@ -112,7 +116,9 @@ Public Class CiselnikPlateb
     End Sub
 
     Private Sub CiselnikPlateb_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub ZavřítToolStripMenuItem_Click(sender As Object, e As EventArgs)
@@ -158,7 +164,7 @@ Public Class CiselnikPlateb
         Dim PotrebnyControl = (From XX In GroupBox1.Controls.OfType(Of Control)()
                 Where XX.Tag = PoziceTextbox).SingleOrDefault
         PotrebnyControl.Focus()
-        e.Handled = True
+        e.Handled = (PoziceTextbox <> CInt(CType(sender, Control).Tag))
     End Sub
 
     ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>

@@ -1,6 +1,7 @@
 Public Class CiselnikPopisPrace
 
     Dim TempPopisPraceDataTable As New PopisPraceDataSet.CiselnikPraceDataTable
+    Dim UlozeniSelhalo As Boolean = False
 
     Private Sub UpdateDatabase()
         ' Ulož změny do databáze. 
@@ -21,7 +22,8 @@ Public Class CiselnikPopisPrace
             Dim dr As DialogResult = MessageBox.Show(CreateMessage(CType(ex.Row, PopisPraceDataSet.CiselnikPraceRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(dr)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
         End Try
 
     End Sub
@@ -29,7 +31,7 @@ Public Class CiselnikPopisPrace
     Private Function CreateMessage(ByVal cr As PopisPraceDataSet.CiselnikPraceRow) As String
         Return "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) + vbCrLf +
         "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) + vbCrLf +
-        "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) +
+        "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "(smazání záznamu)", GetRowData(cr, DataRowVersion.Current)) +
          vbCrLf + "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
 
@@ -41,7 +43,7 @@ Public Class CiselnikPopisPrace
         ' ClearBeforeFill is set on this adapter, so the table holds only the latest database
         ' state on each conflict.
         Me.CiselnikPraceTableAdapter.Fill(TempPopisPraceDataTable)
-        r = TempPopisPraceDataTable.FindByID(RowWithError.ID)
+        r = CType(TempPopisPraceDataTable.Rows.Find(If(RowWithError.RowState = DataRowState.Deleted, RowWithError("ID", DataRowVersion.Original), RowWithError.ID)), PopisPraceDataSet.CiselnikPraceRow)
 
 
         Return r
@@ -50,10 +52,11 @@ Public Class CiselnikPopisPrace
 
     Private Function GetRowData(ByVal custRow As PopisPraceDataSet.CiselnikPraceRow, ByVal RowVersion As DataRowVersion) As String
         Dim sb As String = ""
+        If custRow Is Nothing Then Return "(záznam byl smazán)"
 
         ' Jednoduchá funkce vracející všechna data ve zvolené datovém řádku.
         Dim i As Integer
-        For i = 0 To custRow.ItemArray.Length - 1
+        For i = 0 To custRow.Table.Columns.Count - 1
             sb += custRow(i, RowVersion).ToString + " "
         Next
 
@@ -114,7 +117,9 @@ Public Class CiselnikPopisPrace
     End Sub
 
     Private Sub CiselnikPopisPrace_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>

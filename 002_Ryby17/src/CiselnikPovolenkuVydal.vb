@@ -2,6 +2,7 @@ Imports System.Threading
 
 Public Class CiselnikPovolenkuVydal
     Dim TempPovolenkuVydalDataTable As New PovolenkuVydalDataSet.CiselnikPovolenkuVydalDataTable
+    Dim UlozeniSelhalo As Boolean = False
     Private Sub UpdateDatabase()
         ' Commits a pending text box edit into the row, or Update would miss the last typed value.
         ' Mono's Validate does nothing, so the focused control's bindings are written here.
@@ -19,7 +20,8 @@ Public Class CiselnikPovolenkuVydal
             Dim response As DialogResult = MessageBox.Show(CreateMessage(ex.Row), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -35,12 +37,14 @@ Public Class CiselnikPovolenkuVydal
     Private Function GetCurrentRowInDB(ByVal RowWithError As PovolenkuVydalDataSet.CiselnikPovolenkuVydalRow) As PovolenkuVydalDataSet.CiselnikPovolenkuVydalRow
         ' ClearBeforeFill is set on this adapter, so the table holds only the rows just read.
         Me.CiselnikPovolenkuVydalTableAdapter.Fill(TempPovolenkuVydalDataTable)
-        Return TempPovolenkuVydalDataTable.FindByID(RowWithError.ID)
+        Return DirectCast(TempPovolenkuVydalDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), PovolenkuVydalDataSet.CiselnikPovolenkuVydalRow)
     End Function
 
     Private Function GetRowData(ByVal custRow As PovolenkuVydalDataSet.CiselnikPovolenkuVydalRow, ByVal RowVersion As DataRowVersion) As String
         Dim stringData As String = ""
-        For columnCounter As Integer = 0 To custRow.ItemArray.Length - 1 Step 1
+        If custRow Is Nothing Then Return "(záznam v databázi neexistuje)"
+        If custRow.RowState = DataRowState.Deleted AndAlso RowVersion <> DataRowVersion.Original Then Return "(smazání záznamu)"
+        For columnCounter As Integer = 0 To custRow.Table.Columns.Count - 1 Step 1
             stringData = stringData & custRow(columnCounter, RowVersion).ToString & " "
         Next
         Return stringData
@@ -87,7 +91,9 @@ Public Class CiselnikPovolenkuVydal
     End Sub
 
     Private Sub CiselnikPovolenkuVydal_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub CiselnikPovolenkuVydalBindingNavigatorSaveItem_Click(sender As System.Object, e As System.EventArgs) Handles CiselnikPovolenkuVydalBindingNavigatorSaveItem.Click

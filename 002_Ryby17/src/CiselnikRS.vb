@@ -42,16 +42,17 @@ Public Class CiselnikRS
         CurrentRowInDB = GetCurrentRowInDB(cr)
 
         ' Default on the freshly filled row is its Current value, the state now in the database.
-        CreateMessage = "Aktuální stav databáze: " & GetRowData(CurrentRowInDB, DataRowVersion.Default) & vbCrLf & "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf & "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
+        CreateMessage = "Aktuální stav databáze: " & If(CurrentRowInDB Is Nothing, "(záznam odstraněn)", GetRowData(CurrentRowInDB, DataRowVersion.Default)) & vbCrLf & "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf & "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "(záznam odstraněn)", GetRowData(cr, DataRowVersion.Current)) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
 
     Private Function GetCurrentRowInDB(ByVal RowWithError As CiselnikRSDataSet.CiselnikRSRow) As CiselnikRSDataSet.CiselnikRSRow
         ' http://msdn.microsoft.com/en-us/library/ms171921.aspx
 
-        CiselnikRSTableAdapter.Fill(TempCiselnikRSDataTable)
-        ' The whole table is refilled on each conflict; ClearBeforeFill on the adapter replaces
-        ' the earlier contents.
-        GetCurrentRowInDB = TempCiselnikRSDataTable.FindByID(RowWithError.ID)
+        ' The form's own query, so the merge brings in no rows its filter left out.
+        TempCiselnikRSDataTable.Clear()
+        Dim radkyVDatabazi As OleDbDataAdapter = New OleDbDataAdapter(SQLCiselnikRS, CiselnikRSTableAdapter.Connection)
+        radkyVDatabazi.Fill(TempCiselnikRSDataTable)
+        GetCurrentRowInDB = TempCiselnikRSDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
     End Function
 
     Private Function GetRowData(ByVal custRow As CiselnikRSDataSet.CiselnikRSRow, ByVal RowVersion As DataRowVersion) As String
@@ -63,7 +64,7 @@ Public Class CiselnikRS
         Dim TotalC As Integer
 
         With custRow
-            TotalC = custRow.ItemArray.Length - 1
+            TotalC = custRow.Table.Columns.Count - 1
 
             For i = 0 To TotalC
                 buffer &= custRow.Item(i, RowVersion).ToString & " "
@@ -172,6 +173,8 @@ Public Class CiselnikRS
                 Else
                     aktivPrvek -= 1
                 End If
+            Case Else
+                Exit Sub
         End Select
 
         GroupBox1.Controls.OfType(Of Control).Where(Function(XX) XX.Tag = aktivPrvek).SingleOrDefault.Focus()

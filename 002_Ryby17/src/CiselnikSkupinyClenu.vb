@@ -6,7 +6,9 @@ Public Class CiselnikSkupinyClenu
     ''' adapter has ClearBeforeFill set.
     ''' </summary>
     Private TempSkupinyClenuDataTable As New SkupinyClenuDataSet.CiselnikSkupinyClenuDataTable
+    Private UlozeniSelhalo As Boolean
     Private Sub UpdateDatabase()
+        UlozeniSelhalo = False
         ' This and EndEdit push a pending text box edit into the row. Without them, that edit
         ' would be missing from Update and HasChanges.
         ' Mono's Validate does nothing, so the focused control's bindings are written here.
@@ -29,15 +31,17 @@ Public Class CiselnikSkupinyClenu
             response = System.Windows.Forms.MessageBox.Show(CreateMessage(CType(ex.Row, SkupinyClenuDataSet.CiselnikSkupinyClenuRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." + Chr(13) + "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" + Chr(13) + ex.Message)
         End Try
     End Sub
 
     Private Function CreateMessage(ByVal cr As SkupinyClenuDataSet.CiselnikSkupinyClenuRow) As String
         'Create a string containing original, current and database row data.
-        Return "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & Chr(13) & Chr(10) &
+        Dim dbRow As SkupinyClenuDataSet.CiselnikSkupinyClenuRow = GetCurrentRowInDB(cr)
+        Return "Aktuální stav databáze: " & If(dbRow Is Nothing, "(záznam smazán)", GetRowData(dbRow, DataRowVersion.Default)) & Chr(13) & Chr(10) &
          "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) & Chr(13) & Chr(10) &
-         "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & Chr(13) & Chr(10) &
+         "Požadovaná změna: " & If(cr.HasVersion(DataRowVersion.Current), GetRowData(cr, DataRowVersion.Current), "(záznam smazán)") & Chr(13) & Chr(10) &
          "Chcete data uložit, i když byla data během vaší editace změněna?"
 
     End Function
@@ -48,7 +52,7 @@ Public Class CiselnikSkupinyClenu
         'remains with its original values for the failed update 
 
         CiselnikSkupinyClenuTableAdapter.Fill(TempSkupinyClenuDataTable)
-        Return TempSkupinyClenuDataTable.FindByID(RowWithError.ID)
+        Return CType(TempSkupinyClenuDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), SkupinyClenuDataSet.CiselnikSkupinyClenuRow)
     End Function
 
     Private Function GetRowData(ByVal custRow As SkupinyClenuDataSet.CiselnikSkupinyClenuRow, ByVal RowVersion As DataRowVersion) As String
@@ -56,7 +60,7 @@ Public Class CiselnikSkupinyClenu
 
         Dim buf As String = ""
         ' Joins every column of the given version with spaces, for example "3 Junior ".
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             buf = buf & custRow.Item(i, RowVersion).ToString & " "
         Next
         Return buf
@@ -98,7 +102,9 @@ Public Class CiselnikSkupinyClenu
     End Sub
 
     Private Sub CiselnikMistoPrace_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
 
     End Sub
 

@@ -1,5 +1,6 @@
 Public Class CiselnikUrady
    Dim TempUradyDataTable As New UradyDataSet.CiselnikUradyDataTable
+   Dim UlozeniSelhalo As Boolean
 
 
    Private Sub UpdateDatabase()
@@ -20,15 +21,17 @@ Public Class CiselnikUrady
          Dim responce As DialogResult = MessageBox.Show(CreateMessage(cr), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
          ProcessDialogResult(responce)
       Catch ex As Exception
-         MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+         UlozeniSelhalo = True
+         MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCrLf & ex.Message)
       End Try
 
    End Sub
 
    Private Function CreateMessage(cr As UradyDataSet.CiselnikUradyRow) As String
-      Return "Stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf &
+      Dim dbRow = GetCurrentRowInDB(cr)
+      Return "Stav databáze: " & If(dbRow Is Nothing, "(záznam byl smazán)", GetRowData(dbRow, DataRowVersion.Default)) & vbCrLf &
              "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf &
-             "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf &
+             "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "(smazání záznamu)", GetRowData(cr, DataRowVersion.Current)) & vbCrLf &
              "Chcete data uložit, i když byla data během vaší editace změněna?"
    End Function
 
@@ -36,13 +39,13 @@ Public Class CiselnikUrady
       ' Fills the shared temporary table that ProcessDialogResult later merges, so this has to run
       ' before the dialog result is handled.
       CiselnikUradyTableAdapter.Fill(TempUradyDataTable)
-      GetCurrentRowInDB = TempUradyDataTable.FindByID(RowWithError.ID)
+      GetCurrentRowInDB = CType(TempUradyDataTable.Rows.Find(RowWithError("ID", DataRowVersion.Original)), UradyDataSet.CiselnikUradyRow)
    End Function
 
    Private Function GetRowData(custRow As UradyDataSet.CiselnikUradyRow, RowVersion As DataRowVersion) As String
       Dim tempStr As String = ""
 
-      For i = 0 To custRow.ItemArray.Length - 1
+      For i = 0 To custRow.Table.Columns.Count - 1
          tempStr &= custRow.Item(i, RowVersion).ToString & " "
       Next
 
@@ -68,7 +71,7 @@ Public Class CiselnikUrady
    Private Sub ZavriTo()
       Me.Validate()
       CiselnikUradyBindingSource.EndEdit()
-      ' Closing is never cancelled, so answering No discards unsaved changes.
+      ' Answering No discards unsaved changes; a failed save keeps the form open.
       If UradyDataSet.HasChanges Then
          If (MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo)) = vbYes Then
             UpdateDatabase()
@@ -92,7 +95,9 @@ Public Class CiselnikUrady
    End Sub
 
    Private Sub CiselnikUrady_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+      UlozeniSelhalo = False
       ZavriTo()
+      If UlozeniSelhalo Then e.Cancel = True
    End Sub
 
    ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>

@@ -1,5 +1,6 @@
 Option Explicit On
 Public Class EditaceUzivatelu
+    Private UlozeniSelhalo As Boolean
 
     'Pro jistotu jsem ještě zachoval vlastní funkci Update, protože pokud by se nedělo ukládání pomocí bindingu, obtížně bych hledal, kde se ukládá
     'HandleDBConcurrency      17. 03. 2021
@@ -21,8 +22,9 @@ Public Class EditaceUzivatelu
             response = MessageBox.Show(CreateMessage(CType(ex.Row, UzivateleDataSet.UzivateleRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo) 'vyvolám varovné okno
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             ' After this message the changes remain pending in the dataset.
-            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & Chr(13) & ex.Message)
         End Try
     End Sub
 
@@ -31,7 +33,9 @@ Public Class EditaceUzivatelu
     End Sub
 
     Private Sub CiselnikMajetkuOsoby_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
 
     End Sub
 
@@ -69,19 +73,22 @@ Public Class EditaceUzivatelu
         ' Shows the row three ways: as it is in the database now, as it was loaded, and as edited.
         CreateMessage = "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & Chr(13) & Chr(10) & _
      "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) & Chr(13) & Chr(10) & _
-     "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & Chr(13) & Chr(10) & "Chcete data uložit, i když byla data během vaší editace změněna?"
+     "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "odstranění záznamu", GetRowData(cr, DataRowVersion.Current)) & Chr(13) & Chr(10) & "Chcete data uložit, i když byla data během vaší editace změněna?"
 
     End Function
 
     Private Function GetCurrentRowInDB(ByVal RowWithError As UzivateleDataSet.UzivateleRow) As UzivateleDataSet.UzivateleRow
         ' This refill must happen before ProcessDialogResult, which merges this same table.
-        Me.UzivateleTableAdapter.Fill(TempUzivateleDataTable)
-        GetCurrentRowInDB = TempUzivateleDataTable.FindByUzivatel(CStr(RowWithError.ID))
+        TempUzivateleDataTable.Clear()
+        Dim radkyVDatabazi As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM Uzivatele WHERE Uzivatel <> 'admin' ORDER BY Uzivatel", UzivateleTableAdapter.Connection)
+        radkyVDatabazi.Fill(TempUzivateleDataTable)
+        GetCurrentRowInDB = TempUzivateleDataTable.FindByUzivatel(CStr(RowWithError("Uzivatel", DataRowVersion.Original)))
     End Function
 
     Private Function GetRowData(ByVal custRow As UzivateleDataSet.UzivateleRow, ByVal RowVersion As DataRowVersion) As String
         Dim TempString As String = ""
-        For Pocitadlo = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing Then Return TempString
+        For Pocitadlo = 0 To custRow.Table.Columns.Count - 1
             TempString = TempString & custRow(Pocitadlo, RowVersion).ToString & " "
         Next
         GetRowData = TempString
@@ -132,6 +139,7 @@ Public Class EditaceUzivatelu
         NastavitNoveHeslo.LabelUzivatel.Text = UzivatelTextBox.Text
         ' Closing fires FormClosing, so the save prompt comes before the password dialog opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         NastavitNoveHeslo.ShowDialog()
     End Sub
 
@@ -155,9 +163,11 @@ Public Class EditaceUzivatelu
                 Else
                     CisloPolicka = CisloPolicka - 1
                 End If
+            Case Else
+                Exit Sub
         End Select
         ' Tags "10" and "11" give each field its place in the cycle. Forward from 11 wraps to 10,
-        ' back from 10 wraps to 11. Any other key leaves the number unchanged, so focus stays on
+        ' back from 10 wraps to 11. Any other key has left the handler above, so focus stays on
         ' the same field.
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = CisloPolicka).Focus()
         e.Handled = True

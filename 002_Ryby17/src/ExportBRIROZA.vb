@@ -279,8 +279,9 @@ Public Class ExportBRIROZA
             MojeData1.Tables.Item("Identifikace").Rows.Add(NovyRadek) 'pridani do database Identifikace
             Dat1Adapter.Update(MojeData1, "Identifikace") 'aktualizace databáze
         Catch ex As Exception
-            ' A failure here does not set Chyby, and the success message still follows.
+            ' A failure here sets Chyby, so the success message is not shown.
             MsgBox("Nepodařilo se uložit informace do tabulky Identifikace!" & Chr(13) & ex.ToString)
+            Chyby = 1
         End Try
     End Sub
 
@@ -340,6 +341,10 @@ Public Class ExportBRIROZA
             Exit Sub
         End If
         ExportIdentifikace()
+        If Chyby > 0 Then
+            Close()
+            Exit Sub
+        End If
 
         MsgBox("Hotovo!" & Chr(13) & "Soubor exportu dat naleznete ve složce aplikace. Odešlete ho na ÚS Ostrava k centrálnímu zpracování!")
         Close()

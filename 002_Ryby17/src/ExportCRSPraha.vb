@@ -179,6 +179,7 @@ Public Class ExportCRSPraha
 
             Catch ex As Exception
                 MsgBox("Nepodařilo se uložit informaci o povolence " & dtPovol.Rows(p).Item("Kupon") & " do tabulky prehled!" & vbCr & ex.ToString)
+                ds_prehled.Tables("prehled").RejectChanges()
             End Try
 
         Next
@@ -242,6 +243,7 @@ Public Class ExportCRSPraha
                     adpSumar.Update(ds_sumar, "sumar")
                 Catch ex As Exception
                     MsgBox("Nepodařilo se uložit informaci o úlovku z povolenky č. kuponu " & row1.Item("Kupon") & " do tabulky sumar!" & vbCr & ex.ToString)
+                    ds_sumar.Tables("sumar").RejectChanges()
                 End Try
 
                 'ulovky podle ryb
@@ -278,6 +280,7 @@ Public Class ExportCRSPraha
                                 adpSumar.Update(ds_sumar, "sumar")
                             Catch ex As Exception
                                 MsgBox("Nepodařilo se uložit informaci o úlovku z povolenky č. kuponu " & row1.Item("Kupon") & " do tabulky sumar!" & vbCr & ex.ToString)
+                                ds_sumar.Tables("sumar").RejectChanges()
                             End Try
                         End If
                     End If
@@ -331,6 +334,7 @@ Public Class ExportCRSPraha
                 adpSumarK.Update(ds_sumarK, "sumar")
             Catch ex As Exception
                 MsgBox("Nepodařilo se uložit informaci o kontrole RS - číslo odznaku " & dtKontroly.Rows(p).Item("CisloRS") & " ze dne " & dtKontroly.Rows(p).Item("Datum") & " na revíru " & dtKontroly.Rows(p).Item("Revir") & "!" & vbCr & ex.ToString)
+                ds_sumarK.Tables("sumar").RejectChanges()
             End Try
 
             ' Here p is still the zero-based index, so the label runs from the full count down to

@@ -191,7 +191,7 @@ Public Class FiltrPlateb
 
         ' Tag holds the order number as text, and CType turns it into an Integer. The order is
         ' ComboBox1 10, ComboBox2 11, TextBox3 12, TextBox1 13, TextBox2 14. Any key not listed
-        ' below keeps the number, so focus stays on the same control.
+        ' below is left to the control's own default handling.
         Dim PoziceAktualni As Integer = CType(sender, Control).Tag
         Select Case e.KeyCode
             ' potvrzení příkazu
@@ -200,6 +200,8 @@ Public Class FiltrPlateb
                 If PoziceAktualni = 14 Then PoziceAktualni = 10 Else PoziceAktualni += 1
             Case Keys.Left, Keys.Up
                 If PoziceAktualni = 10 Then PoziceAktualni = 14 Else PoziceAktualni -= 1
+            Case Else
+                Exit Sub
         End Select
         ' Tags 13 and 14 sit inside GroupBox1, so they are not in the form's own Controls. Each
         ' tag must belong to exactly one control in the container searched; otherwise

@@ -181,6 +181,8 @@ Public Class FiltrPosty
                 If Index = 13 Then Index = 10 Else Index += 1
             Case Keys.Left, Keys.Up
                 If Index = 10 Then Index = 13 Else Index -= 1
+            Case Else
+                Exit Sub
         End Select
         '------
         If Index < 12 Then GroupBox2.Controls.OfType(Of Control).SingleOrDefault(Function(XX As Control) XX.Tag = Index).Focus() Else GroupBox3.Controls.OfType(Of Control).SingleOrDefault(Function(XX As Control) XX.Tag = Index).Focus()

@@ -22,8 +22,12 @@ Public Class FiltrPovolenek
         Me.Text = "Filtr vydaných povolenek za rok " & Letopocet
 
         ' With DropDownList style, setting Text only selects a matching item. If Letopocet is not
-        ' among the listed years, the box stays without a selection.
+        ' among the listed years, it is added to the list.
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
         If CisloSestavy = 0 Then
             ' For report 0 the year cannot be changed, so RokTisku comes from the text set from
             ' Letopocet.
@@ -459,19 +463,19 @@ Public Class FiltrPovolenek
         ' Vytvoření SQL příkazu filtrování podle Držitelů povolenky
         If RadioButton3.Checked = True Then
             ' V tomto případě se jedná o detailní SQL příkaz s propojením tabulky Cleni
-            SQLPovolenky = "SELECT Povolenky.*, SWITCH(Vraceno = True, 'Ano', Vraceno = False, 'NE') AS SumarVracen FROM Povolenky LEFT JOIN Cleni ON Povolenky.IDClena = Cleni.Legitimace WHERE Povolenky.Rok = " & Letopocet
-            ' This branch uses Letopocet, not RokTisku, both for the Rok test and for the
-            ' year-suffixed column names, so Letopocet 2017 gives Cleni.Skupina2017. The Cleni
+            SQLPovolenky = "SELECT Povolenky.*, SWITCH(Vraceno = True, 'Ano', Vraceno = False, 'NE') AS SumarVracen FROM Povolenky LEFT JOIN Cleni ON Povolenky.IDClena = Cleni.Legitimace WHERE Povolenky.Rok = " & RokTisku
+            ' This branch uses RokTisku both for the Rok test and for the
+            ' year-suffixed column names, so RokTisku 2017 gives Cleni.Skupina2017. The Cleni
             ' columns are tested in WHERE, so permits with no matching Cleni row drop out. One of
             ' the two holder options is always checked, so this applies on every run of this
             ' branch.
             If RadioButtonDrzitel1.Checked = True Then
                 ' Apostrophes are doubled so a name containing ' stays inside the SQL string
                 ' literal. The same quoting is used for PovolenkuVydal below.
-                SQLPovolenky = SQLPovolenky & " AND Cleni.Skupina" & Letopocet & " = '" & Replace(ComboBoxSkupina.Text, "'", "''") & "'"
+                SQLPovolenky = SQLPovolenky & " AND Cleni.Skupina" & RokTisku & " = '" & Replace(ComboBoxSkupina.Text, "'", "''") & "'"
             End If
             If RadioButtonDrzitel2.Checked = True Then
-                SQLPovolenky = SQLPovolenky & " AND Cleni.VekovaSkupina" & Letopocet & " = '" & Replace(ComboBoxVekovaSkupina.Text, "'", "''") & "'"
+                SQLPovolenky = SQLPovolenky & " AND Cleni.VekovaSkupina" & RokTisku & " = '" & Replace(ComboBoxVekovaSkupina.Text, "'", "''") & "'"
             End If
 
             ' "všechny" matches no Case and adds no condition.

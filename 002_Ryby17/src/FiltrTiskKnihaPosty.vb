@@ -143,6 +143,6 @@ Public Class FiltrTiskKnihaPosty
         End If
         ' Labels have no Tag, so only the text boxes can match.
         GroupBox2.Controls.OfType(Of Control).SingleOrDefault(Function(XX As Control) XX.Tag = cb).Focus()
-        e.Handled = True
+        e.Handled = (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up)
     End Sub
 End Class

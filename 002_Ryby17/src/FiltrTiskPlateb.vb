@@ -10,6 +10,10 @@ Public Class FiltrTiskPlateb
         Me.Text = "Tisk plateb - rok " & Letopocet
         ComboBoxMesic.Text = "leden"
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
 
         'deklarace naší datových proměnných
         Dim provider As String
@@ -33,7 +37,9 @@ Public Class FiltrTiskPlateb
         Next
 
 
-        ComboBoxTextPopis.Text = dataTable.Rows(0)("TextPopis")
+        If dataTable.Rows.Count > 0 Then
+            ComboBoxTextPopis.Text = dataTable.Rows(0)("TextPopis")
+        End If
 
         'ukládání názvu pokladních
         Dim conn2 As New OleDbConnection()
@@ -242,9 +248,9 @@ Public Class FiltrTiskPlateb
         ' and unique across the three group boxes; a duplicate makes SingleOrDefault throw.
         GroupBox1.Controls.OfType(Of Control).ToList().Union(GroupBox2.Controls.OfType(Of Control).ToList()).Union(GroupBox5.Controls.OfType(Of Control).ToList()).SingleOrDefault(Function(XX) XX.Tag = LokaceText).Focus()
 
-        ' Any other key leaves the tag as it is, so focus stays put; marking the key handled keeps
-        ' the control from also acting on it.
-        e.Handled = True
+        ' Any other key leaves the tag as it is, so focus stays put; only Enter and the arrows are
+        ' marked handled, so the control still acts on the other keys.
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

@@ -189,9 +189,8 @@ Public Class FiltrTiskSumare
                 NadpisSestavy = NadpisSestavy & " celoroční povolenky, "
             End If
             If RadioButtonD3.Checked = True Then
-                ' Short-term means no "1" anywhere from position 5 onward, not only a fifth
-                ' character other than "1".
-                SQLTiskSumare = SQLTiskSumare & " AND (InStr(5, Ulovky.Kupon, '1')=0)"
+                ' Short-term means a fifth character other than "1".
+                SQLTiskSumare = SQLTiskSumare & " AND (InStr(5, Ulovky.Kupon, '1')<>5)"
                 NadpisSestavy = NadpisSestavy & " krátkodobé povolenky, "
             End If
         End If
@@ -287,21 +286,19 @@ Public Class FiltrTiskSumare
             '3.ZÁKLAD
             '=========================================================================
             If RadioButtonDrzitelC2.Checked = True Then
-                ' The column suffix comes from Letopocet, not from the year chosen in
-                ' ComboBoxDataZaRok.
-                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & Letopocet & " = 'Děti'"
+                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & RokTisku & " = 'Děti'"
                 NadpisSestavy = NadpisSestavy & " děti, "
             End If
             If RadioButtonDrzitelC3.Checked = True Then
-                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & Letopocet & " = 'Dorost'"
+                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & RokTisku & " = 'Dorost'"
                 NadpisSestavy = NadpisSestavy & " dorost (mládež), "
             End If
             If RadioButtonDrzitelC4.Checked = True Then
-                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & Letopocet & " = 'Dospělí'"
+                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & RokTisku & " = 'Dospělí'"
                 NadpisSestavy = NadpisSestavy & " dospělí, "
             End If
             If RadioButtonDrzitelC5.Checked = True Then
-                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & Letopocet & " = 'Důchodci'"
+                SQLTiskSumare = SQLTiskSumare & " AND Cleni.VekovaSkupina" & RokTisku & " = 'Důchodci'"
                 NadpisSestavy = NadpisSestavy & " důchodci, "
             End If
 
@@ -343,8 +340,12 @@ Public Class FiltrTiskSumare
         'Nastavení výchoziho stavu
         '-------------------------------------------------------------------------
         ComboBoxObdobi.Text = "celý rok"
-        ' Defaults the data year to Letopocet. The list is sorted and fixed, running from 2014 to
-        ' 2025.
+        ' Defaults the data year to Letopocet. The list is sorted, running from 2014 to 2025; a
+        ' Letopocet that is not in it is added.
         ComboBoxDataZaRok.Text = Letopocet 'odpovídá químu roku
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
     End Sub
 End Class

@@ -14,6 +14,10 @@ Public Class FiltrUlovku
         If RadioButtonA2.Checked = True Then
             ' The first 10 characters of the entry are the zero-padded card number built in Load.
             ' A member must be selected, because empty text cannot convert to Long.
+            If Not Long.TryParse(Trim(Mid(Me.ComboBoxClen.Text, 1, 10)), Nothing) Then
+                MsgBox("Vyberte člena ze seznamu.")
+                Exit Sub
+            End If
             SQLUlovky = "SELECT * FROM Ulovky WHERE Rok = " & Letopocet & " AND IDClena = " & CType(Trim(Mid(Me.ComboBoxClen.Text, 1, 10)), Long)
         End If
 
@@ -24,6 +28,10 @@ Public Class FiltrUlovku
 
         ' This appends with AND, so it relies on one of the A options having set the WHERE clause.
         If RadioButtonB2.Checked = True Then
+            If Not Long.TryParse(Trim(Mid(Me.ComboBoxReviry.Text, 1, 6)), Nothing) Then
+                MsgBox("Vyberte revír ze seznamu.")
+                Exit Sub
+            End If
             SQLUlovky = SQLUlovky & " AND Ulovky.Revir = " & CType(Trim(Mid(Me.ComboBoxReviry.Text, 1, 6)), Long)
         End If
 

@@ -147,6 +147,7 @@ Partial Public Class Hlavni
             MyData.Fill(DataS)
         Catch ex As Exception
             MsgBox("Nepodařilo se odstranit staré záznamy připojení!" & vbNewLine & ex.ToString)
+            Exit Sub
         End Try
         MsgBox("Hotovo!")
     End Sub
@@ -246,6 +247,9 @@ Partial Public Class Hlavni
                     Try
                         decompressionStream.CopyTo(decompressedFileStream)
                     Catch ex As Exception
+                        decompressedFileStream.Close()
+                        File.Delete(newFileName)
+                        Throw
                     End Try
                 End Using
             End Using
@@ -274,7 +278,12 @@ Partial Public Class Hlavni
 
         Dim file As FileInfo
         For Each file In directory.GetFiles("Aktualizator.exe.gz")
-            Decompress(file)
+            Try
+                Decompress(file)
+            Catch ex As Exception
+                MsgBox("Nepodařilo se rozbalit aktualizátor programu...." & vbCr & ex.ToString)
+                Exit Sub
+            End Try
         Next
 
 
@@ -289,6 +298,7 @@ Partial Public Class Hlavni
             System.Diagnostics.Process.Start(AdresaSouboru & "Aktualizator.exe")
             End
         Catch ex As Exception
+            MsgBox("Nepodařilo se spustit aktualizátor programu...." & vbCr & ex.ToString)
         End Try
 
     End Sub

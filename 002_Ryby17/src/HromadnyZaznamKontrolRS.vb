@@ -47,6 +47,8 @@ Public Class HromadnyZaznamKontrolRS
                 BoxText.Clear()
                 Lbl.Text = ""
             End Try
+        Else
+            Lbl.Text = ""
         End If
 
     End Sub
@@ -195,7 +197,7 @@ Public Class HromadnyZaznamKontrolRS
 
         GroupBox2.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = ControlFocuses).Focus()
 
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Return Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

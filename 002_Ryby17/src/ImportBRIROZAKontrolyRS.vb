@@ -58,6 +58,7 @@ Public Class ImportBRIROZAKontrolyRS
                 Exit Sub
             Catch ex As Exception
                 MsgBox("Nepodařilo se vytvořit zálohu databáze!" & vbCr & ex.ToString)
+                Exit Sub
             End Try
         End If
         Button1.Visible = False
@@ -79,11 +80,12 @@ Public Class ImportBRIROZAKontrolyRS
         HledaneText = ""
         For i = 0 To dataTable2.Rows.Count - 1
             If HledaneText <> "" Then HledaneText = HledaneText & " OR "
-            ' This adds one positional placeholder per warden in CiselnikRS. CiselnikRS needs at
-            ' least one row, or the OR group is left empty.
+            ' This adds one positional placeholder per warden in CiselnikRS. An empty CiselnikRS
+            ' gives a condition that matches no rows.
             HledaneText = HledaneText & "CisloRS = ?"
             HodnotyRS.Add(dataTable2.Rows(i).Item("CisloRS"))
         Next
+        If HledaneText = "" Then HledaneText = "1 = 0"
 
         ' Imported rows carry IDClena 999999999, so existing ones for this year suggest an earlier
         ' import. This adapter's table also receives the new rows.
@@ -143,6 +145,8 @@ Public Class ImportBRIROZAKontrolyRS
             dataAdapter2.Update(myDataSet, "KontrolyRS")
         Catch ex As Exception
             MsgBox("Nepodařilo se uložit data!" & vbCr & vbLf & ex.ToString)
+            Me.Close()
+            Exit Sub
         End Try
         LabelZbyva.Text = 0
         LabelZbyva.Refresh()

@@ -31,7 +31,7 @@ Public Class ImportBRIROZAUlovkyCelosvazoveVlastni
                 End If
             Catch ex As Exception
                 MsgBox("Nepodařilo se vytvořit zálohu databáze!" & vbCr & ex.ToString)
-
+                Exit Sub
             End Try
 
         End If
@@ -235,6 +235,8 @@ Public Class ImportBRIROZAUlovkyCelosvazoveVlastni
             LabelZbyva.Refresh()
         Catch ex As Exception
             MsgBox("Nepodařilo se uložit načtené záznamy úlovků z celosvazových povolenek vydaných vlastní MO..." & vbNewLine & ex.ToString)
+            Me.Close()
+            Exit Sub
         End Try
 
 

@@ -16,7 +16,6 @@ Public Class ImportBRIROZAUlovkyReviryCiziPovolenky
         ' Answering Yes only makes the backup and ends the method. Importing needs another click
         ' answered No.
         If MsgBox("Před touto operací doporučujeme provést zálohu dat. Chcete ji provést?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Me.Close()
             Try
                 SaveFileDialog1.FileName = "Data17.mdb"
                 SaveFileDialog1.Title = "Žáloha databáze"
@@ -31,6 +30,7 @@ Public Class ImportBRIROZAUlovkyReviryCiziPovolenky
                 End If
             Catch nnn As Exception
                 MsgBox("Nepodařilo se vytvořit zálohu databáze!" + vbCr + nnn.ToString)
+                Exit Sub
             End Try
         Else
         End If
@@ -184,13 +184,14 @@ Public Class ImportBRIROZAUlovkyReviryCiziPovolenky
             RowUpravaTabPovolenky.Item("CelkemKG") = Format(DataTabMO.Rows(PorovnaniPovolenek).Item("CelkemKG"), "0.00")
             ReadUlovkyDset.Tables("Ulovky").Rows.Add(RowUpravaTabPovolenky)
         Next
-        ' A failed save is only reported, and "Hotovo" is still shown afterwards.
         Try
             ReadUlovkyTab.Update(ReadUlovkyDset, "Ulovky") 'nahrani datasetu do souboru
             LabelZbyvavMO.Text = "uloženo"
             LabelZbyvavMO.Refresh()
         Catch nnn As Exception
             MsgBox("Nepodařilo se uložit načtené záznamy úlovků z povolenek vydaných jinou MO..." + vbCrLf + nnn.ToString)
+            Me.Close()
+            Exit Sub
         End Try
         MsgBox("Hotovo")
         Me.Close()

@@ -2,6 +2,7 @@ Imports System.Data.OleDb
 Public Class KarnaOpatreniDetail
 
     Private TempKarnaOpatreniDataTable As New KartyClenuDataSet.KarnaOpatreniDataTable
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push an unfinished text box edit into the row; without them the
@@ -22,6 +23,7 @@ Public Class KarnaOpatreniDetail
                 "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
@@ -34,14 +36,18 @@ Public Class KarnaOpatreniDetail
     End Function
 
     Private Function GetCurrentRowInDB(ByVal RowWithError As KartyClenuDataSet.KarnaOpatreniRow) As KartyClenuDataSet.KarnaOpatreniRow
-        KarnaOpatreniTableAdapter.Fill(TempKarnaOpatreniDataTable)
+        Dim radkyVDatabazi As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM KarnaOpatreni WHERE IDClena = ? ORDER BY Datum DESC", KarnaOpatreniTableAdapter.Connection)
+        radkyVDatabazi.SelectCommand.Parameters.AddWithValue("IDClena", HledanyClenID)
+        TempKarnaOpatreniDataTable.Clear()
+        radkyVDatabazi.Fill(TempKarnaOpatreniDataTable)
         ' Returns Nothing if the row was deleted from the database meanwhile.
-        Return TempKarnaOpatreniDataTable.FindByID(RowWithError.ID)
+        Return TempKarnaOpatreniDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
     End Function
 
     Private Function GetRowData(ByVal custRow As KartyClenuDataSet.KarnaOpatreniRow, ByVal RowVersion As DataRowVersion) As String
         Dim RowString As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return RowString
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             RowString &= custRow(i, RowVersion).ToString() & " "
         Next
         Return RowString
@@ -64,7 +70,6 @@ Public Class KarnaOpatreniDetail
     Private Sub ZavriTo()
         Me.Validate()
         KarnaOpatreniBindingSource.EndEdit()
-        ' The form closes whatever the answer or the outcome of the save.
         If KartyClenuDataSet.HasChanges Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 UpdateDatabase()
@@ -108,7 +113,9 @@ Public Class KarnaOpatreniDetail
 
 
     Private Sub KarnaOpatreniDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     ''' <summary>
@@ -133,6 +140,8 @@ Public Class KarnaOpatreniDetail
                 Else
                     cislo -= 1
                 End If
+            Case Else
+                Exit Sub
         End Select
         Dim dalsiPrvek As Control = GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = cislo)
         dalsiPrvek.Focus()

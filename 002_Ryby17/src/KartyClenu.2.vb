@@ -119,8 +119,11 @@ Partial Public Class KartyClenu
     Private Function GetCurrentRowInDB(ByVal RowWithError As KartyClenuDataSet.CleniRow) As KartyClenuDataSet.CleniRow ' Create a temporary table. TempCleniDataTable is a class-scope variable. '
         ' Refilling loads the values stored now, and FindByID looks up the conflicting row by its
         ' primary key.
-        CleniTableAdapter.Fill(TempCleniDataTable)
-        Return TempCleniDataTable.FindByID(RowWithError.ID)
+        ' The form's own query, so the merge brings in no cards its filter left out.
+        TempCleniDataTable.Clear()
+        Dim radkyVDatabazi As New OleDbDataAdapter(SQLKartyClenu, CleniTableAdapter.Connection)
+        radkyVDatabazi.Fill(TempCleniDataTable)
+        Return TempCleniDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
     End Function
 
     ''' <summary>
@@ -129,7 +132,8 @@ Partial Public Class KartyClenu
     ''' </summary>
     Private Function GetRowData(ByVal custRow As KartyClenuDataSet.CleniRow, ByVal RowVersion As DataRowVersion) As String
         Dim TempStr As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1 Step 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return TempStr
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1 Step 1
             TempStr = TempStr & custRow(i, RowVersion).ToString & " "
         Next
         Return TempStr
@@ -151,20 +155,25 @@ Partial Public Class KartyClenu
         End Select
     End Sub
 
+    Private ZavreniZruseno As Boolean
+
     Private Sub ZavriTo()
         ' EndEdit runs before HasChanges so that an edit still open in a control counts as a
         ' change.
+        ZavreniZruseno = False
         Me.Validate()
         Me.CleniBindingSource.EndEdit()
         If Me.KartyClenuDataSet.HasChanges() Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 UpdateDatabase()
+                ZavreniZruseno = Me.KartyClenuDataSet.Cleni.GetChanges() IsNot Nothing
             End If
         End If
     End Sub
 
     Private Sub KartyClenu_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ZavriTo()
+        If ZavreniZruseno Then e.Cancel = True
     End Sub
 
     Private Sub CleniBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles CleniBindingNavigatorSaveItem.Click

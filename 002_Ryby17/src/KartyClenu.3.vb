@@ -80,6 +80,7 @@ Partial Public Class KartyClenu
     Private Sub FiltrSmartToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles FiltrSmartToolStripMenuItem1.Click
 
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrClenuSmart.Show()
 
     End Sub
@@ -87,16 +88,16 @@ Partial Public Class KartyClenu
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
 
         Try
-            ' The table is indexed by the binding source position, which assumes the binding
-            ' source is neither sorted nor filtered. A card that is not saved yet, or a position
+            ' The current row is read through the binding source view, so removed cards, sorting
+            ' and filtering do not shift it. A card that is not saved yet, or a position
             ' of -1, ends in the Catch and the dialog is not opened.
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView)("Legitimace")
             ' The text has the form "Legitimace, TitulPred Jmeno Prijmeni, TitulZa" and is set
             ' before the modal dialog opens.
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace") & ", " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulPred") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Jmeno") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulZa")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ", " &
+                CType(CleniBindingSource.Current, DataRowView)("TitulPred") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Jmeno") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView)("TitulZa")
         Catch ex As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -107,11 +108,11 @@ Partial Public Class KartyClenu
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
 
         Try
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace") & ", " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulPred") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Jmeno") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView)("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ", " &
+                CType(CleniBindingSource.Current, DataRowView)("TitulPred") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Jmeno") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView)("TitulZa")
         Catch ex As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -121,11 +122,11 @@ Partial Public Class KartyClenu
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Try
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace") & ", " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulPred") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Jmeno") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView)("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ", " &
+                CType(CleniBindingSource.Current, DataRowView)("TitulPred") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Jmeno") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView)("TitulZa")
         Catch ex As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -136,11 +137,11 @@ Partial Public Class KartyClenu
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Try
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace") & ", " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulPred") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Jmeno") & " " &
-                KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView)("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ", " &
+                CType(CleniBindingSource.Current, DataRowView)("TitulPred") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Jmeno") & " " &
+                CType(CleniBindingSource.Current, DataRowView)("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView)("TitulZa")
         Catch ex As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -195,7 +196,7 @@ Partial Public Class KartyClenu
             LabelCelkemHodin.Text = Format(dbHodin, "0.00")
             ' The category is read from the column for the year in Letopocet and compared as exact
             ' text.
-            Dim AktualniPovinnost = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("BrigadniOmezeni" & Letopocet)
+            Dim AktualniPovinnost = CType(CleniBindingSource.Current, DataRowView)("BrigadniOmezeni" & Letopocet)
             ' A category matching none of these leaves LabelPovinnost from the previous member.
             If AktualniPovinnost = "Žádné" Then
                 LabelPovinnost.Text = Format(BrigadyZadne, "0.00")

@@ -13,12 +13,12 @@ Partial Public Class KartyClenu
         Try
             ' Any exception while reading the current row is treated as a card that was never
             ' saved. The dialog is opened only after both shared values are set.
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Legitimace") & ", " _
-            & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulPred") & " " _
-            & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Jmeno") & " " _
-            & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("Prijmeni") & ", " _
-            & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position)("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView)("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ", " _
+            & CType(CleniBindingSource.Current, DataRowView)("TitulPred") & " " _
+            & CType(CleniBindingSource.Current, DataRowView)("Jmeno") & " " _
+            & CType(CleniBindingSource.Current, DataRowView)("Prijmeni") & ", " _
+            & CType(CleniBindingSource.Current, DataRowView)("TitulZa")
         Catch ex As Exception
             MsgBox("Nelze otevřít formulář pro editaci vrácení výkazu úlovků a docházek člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -169,13 +169,13 @@ Partial Public Class KartyClenu
         ' Each value from 10 to 54 must sit on exactly one collected control. A duplicate makes
         ' SingleOrDefault throw, and a gap leaves Nothing, so Focus throws.
         CoUZaSkupiny.SingleOrDefault(Function(XX) XX.Tag = PosunFocusu).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
     Private Sub BlokujZmenuComboBox_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) _
         Handles StavClenstvi2025ComboBox.KeyPress, StavClenstvi2024ComboBox.KeyPress, StavClenstvi2023ComboBox.KeyPress, StavClenstvi2022ComboBox.KeyPress, StavClenstvi2021ComboBox.KeyPress,
         StavClenstvi2020ComboBox.KeyPress, StavClenstvi2019ComboBox.KeyPress, VekovaSkupina2025ComboBox.KeyPress, VekovaSkupina2024ComboBox.KeyPress, VekovaSkupina2023ComboBox.KeyPress,
         VekovaSkupina2022ComboBox.KeyPress, VekovaSkupina2021ComboBox.KeyPress, VekovaSkupina2020ComboBox.KeyPress, VekovaSkupina2019ComboBox.KeyPress, Skupina2025ComboBox.KeyPress,
-        Skupina2024ComboBox.KeyPress, Skupina2023ComboBox.KeyPress, Skupina2021ComboBox.KeyPress, Skupina2020ComboBox.KeyPress, Skupina2019ComboBox.KeyPress,
+        Skupina2024ComboBox.KeyPress, Skupina2023ComboBox.KeyPress, Skupina2022ComboBox.KeyPress, Skupina2021ComboBox.KeyPress, Skupina2020ComboBox.KeyPress, Skupina2019ComboBox.KeyPress,
         BrigadniOmezeni2025ComboBox.KeyPress, BrigadniOmezeni2024ComboBox.KeyPress, BrigadniOmezeni2023ComboBox.KeyPress, BrigadniOmezeni2022ComboBox.KeyPress,
         BrigadniOmezeni2021ComboBox.KeyPress, BrigadniOmezeni2020ComboBox.KeyPress, BrigadniOmezeni2019ComboBox.KeyPress
         ' Typed characters are discarded, so these dropdowns change only by picking from the list.

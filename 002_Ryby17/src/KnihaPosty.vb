@@ -19,12 +19,15 @@ Public Class KnihaPosty
             ProcessDialogResult(Response)
 
         Catch generalException As System.Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & generalException.ToString)
         End Try
 
     End Sub
 
     Private TempPostaDataTable As New PostaDataSet.PostaDataTable
+
+    Private UlozeniSelhalo As Boolean
 
     Private Function CreateMessage(ByVal cr As PostaDataSet.PostaRow) As String
         CreateMessage = "Aktuální stav databáze: " _
@@ -35,21 +38,26 @@ Public Class KnihaPosty
                     & GetRowData(cr, DataRowVersion.Original) _
                     & vbCrLf _
                     & "Požadovaná změna: " _
-                    & GetRowData(cr, DataRowVersion.Current) _
+                    & If(cr.RowState = DataRowState.Deleted, "", GetRowData(cr, DataRowVersion.Current)) _
                     & vbCrLf _
                     & "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
 
     Private Function GetCurrentRowInDB(ByVal RowWithError As PostaDataSet.PostaRow) As PostaDataSet.PostaRow
-        ' TempPostaDataTable is refilled from the database on every conflict and keeps the fresh
-        ' rows for the merge in ProcessDialogResult.
-        PostaTableAdapter.Fill(TempPostaDataTable)
-        GetCurrentRowInDB = TempPostaDataTable.FindByID(RowWithError.ID)
+        ' TempPostaDataTable is refilled with the form's own query on every conflict and keeps the
+        ' fresh rows for the merge in ProcessDialogResult, so no filtered-out letters come in.
+        TempPostaDataTable.Clear()
+        Dim PostaAdapterTemp As New OleDb.OleDbDataAdapter(SQLPosta, PostaTableAdapter.Connection)
+        PostaAdapterTemp.Fill(TempPostaDataTable)
+        GetCurrentRowInDB = TempPostaDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
     End Function
 
     Private Function GetRowData(ByVal custRow As PostaDataSet.PostaRow, ByVal RowVersion As DataRowVersion) As String
         Dim tempString As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing Then
+            Return "(záznam byl z databáze odstraněn)"
+        End If
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             tempString &= custRow(i, RowVersion).ToString & " "
         Next
         GetRowData = tempString
@@ -139,11 +147,14 @@ Public Class KnihaPosty
     Private Sub FiltrToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrToolStripMenuItem.Click
         ' Close raises FormClosing, which offers to save before the filter form appears.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrPosty.Show()
     End Sub
 
     Private Sub KnihaPosty_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub PohybFocusu(sender As Object, e As KeyEventArgs) Handles Adresa1TextBox.KeyDown, Adresa2TextBox.KeyDown, Adresa3TextBox.KeyDown, Adresa4TextBox.KeyDown, ArchivCisloTextBox.KeyDown, CJNaseTextBox.KeyDown, CJVaseTextBox.KeyDown, DorucenoTextBox.KeyDown, ObsahTextBox.KeyDown, OsobaTextBox.KeyDown, PostovneTextBox.KeyDown, PSCTextBox.KeyDown, RokSkartaceTextBox.KeyDown, TerminVyrizeniTextBox.KeyDown, ZpusobDoruceniComboBox.KeyDown
@@ -178,12 +189,12 @@ Public Class KnihaPosty
         ' SingleOrDefault throws.
         SeznamPrvku.SingleOrDefault(Function(XX) XX.Tag = Octis1).Focus()
 
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 
     Private Sub TisknoutAdresuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TisknoutAdresuToolStripMenuItem.Click
-        ' Without this check, Rows(Position) would fail on an empty table.
-        If Me.PostaDataSet.Posta.Rows.Count = 0 Then
+        ' Without this check, Current would be Nothing when no record is shown.
+        If Me.PostaBindingSource.Current Is Nothing Then
             MsgBox("Není dostupná žádná adresa pro tisk!")
             Exit Sub
         End If
@@ -193,7 +204,7 @@ Public Class KnihaPosty
                        & Trim(Adresa3TextBox.Text) & Chr(13) & Chr(10) _
                        & Trim(Adresa4TextBox.Text) & Chr(13) & Chr(10) _
                        & Trim(PSCTextBox.Text)
-        SQLTiskAdresy = "SELECT (Adresa1 & CHR(13) & CHR(10) & Adresa2 & CHR(13) & CHR(10) & Adresa3 & CHR(13) & CHR(10) & Adresa4 & CHR(13) & CHR(10) & PSC) AS AdresaDoruceni FROM Posta WHERE ID = " & Me.PostaDataSet.Posta.Rows(Me.PostaBindingSource.Position).Item("ID")
+        SQLTiskAdresy = "SELECT (Adresa1 & CHR(13) & CHR(10) & Adresa2 & CHR(13) & CHR(10) & Adresa3 & CHR(13) & CHR(10) & Adresa4 & CHR(13) & CHR(10) & PSC) AS AdresaDoruceni FROM Posta WHERE ID = " & CType(Me.PostaBindingSource.Current, DataRowView).Item("ID")
         VolbaObalky.Show()
 
     End Sub

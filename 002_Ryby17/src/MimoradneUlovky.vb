@@ -1,5 +1,6 @@
 Public Class MimoradneUlovky
     Private TempMimoradneUlovkyDataTable As New MimoradneUlovkyDataSet.MimoradneUlovkyDataTable
+    Private UlozeniSelhalo As Boolean
 
     ''' <summary>
     ''' Writing the focused control (Mono's Validate does nothing) and EndEdit push any pending
@@ -21,7 +22,8 @@ Public Class MimoradneUlovky
             Dim response As DialogResult = MessageBox.Show(CreateMessage(ex.Row), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & Chr(13) & ex.Message)
         End Try
     End Sub
 
@@ -36,14 +38,18 @@ Public Class MimoradneUlovky
     End Function
 
     ''' <summary>
-    ''' Refills the whole temp table from the database to read the row as it is now.
+    ''' Refills the temp table with the form's own query to read the row as it is now, so the
+    ''' merge brings in no catches the filter left out.
     ''' </summary>
     Private Function GetCurrentRowInDB(ByVal RowWithError As MimoradneUlovkyDataSet.MimoradneUlovkyRow) As MimoradneUlovkyDataSet.MimoradneUlovkyRow
 
-        ' Call the Fill method for a temp table.
-        MimoradneUlovkyTableAdapter.Fill(TempMimoradneUlovkyDataTable)
+        TempMimoradneUlovkyDataTable.Clear()
+        Dim da As New OleDb.OleDbDataAdapter(SQLMimoradneUlovky, MimoradneUlovkyTableAdapter.Connection)
+        da.Fill(TempMimoradneUlovkyDataTable)
 
-        Return TempMimoradneUlovkyDataTable.FindByID(RowWithError.ID)
+        ' A row deleted locally has only its original version.
+        Dim verze As DataRowVersion = If(RowWithError.HasVersion(DataRowVersion.Original), DataRowVersion.Original, DataRowVersion.Default)
+        Return TempMimoradneUlovkyDataTable.FindByID(RowWithError("ID", verze))
     End Function
 
     ''' <summary>
@@ -53,7 +59,8 @@ Public Class MimoradneUlovky
     Private Function GetRowData(ByVal custRow As MimoradneUlovkyDataSet.MimoradneUlovkyRow, _
                     ByVal RowVersion As DataRowVersion) As String
         Dim S As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return "(záznam neexistuje)"
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             S &= custRow(i, RowVersion).ToString() & " "
         Next
         Return S
@@ -74,7 +81,7 @@ Public Class MimoradneUlovky
     End Sub
 
     ''' <summary>
-    ''' The form closes whatever the answer or the result of the save.
+    ''' Answering No closes the form without saving; a failed save keeps it open.
     ''' </summary>
     Private Sub ZavriTo()
         Me.Validate()
@@ -87,7 +94,9 @@ Public Class MimoradneUlovky
     End Sub
 
     Private Sub CiselnikMajetkuSkupiny_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub MimoradneUlovkyBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles MimoradneUlovkyBindingNavigatorSaveItem.Click
@@ -169,6 +178,8 @@ Public Class MimoradneUlovky
                 Else
                     cn -= 1
                 End If
+            Case Else
+                Exit Sub
         End Select
         ''Predávání focusu načtením
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = cn).Focus()

@@ -160,6 +160,10 @@ Module Module1
         AdapterZdroj = New System.Data.OleDb.OleDbDataAdapter(SQLString, ConnectOledb)
         DataTableZdroj = New DataTable
         AdapterZdroj.Fill(DataTableZdroj)
+        If DataTableZdroj.Rows.Count = 0 Then
+            SmazaniDat()
+            Exit Sub
+        End If
 
         ' A year with no brigade records shows as zero. Format with "0.00" rounds to two decimals
         ' and uses the current culture's decimal separator. For example, 7.5 shows as "7,50" under

@@ -32,16 +32,21 @@ Public Class NactiHostaPovolenky
         ' Cell indexes follow the designer column order: 0 Drzitel, 1 Adresa, 2 DatumNarozeni, 3
         ' ZMO, 4 Legitimace, 5 ListekCislo, 6 ListekVydal, 7 ListekPlatnost; reordering the
         ' columns changes what each box receives.
-        VydejHostovskePovolenky.TextBox1.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(0).Value
-        VydejHostovskePovolenky.TextBox2.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(4).Value
-        VydejHostovskePovolenky.TextBox3.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(1).Value
-        VydejHostovskePovolenky.TextBox4.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(2).Value
-        VydejHostovskePovolenky.TextBox5.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(3).Value
-        VydejHostovskePovolenky.TextBox6.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(5).Value
-        VydejHostovskePovolenky.TextBox7.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(7).Value
-        VydejHostovskePovolenky.TextBox8.Text = PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(6).Value
+        VydejHostovskePovolenky.TextBox1.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(0).Value)
+        VydejHostovskePovolenky.TextBox2.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(4).Value)
+        VydejHostovskePovolenky.TextBox3.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(1).Value)
+        VydejHostovskePovolenky.TextBox4.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(2).Value)
+        VydejHostovskePovolenky.TextBox5.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(3).Value)
+        VydejHostovskePovolenky.TextBox6.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(5).Value)
+        VydejHostovskePovolenky.TextBox7.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(7).Value)
+        VydejHostovskePovolenky.TextBox8.Text = TextBunky(PovolenkyDataGridView.Rows(PovolenkyDataGridView.CurrentRow.Index).Cells(6).Value)
         Me.Close()
 
     End Sub
+
+    Private Function TextBunky(Hodnota As Object) As String
+        If IsDBNull(Hodnota) Then Return ""
+        Return CStr(Hodnota)
+    End Function
 
 End Class

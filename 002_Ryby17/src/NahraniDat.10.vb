@@ -48,7 +48,7 @@ Partial Public Class NahraniDat
                 ' Rows match on Skupina alone. Each source row scans the whole target table, so
                 ' the work grows with the product of both row counts. Rows already present are
                 ' never changed.
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("Skupina") = novaTabulka2.Rows(poradi1).Item("Skupina") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Skupina"), novaTabulka2.Rows(poradi1).Item("Skupina")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -61,10 +61,11 @@ Partial Public Class NahraniDat
                     ' external file are not added twice.
                     novaData1.Tables(Tabulka).Rows.Add(novyRadek)
                     ' Update writes the pending row to the club's database at once. If it throws,
-                    ' the empty Catch skips the row and it is not counted in PocetImportovano.
+                    ' the Catch drops the row and it is not counted in PocetImportovano.
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -96,7 +97,7 @@ Partial Public Class NahraniDat
         For poradi1 = 0 To novaTabulka2.Rows.Count - 1
             kontrola = 0
             For poradi2 = 0 To novaData1.Tables(Tabulka).Rows.Count - 1
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("Osoba") = novaTabulka2.Rows(poradi1).Item("Osoba") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Osoba"), novaTabulka2.Rows(poradi1).Item("Osoba")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -106,6 +107,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -136,7 +138,7 @@ Partial Public Class NahraniDat
         For poradi1 = 0 To novaTabulka2.Rows.Count - 1
             kontrola = 0
             For poradi2 = 0 To novaData1.Tables(Tabulka).Rows.Count - 1
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("Misto") = novaTabulka2.Rows(poradi1).Item("Misto") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Misto"), novaTabulka2.Rows(poradi1).Item("Misto")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -146,6 +148,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -176,7 +179,7 @@ Partial Public Class NahraniDat
         For poradi1 = 0 To novaTabulka2.Rows.Count - 1
             kontrola = 0
             For poradi2 = 0 To novaData1.Tables(Tabulka).Rows.Count - 1
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("CisloRS") = novaTabulka2.Rows(poradi1).Item("CisloRS") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("CisloRS"), novaTabulka2.Rows(poradi1).Item("CisloRS")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -194,6 +197,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -227,10 +231,10 @@ Partial Public Class NahraniDat
                 ' A row matches only when TextPopis, Castka, Pohyb and PlatnostRok are all equal.
                 ' The same TextPopis with another Castka or PlatnostRok is added as a new row. And
                 ' evaluates all four comparisons, with no short-circuit.
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("TextPopis") = novaTabulka2.Rows(poradi1).Item("TextPopis") And
-                    novaData1.Tables(Tabulka).Rows(poradi2).Item("Castka") = novaTabulka2.Rows(poradi1).Item("Castka") And
-                    novaData1.Tables(Tabulka).Rows(poradi2).Item("Pohyb") = novaTabulka2.Rows(poradi1).Item("Pohyb") And
-                    novaData1.Tables(Tabulka).Rows(poradi2).Item("PlatnostRok") = novaTabulka2.Rows(poradi1).Item("PlatnostRok") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("TextPopis"), novaTabulka2.Rows(poradi1).Item("TextPopis")) And
+                    StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Castka"), novaTabulka2.Rows(poradi1).Item("Castka")) And
+                    StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Pohyb"), novaTabulka2.Rows(poradi1).Item("Pohyb")) And
+                    StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("PlatnostRok"), novaTabulka2.Rows(poradi1).Item("PlatnostRok")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -243,6 +247,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -273,7 +278,7 @@ Partial Public Class NahraniDat
         For poradi1 = 0 To novaTabulka2.Rows.Count - 1
             kontrola = 0
             For poradi2 = 0 To novaData1.Tables(Tabulka).Rows.Count - 1
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("SkupinaClenu") = novaTabulka2.Rows(poradi1).Item("SkupinaClenu") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("SkupinaClenu"), novaTabulka2.Rows(poradi1).Item("SkupinaClenu")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -283,6 +288,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -313,7 +319,7 @@ Partial Public Class NahraniDat
         For poradi1 = 0 To novaTabulka2.Rows.Count - 1
             kontrola = 0
             For poradi2 = 0 To novaData1.Tables(Tabulka).Rows.Count - 1
-                If novaData1.Tables(Tabulka).Rows(poradi2).Item("Urad") = novaTabulka2.Rows(poradi1).Item("Urad") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables(Tabulka).Rows(poradi2).Item("Urad"), novaTabulka2.Rows(poradi1).Item("Urad")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables(Tabulka).NewRow
@@ -323,6 +329,7 @@ Partial Public Class NahraniDat
                     tabulkaDotaz1.Update(novaData1, Tabulka)
                     PocetImportovano += 1
                 Catch ex As Exception
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables(Tabulka).Rows.Remove(novyRadek)
                 End Try
             End If
         Next
@@ -364,7 +371,7 @@ Partial Public Class NahraniDat
                 ' A payment counts as existing when TextPopis, IDClena, Datum and CastkaPrijem all
                 ' match. CastkaVydej and the other columns are not compared, so two payments that
                 ' differ only there are treated as one.
-                If novaData1.Tables("Platby").Rows(poradi2).Item("TextPopis") = novaTabulka2.Rows(poradi1).Item("TextPopis") And novaData1.Tables("Platby").Rows(poradi2).Item("IDClena") = novaTabulka2.Rows(poradi1).Item("IDClena") And novaData1.Tables("Platby").Rows(poradi2).Item("Datum") = novaTabulka2.Rows(poradi1).Item("Datum") And novaData1.Tables("Platby").Rows(poradi2).Item("CastkaPrijem") = novaTabulka2.Rows(poradi1).Item("CastkaPrijem") Then kontrola = 1 : Exit For
+                If StejneHodnoty(novaData1.Tables("Platby").Rows(poradi2).Item("TextPopis"), novaTabulka2.Rows(poradi1).Item("TextPopis")) And StejneHodnoty(novaData1.Tables("Platby").Rows(poradi2).Item("IDClena"), novaTabulka2.Rows(poradi1).Item("IDClena")) And StejneHodnoty(novaData1.Tables("Platby").Rows(poradi2).Item("Datum"), novaTabulka2.Rows(poradi1).Item("Datum")) And StejneHodnoty(novaData1.Tables("Platby").Rows(poradi2).Item("CastkaPrijem"), novaTabulka2.Rows(poradi1).Item("CastkaPrijem")) Then kontrola = 1 : Exit For
             Next
             If kontrola = 0 Then
                 novyRadek = novaData1.Tables("Platby").NewRow
@@ -387,6 +394,7 @@ Partial Public Class NahraniDat
                 Catch ex As Exception
                     ' A failed payment insert is shown with the full exception text. The loop then
                     ' goes on and the row is not counted.
+                    If novyRadek.RowState <> DataRowState.Detached Then novaData1.Tables("Platby").Rows.Remove(novyRadek)
                     MsgBox(ex.ToString)
                 End Try
             End If
@@ -394,4 +402,8 @@ Partial Public Class NahraniDat
         TextBox1.Text = TextBox1.Text & vbNewLine & "Platby - doplněno " & PocetImportovano & " záznamů"
         TextBox1.Refresh()
     End Sub
+    Private Function StejneHodnoty(ByVal a As Object, ByVal b As Object) As Boolean
+        If IsDBNull(a) OrElse IsDBNull(b) Then Return IsDBNull(a) AndAlso IsDBNull(b)
+        Return CBool(a = b)
+    End Function
 End Class

@@ -67,7 +67,7 @@ Partial Public Class NahraniDat
                 ' RybaKS is not part of the key. An external row that differs only in RybaKS
                 ' counts as present, and the main row is not updated. The And operator does not
                 ' short-circuit, so all five comparisons run.
-                If kontrola.Tables(stringTabulka).Rows(i)("Rok") = data.Rows(n)("Rok") And kontrola.Tables(stringTabulka).Rows(i)("Revir") = data.Rows(n)("Revir") And kontrola.Tables(stringTabulka).Rows(i)("Podrevir") = data.Rows(n)("Podrevir") And kontrola.Tables(stringTabulka).Rows(i)("Ryba") = data.Rows(n)("Ryba") And kontrola.Tables(stringTabulka).Rows(i)("Vek") = data.Rows(n)("Vek") Then
+                If StejneHodnoty(kontrola.Tables(stringTabulka).Rows(i)("Rok"), data.Rows(n)("Rok")) And StejneHodnoty(kontrola.Tables(stringTabulka).Rows(i)("Revir"), data.Rows(n)("Revir")) And StejneHodnoty(kontrola.Tables(stringTabulka).Rows(i)("Podrevir"), data.Rows(n)("Podrevir")) And StejneHodnoty(kontrola.Tables(stringTabulka).Rows(i)("Ryba"), data.Rows(n)("Ryba")) And StejneHodnoty(kontrola.Tables(stringTabulka).Rows(i)("Vek"), data.Rows(n)("Vek")) Then
                     z = 1
                     Exit For
                 End If
@@ -90,7 +90,8 @@ Partial Public Class NahraniDat
                     adapterH.Update(kontrola, stringTabulka)
                     pocetNacteno = pocetNacteno + 1
                 Catch ex As Exception
-
+                    If radek.RowState = DataRowState.Added Then radek.RejectChanges()
+                    TextBox1.Text = TextBox1.Text & vbCrLf & "Zarybňovací plány - záznam nenačten: " & ex.Message
                 End Try
             End If
         Next
@@ -144,7 +145,7 @@ Partial Public Class NahraniDat
         For n = 0 To data.Rows.Count - 1
             z = 0
             For i = 0 To kontrola.Tables(stringTabulka).Rows.Count - 1
-                If kontrola.Tables(stringTabulka).Rows(i)("Adresa1") = data.Rows(n)("Adresa1") And kontrola.Tables(stringTabulka).Rows(i)("Doruceno") = data.Rows(n)("Doruceno") And kontrola.Tables(stringTabulka).Rows(i)("CJNase") = data.Rows(n)("CJNase") Then
+                If Object.Equals(kontrola.Tables(stringTabulka).Rows(i)("Adresa1"), data.Rows(n)("Adresa1")) And Object.Equals(kontrola.Tables(stringTabulka).Rows(i)("Doruceno"), data.Rows(n)("Doruceno")) And Object.Equals(kontrola.Tables(stringTabulka).Rows(i)("CJNase"), data.Rows(n)("CJNase")) Then
                     z = 1
                     Exit For
                 End If
@@ -178,7 +179,8 @@ Partial Public Class NahraniDat
                     adapterH.Update(kontrola, stringTabulka)
                     pocetNacteno = pocetNacteno + 1
                 Catch ex As Exception
-
+                    If radek.RowState = DataRowState.Added Then radek.RejectChanges()
+                    TextBox1.Text = TextBox1.Text & vbCrLf & "Pošta - záznam nenačten: " & ex.Message
                 End Try
             End If
         Next

@@ -5,7 +5,7 @@ Partial Public Class NahraniDat
 
     ''' <summary>
     ''' Replaces the local work shifts of year Letopocet with those from the external file. Order:
-    ''' delete local rows of the year, load the empty local table, read the source rows, then insert
+    ''' read the source rows, delete local rows of the year, load the empty local table, then insert
     ''' one by one.
     ''' </summary>
     Private Sub NahrajBrigady()
@@ -39,6 +39,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' The DELETE is sent through Fill only so that it executes. It returns no rows, so the
         ' DataSet filled here stays empty and is replaced on the next lines. Only this year's rows
         ' are removed, so work shifts from other years stay in the local table.
@@ -52,10 +56,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, "Brigady")
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         ' The command builder derives its INSERT from the adapter's SELECT. It must be tied to the
         ' reassigned SELECT adapter, not the DELETE one created first.
@@ -93,6 +93,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables("Brigady").RejectChanges()
             End Try
         Next i
         ' Pocitadlo is the number of rows actually inserted, not the number read from the source.
@@ -134,6 +135,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Without a WHERE this empties the local table completely before the copy.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -142,10 +147,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, JmenoTabulky)
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         ' Built from the SELECT adapter so the generated INSERT matches the local table's columns.
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
@@ -171,6 +172,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables(JmenoTabulky).RejectChanges()
             End Try
         Next i
         TextBox1.Text = TextBox1.Text & vbNewLine & "Kárná opatření - načteno " & Pocitadlo & " záznamů"
@@ -204,6 +206,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM KontrolyRS WHERE Rok = " & Letopocet, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Removes only this year's local inspections.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM KontrolyRS WHERE Rok = " & Letopocet, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -212,10 +218,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM KontrolyRS WHERE Rok = " & Letopocet, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, "KontrolyRS")
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM KontrolyRS WHERE Rok = " & Letopocet, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -237,6 +239,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables("KontrolyRS").RejectChanges()
             End Try
         Next i
         ' The year is included in the message because only that year was replaced.
@@ -276,6 +279,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Empties the local property table for all years.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -284,10 +291,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, JmenoTabulky)
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -312,6 +315,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables(JmenoTabulky).RejectChanges()
             End Try
         Next i
         TextBox1.Text = TextBox1.Text & vbNewLine & "Majetek - načteno " & Pocitadlo & " záznamů"
@@ -349,6 +353,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Empties the local catch table for all years.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -357,10 +365,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, JmenoTabulky)
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -383,6 +387,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables(JmenoTabulky).RejectChanges()
             End Try
         Next i
         TextBox1.Text = TextBox1.Text & vbNewLine & "Mimořádné úlovky - načteno " & Pocitadlo & " záznamů"
@@ -421,6 +426,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Empties the local notes table for all years.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -429,10 +438,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, JmenoTabulky)
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -451,6 +456,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables(JmenoTabulky).RejectChanges()
             End Try
         Next i
         TextBox1.Text = TextBox1.Text & vbNewLine & "Poznamky k členům - načteno " & Pocitadlo & " záznamů"
@@ -485,6 +491,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Removes only this year's local permits.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM Povolenky WHERE Rok = " & Letopocet, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -493,10 +503,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, "Povolenky")
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -531,6 +537,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables("Povolenky").RejectChanges()
             End Try
         Next i
         ' The year is included in the message because only that year was replaced.
@@ -570,6 +577,10 @@ Partial Public Class NahraniDat
         Dim OleDbListTabulkaExterni As DataTable
         Dim OleDbListDataSetLokalni As DataSet
         Dim OleDbListCommandBuilderLokalni As OleDbCommandBuilder
+        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
+        OleDbListTabulkaExterni = New DataTable
+        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
+
         ' Empties the local offence table for all years.
         Dim OleDbListAdapterLokalni As New OleDbDataAdapter("DELETE * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
@@ -578,10 +589,6 @@ Partial Public Class NahraniDat
         OleDbListAdapterLokalni = New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListLokalni)
         OleDbListDataSetLokalni = New DataSet
         OleDbListAdapterLokalni.Fill(OleDbListDataSetLokalni, JmenoTabulky)
-
-        Dim OleDbListDapterExterni As New OleDbDataAdapter("SELECT * FROM " & JmenoTabulky, OleDbPripojeniListExterni)
-        OleDbListTabulkaExterni = New DataTable
-        OleDbListDapterExterni.Fill(OleDbListTabulkaExterni)
 
         OleDbListCommandBuilderLokalni = New OleDbCommandBuilder(OleDbListAdapterLokalni)
 
@@ -606,6 +613,7 @@ Partial Public Class NahraniDat
                 Pocitadlo = Pocitadlo + 1
             Catch ex As Exception
                 ' Chyba
+                OleDbListDataSetLokalni.Tables(JmenoTabulky).RejectChanges()
             End Try
         Next i
         TextBox1.Text = TextBox1.Text & vbNewLine & "Přestupky - načteno " & Pocitadlo & " záznamů"

@@ -25,6 +25,10 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM Ulovky WHERE Rok = " & Letopocet, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         ' Fill is used here only to run the DELETE, which returns no rows. The DataSet it fills is
         ' replaced on the next lines. Only rows of year Letopocet are removed; other years stay in
         ' the table.
@@ -37,10 +41,6 @@ Partial Public Class NahraniDat
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM Ulovky WHERE Rok = " & Letopocet, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, "Ulovky")
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM Ulovky WHERE Rok = " & Letopocet, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim myDataRow As data.DataRow
@@ -67,6 +67,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, "Ulovky")
                 pocet = pocet + 1
             Catch ex As Exception
+                xRow.RejectChanges()
                 ' A failed row is reported in a message box, and the loop goes on with the next
                 ' source row.
                 MsgBox(ex.ToString)
@@ -96,6 +97,10 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         ' There is no WHERE here, so the whole Vyznamenani table is emptied and replaced. Catches
         ' and payments, by contrast, are replaced only for year Letopocet.
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
@@ -104,10 +109,6 @@ Partial Public Class NahraniDat
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -130,6 +131,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Vyznamenání - načteno " & pocet & " záznamů"
@@ -153,16 +155,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -186,6 +188,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Zarybnění - načteno " & pocet & " záznamů"
@@ -208,6 +211,10 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         'Smaz oblast všechny platby tohoto roku
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM Platby WHERE Rok = " & Letopocet, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
@@ -215,10 +222,6 @@ Partial Public Class NahraniDat
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, "Platby")
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -245,6 +248,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, "Platby")
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
                 ' As with catches, payment failures are shown in a message box; the other Nahraj
                 ' methods swallow them.
                 MsgBox(ex.ToString)
@@ -270,16 +274,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -312,6 +316,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Pošta - načteno " & pocet & " záznamů"
@@ -335,16 +340,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -360,6 +365,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Číselník brigády kontroloval - načteno " & pocet & " záznamů"
@@ -378,16 +384,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -403,6 +409,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Číselník brigády místo práce - načteno " & pocet & " záznamů"
@@ -422,16 +429,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -447,6 +454,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Číselník brigády popis práce - načteno " & pocet & " záznamů"
@@ -466,16 +474,16 @@ Partial Public Class NahraniDat
         DataSourceDatabaze = "Data Source = " & AdresaDatabaze
         PripojeniExterniDataUlovky.ConnectionString = ConnectionString & DataSourceExterniDataUlovky
         PripojeniDatabaze.ConnectionString = ConnectionString & DataSourceDatabaze
+        'export z ostatního souboru
+        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
+        Dim myDataTable As New data.DataTable
+        myDataAdapter.Fill(myDataTable)
         Dim myDataAdapter2 As New Data.OleDb.OleDbDataAdapter("DELETE * FROM " & DataTable, PripojeniDatabaze)
         Dim myDataSet2 As New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
         myDataAdapter2 = New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniDatabaze)
         myDataSet2 = New data.DataSet
         myDataAdapter2.Fill(myDataSet2, DataTable)
-        'export z ostatního souboru
-        Dim myDataAdapter As New Data.OleDb.OleDbDataAdapter("SELECT * FROM " & DataTable, PripojeniExterniDataUlovky)
-        Dim myDataTable As New data.DataTable
-        myDataAdapter.Fill(myDataTable)
         'vytvoření nové zprávy
         Dim cb As New OleDb.OleDbCommandBuilder(myDataAdapter2)
         Dim nRow As data.DataRow
@@ -491,6 +499,7 @@ Partial Public Class NahraniDat
                 myDataAdapter2.Update(myDataSet2, DataTable)
                 pocet = pocet + 1
             Catch ex As Exception
+                nRow.RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbCrLf + "Číselník povolenku vydal - načteno " & pocet & " záznamů"

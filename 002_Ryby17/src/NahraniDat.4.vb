@@ -4,8 +4,8 @@ Partial Public Class NahraniDat
 
     ''' <summary>
     ''' Replaces the local CiselnikMajetekSkupiny with the external copy. Only the Skupina column is
-    ''' transferred. Every other Nahraj method below follows the same steps: empty locally, read the
-    ''' local schema, read the external rows, then insert them one at a time.
+    ''' transferred. Every other Nahraj method below follows these steps: read the external rows,
+    ''' empty locally, read the local schema, then insert them one at a time.
     ''' </summary>
     Private Sub NahrajCiselnikMajetekSkupiny()
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník skupiny majetku - probíhá načítání ..."
@@ -32,7 +32,10 @@ Partial Public Class NahraniDat
         ' would split the connection string.
         OleSpojeniExterni.ConnectionString = ProviderCiselnikPracovniSkupinyMajetku + ZdrojCiselnikPracovniSkupinyMajetku
         OleSpojeniInterni.ConnectionString = ProviderCiselnikPracovniSkupinyMajetku + ZdrojOCiselnikPracovniSkupinyMajetku
-        ' The local table is emptied before the external file is even read. If any later step
+        Dim OleNactiTabulkyCiselnikPracovniSkupinyMajetku As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikPracovniSkupinyMajetku, OleSpojeniExterni)
+        ExternePoleCiselnikPracovniSkupinyMajetku = New DataTable
+        OleNactiTabulkyCiselnikPracovniSkupinyMajetku.Fill(ExternePoleCiselnikPracovniSkupinyMajetku)
+        ' The local table is emptied only after the external rows have been read. If any later step
         ' throws outside the Try, the local table is left empty.
         Dim OleVypraniTabulkyCiselnikPracovniSkupinyMajetku As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikPracovniSkupinyMajetku, OleSpojeniInterni)
         DatovaSadaNahratiCiselnikPracovniSkupinyMajetku = New DataSet
@@ -45,9 +48,6 @@ Partial Public Class NahraniDat
         ' Reads the just-emptied local table so the DataSet holds its columns with zero rows.
         ' NewRow below relies on this, and so does the INSERT built from this SELECT.
         OlePripojeniTabulkyCiselnikPracovniSkupinyMajetku.Fill(DatovaSadaNahratiCiselnikPracovniSkupinyMajetku, TabulkaCiselnikPracovniSkupinyMajetku)
-        Dim OleNactiTabulkyCiselnikPracovniSkupinyMajetku As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikPracovniSkupinyMajetku, OleSpojeniExterni)
-        ExternePoleCiselnikPracovniSkupinyMajetku = New DataTable
-        OleNactiTabulkyCiselnikPracovniSkupinyMajetku.Fill(ExternePoleCiselnikPracovniSkupinyMajetku)
         ' The builder is never referenced by name, but creating it binds it to this adapter, which
         ' lets Update generate the INSERT command from the SELECT. Without it Update has no
         ' InsertCommand and throws on every row. The Catch below would hide that, so the table
@@ -73,6 +73,7 @@ Partial Public Class NahraniDat
                 OlePripojeniTabulkyCiselnikPracovniSkupinyMajetku.Update(DatovaSadaNahratiCiselnikPracovniSkupinyMajetku, TabulkaCiselnikPracovniSkupinyMajetku)
                 CiselnikPracovniSkupinyMajetkuPocet = CiselnikPracovniSkupinyMajetkuPocet + 1
             Catch ex As Exception
+                DatovaSadaNahratiCiselnikPracovniSkupinyMajetku.Tables(TabulkaCiselnikPracovniSkupinyMajetku).RejectChanges()
             End Try
         Next
         ' The number logged counts successful inserts, so it can be lower than the external row
@@ -101,15 +102,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikMajetekOsoby = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikMajetekOsoby + ZdrojCiselnikMajetekOsoby
         OleSpojeniInterni.ConnectionString = ProviderCiselnikMajetekOsoby + ZdrojOCiselnikMajetekOsoby
+        Dim OleNahravaniCiselnikMajetekOsoby As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekOsoby, OleSpojeniExterni)
+        ExternePoleCiselnikMajetekOsoby = New DataTable
+        OleNahravaniCiselnikMajetekOsoby.Fill(ExternePoleCiselnikMajetekOsoby)
         Dim OleVymazaniCiselnikMajetekOsoby As New OleDbDataAdapter("DELETE * FROM " & TableCiselnikMajetekOsoby, OleSpojeniInterni)
         DatovaSadaNahratCiselnikMajetekOsoby = New DataSet
         OleVymazaniCiselnikMajetekOsoby.Fill(DatovaSadaNahratCiselnikMajetekOsoby, TableCiselnikMajetekOsoby)
         Dim OlePripojeniCiselnikMajetekOsoby As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekOsoby, OleSpojeniInterni)
         DatovaSadaNahratCiselnikMajetekOsoby = New DataSet
         OlePripojeniCiselnikMajetekOsoby.Fill(DatovaSadaNahratCiselnikMajetekOsoby, TableCiselnikMajetekOsoby)
-        Dim OleNahravaniCiselnikMajetekOsoby As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekOsoby, OleSpojeniExterni)
-        ExternePoleCiselnikMajetekOsoby = New DataTable
-        OleNahravaniCiselnikMajetekOsoby.Fill(ExternePoleCiselnikMajetekOsoby)
         ' Needed for the same reason as in NahrajCiselnikMajetekSkupiny, because Update relies on
         ' the generated INSERT.
         Dim OleZapisDoCiselnikMajetekOsoby As New OleDbCommandBuilder(OlePripojeniCiselnikMajetekOsoby)
@@ -124,7 +125,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikMajetekOsoby.Update(DatovaSadaNahratCiselnikMajetekOsoby, TableCiselnikMajetekOsoby)
                 PocetCiselnikMajetekOsoby = PocetCiselnikMajetekOsoby + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikMajetekOsoby.Tables(TableCiselnikMajetekOsoby).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník odpovídá za majetek - načteno " & PocetCiselnikMajetekOsoby & " záznamů"
@@ -152,15 +153,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikMajetekMista = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikMajetekMista + ZdrojCiselnikMajetekMista
         OleSpojeniInterni.ConnectionString = ProviderCiselnikMajetekMista + ZdrojOCiselnikMajetekMista
+        Dim OleNahravaniCiselnikMajetekMista As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekMista, OleSpojeniExterni)
+        ExternePoleCiselnikMajetekMista = New DataTable
+        OleNahravaniCiselnikMajetekMista.Fill(ExternePoleCiselnikMajetekMista)
         Dim OleVymazaniCiselnikMajetekMista As New OleDbDataAdapter("DELETE * FROM " & TableCiselnikMajetekMista, OleSpojeniInterni)
         DatovaSadaNahratCiselnikMajetekMista = New DataSet
         OleVymazaniCiselnikMajetekMista.Fill(DatovaSadaNahratCiselnikMajetekMista, TableCiselnikMajetekMista)
         Dim OlePripojeniCiselnikMajetekMista As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekMista, OleSpojeniInterni)
         DatovaSadaNahratCiselnikMajetekMista = New DataSet
         OlePripojeniCiselnikMajetekMista.Fill(DatovaSadaNahratCiselnikMajetekMista, TableCiselnikMajetekMista)
-        Dim OleNahravaniCiselnikMajetekMista As New OleDbDataAdapter("SELECT * FROM " & TableCiselnikMajetekMista, OleSpojeniExterni)
-        ExternePoleCiselnikMajetekMista = New DataTable
-        OleNahravaniCiselnikMajetekMista.Fill(ExternePoleCiselnikMajetekMista)
         ' Needed so Update can generate the INSERT.
         Dim OleZapisDoCiselnikMajetekMista As New OleDbCommandBuilder(OlePripojeniCiselnikMajetekMista)
         Dim ZapisDoTabulkyCiselnikMajetekMista As DataRow
@@ -174,7 +175,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikMajetekMista.Update(DatovaSadaNahratCiselnikMajetekMista, TableCiselnikMajetekMista)
                 PocetCiselnikMajetekMista = PocetCiselnikMajetekMista + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikMajetekMista.Tables(TableCiselnikMajetekMista).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník umístění majetku - načteno " & PocetCiselnikMajetekMista & " záznamů"
@@ -202,15 +203,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikRS = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikRS + ZdrojCiselnikRS
         OleSpojeniInterni.ConnectionString = ProviderCiselnikRS + ZdrojOCiselnikRS
+        Dim OleNahraniCiselnikRS As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikRS, OleSpojeniExterni)
+        ExternePoleCiselnikRS = New DataTable
+        OleNahraniCiselnikRS.Fill(ExternePoleCiselnikRS)
         Dim OleVymazaniCiselnikRS As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikRS, OleSpojeniInterni)
         DatovaSadaNahratCiselnikRS = New DataSet
         OleVymazaniCiselnikRS.Fill(DatovaSadaNahratCiselnikRS, TabulkaCiselnikRS)
         Dim OlePripojeniCiselnikRS As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikRS, OleSpojeniInterni)
         DatovaSadaNahratCiselnikRS = New DataSet
         OlePripojeniCiselnikRS.Fill(DatovaSadaNahratCiselnikRS, TabulkaCiselnikRS)
-        Dim OleNahraniCiselnikRS As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikRS, OleSpojeniExterni)
-        ExternePoleCiselnikRS = New DataTable
-        OleNahraniCiselnikRS.Fill(ExternePoleCiselnikRS)
         ' Needed so Update can generate the INSERT.
         Dim OlezapisDoCiselnikRS As New OleDbCommandBuilder(OlePripojeniCiselnikRS)
         Dim ZapisDoTabulkyCiselnikRS As DataRow
@@ -232,7 +233,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikRS.Update(DatovaSadaNahratCiselnikRS, TabulkaCiselnikRS)
                 PocetCiselnikRS = PocetCiselnikRS + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikRS.Tables(TabulkaCiselnikRS).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník členi RS - načteno " & PocetCiselnikRS & " záznamů"
@@ -259,15 +260,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikPlatby = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikPlatby + ZdrojCiselnikPlatby
         OleSpojeniInterni.ConnectionString = ProviderCiselnikPlatby + ZdrojOCiselnikPlatby
+        Dim OleNahraniCiselnikPlatby As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikPlatby, OleSpojeniExterni)
+        ExternePoleCiselnikPlatby = New DataTable
+        OleNahraniCiselnikPlatby.Fill(ExternePoleCiselnikPlatby)
         Dim OleVymazaniCiselnikPlatby As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikPlatby, OleSpojeniInterni)
         DatovaSadaNahratCiselnikPlatby = New DataSet
         OleVymazaniCiselnikPlatby.Fill(DatovaSadaNahratCiselnikPlatby, TabulkaCiselnikPlatby)
         Dim OlePripojeniCiselnikPlatby As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikPlatby, OleSpojeniInterni)
         DatovaSadaNahratCiselnikPlatby = New DataSet
         OlePripojeniCiselnikPlatby.Fill(DatovaSadaNahratCiselnikPlatby, TabulkaCiselnikPlatby)
-        Dim OleNahraniCiselnikPlatby As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikPlatby, OleSpojeniExterni)
-        ExternePoleCiselnikPlatby = New DataTable
-        OleNahraniCiselnikPlatby.Fill(ExternePoleCiselnikPlatby)
         ' Needed so Update can generate the INSERT.
         Dim OlezapisDoCiselnikPlatby As New OleDbCommandBuilder(OlePripojeniCiselnikPlatby)
         Dim ZapisDoTabulkyCiselnikPlatby As DataRow
@@ -286,7 +287,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikPlatby.Update(DatovaSadaNahratCiselnikPlatby, TabulkaCiselnikPlatby)
                 PocetCiselnikPlatby = PocetCiselnikPlatby + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikPlatby.Tables(TabulkaCiselnikPlatby).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník plateb - načteno " & PocetCiselnikPlatby & " záznamů"
@@ -313,15 +314,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikReviru = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikReviru + ZdrojCiselnikReviru
         OleSpojeniInterni.ConnectionString = ProviderCiselnikReviru + ZdrojOCiselnikReviru
+        Dim OleNahraniCiselnikReviru As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikReviru, OleSpojeniExterni)
+        ExternePoleCiselnikReviru = New DataTable
+        OleNahraniCiselnikReviru.Fill(ExternePoleCiselnikReviru)
         Dim OleVymazaniCiselnikReviru As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikReviru, OleSpojeniInterni)
         DatovaSadaNahratCiselnikReviru = New DataSet
         OleVymazaniCiselnikReviru.Fill(DatovaSadaNahratCiselnikReviru, TabulkaCiselnikReviru)
         Dim OlePripojeniCiselnikReviru As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikReviru, OleSpojeniInterni)
         DatovaSadaNahratCiselnikReviru = New DataSet
         OlePripojeniCiselnikReviru.Fill(DatovaSadaNahratCiselnikReviru, TabulkaCiselnikReviru)
-        Dim OleNahraniCiselnikReviru As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikReviru, OleSpojeniExterni)
-        ExternePoleCiselnikReviru = New DataTable
-        OleNahraniCiselnikReviru.Fill(ExternePoleCiselnikReviru)
         ' Needed so Update can generate the INSERT.
         Dim OleZapisDoCiselnikReviru As New OleDbCommandBuilder(OlePripojeniCiselnikReviru)
         Dim ZapisDoTabulkyCiselnikReviru As DataRow
@@ -342,7 +343,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikReviru.Update(DatovaSadaNahratCiselnikReviru, TabulkaCiselnikReviru)
                 PocetCiselnikReviru = PocetCiselnikReviru + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikReviru.Tables(TabulkaCiselnikReviru).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník revírů - načteno " & PocetCiselnikReviru & " záznamů"
@@ -369,15 +370,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikSkupinyClenu = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikSkupinyClenu + ZdrojCiselnikSkupinyClenu
         OleSpojeniInterni.ConnectionString = ProviderCiselnikSkupinyClenu + ZdrojOCiselnikSkupinyClenu
+        Dim OleNahraniCiselnikSkupinyClenu As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikSkupinyClenu, OleSpojeniExterni)
+        ExternePoleCiselnikSkupinyClenu = New DataTable
+        OleNahraniCiselnikSkupinyClenu.Fill(ExternePoleCiselnikSkupinyClenu)
         Dim OleVymazaniCiselnikSkupinyClenu As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikSkupinyClenu, OleSpojeniInterni)
         DatovaSadaNahratCiselnikSkupinyClenu = New DataSet
         OleVymazaniCiselnikSkupinyClenu.Fill(DatovaSadaNahratCiselnikSkupinyClenu, TabulkaCiselnikSkupinyClenu)
         Dim OlePripojeniCiselnikSkupinyClenu As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikSkupinyClenu, OleSpojeniInterni)
         DatovaSadaNahratCiselnikSkupinyClenu = New DataSet
         OlePripojeniCiselnikSkupinyClenu.Fill(DatovaSadaNahratCiselnikSkupinyClenu, TabulkaCiselnikSkupinyClenu)
-        Dim OleNahraniCiselnikSkupinyClenu As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikSkupinyClenu, OleSpojeniExterni)
-        ExternePoleCiselnikSkupinyClenu = New DataTable
-        OleNahraniCiselnikSkupinyClenu.Fill(ExternePoleCiselnikSkupinyClenu)
         ' Needed so Update can generate the INSERT.
         Dim OleZapisDoCiselnikSkupinyClenu As New OleDbCommandBuilder(OlePripojeniCiselnikSkupinyClenu)
         Dim ZapisDoTabulkyCiselnikSkupinyClenu As DataRow
@@ -391,7 +392,7 @@ Partial Public Class NahraniDat
                 OlePripojeniCiselnikSkupinyClenu.Update(DatovaSadaNahratCiselnikSkupinyClenu, TabulkaCiselnikSkupinyClenu)
                 PocetCiselnikSkupinyClenu = PocetCiselnikSkupinyClenu + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikSkupinyClenu.Tables(TabulkaCiselnikSkupinyClenu).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník skupiny členů - načteno " & PocetCiselnikSkupinyClenu & " záznamů"
@@ -419,15 +420,15 @@ Partial Public Class NahraniDat
         ZdrojOCiselnikUrady = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderCiselnikUrady + ZdrojCiselnikUrady
         OleSpojeniInterni.ConnectionString = ProviderCiselnikUrady + ZdrojOCiselnikUrady
+        Dim OleExCiselnikUrady As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikUrady, OleSpojeniExterni)
+        ExternePoleCiselnikUrady = New DataTable
+        OleExCiselnikUrady.Fill(ExternePoleCiselnikUrady)
         Dim OleVySCiselnikUrady As New OleDbDataAdapter("DELETE * FROM " & TabulkaCiselnikUrady, OleSpojeniInterni)
         DatovaSadaNahratCiselnikUrady = New DataSet
         OleVySCiselnikUrady.Fill(DatovaSadaNahratCiselnikUrady, TabulkaCiselnikUrady)
         Dim OleNahCiselnikUrady As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikUrady, OleSpojeniInterni)
         DatovaSadaNahratCiselnikUrady = New DataSet
         OleNahCiselnikUrady.Fill(DatovaSadaNahratCiselnikUrady, TabulkaCiselnikUrady)
-        Dim OleExCiselnikUrady As New OleDbDataAdapter("SELECT * FROM " & TabulkaCiselnikUrady, OleSpojeniExterni)
-        ExternePoleCiselnikUrady = New DataTable
-        OleExCiselnikUrady.Fill(ExternePoleCiselnikUrady)
         ' The builder is bound to OleNahCiselnikUrady, the same adapter whose Update writes the
         ' rows. Binding it to OleVySCiselnikUrady or OleExCiselnikUrady instead would leave
         ' inserts without a command.
@@ -443,7 +444,7 @@ Partial Public Class NahraniDat
                 OleNahCiselnikUrady.Update(DatovaSadaNahratCiselnikUrady, TabulkaCiselnikUrady)
                 PocetCiselnikUrady = PocetCiselnikUrady + 1
             Catch ex As Exception
-
+                DatovaSadaNahratCiselnikUrady.Tables(TabulkaCiselnikUrady).RejectChanges()
             End Try
         Next
         TextBox1.Text = TextBox1.Text + vbNewLine + "Číselník úrady - načteno " & PocetCiselnikUrady & " záznamů"
@@ -470,15 +471,15 @@ Partial Public Class NahraniDat
         ZdrojOZarybnovaciPlan = "Data Source = " + AdresaDatabaze
         OleSpojeniExterni.ConnectionString = ProviderZarybnovaciPlan + ZdrojZarybnovaciPlan
         OleSpojeniInterni.ConnectionString = ProviderZarybnovaciPlan + ZdrojOZarybnovaciPlan
+        Dim OleNahravaniZarybnovaciPlan As New OleDbDataAdapter("SELECT * FROM " & TabulkaZarybnovaciPlan, OleSpojeniExterni)
+        ExternePoleZarybnovaciPlan = New DataTable
+        OleNahravaniZarybnovaciPlan.Fill(ExternePoleZarybnovaciPlan)
         Dim OleVymazaniZarybnovaciPlan As New OleDbDataAdapter("DELETE * FROM " & TabulkaZarybnovaciPlan, OleSpojeniInterni)
         DatovaSadaNahratZarybnovaciPlan = New DataSet
         OleVymazaniZarybnovaciPlan.Fill(DatovaSadaNahratZarybnovaciPlan, TabulkaZarybnovaciPlan)
         Dim OlePripojeniZarybnovaciPlan As New OleDbDataAdapter("SELECT * FROM " & TabulkaZarybnovaciPlan, OleSpojeniInterni)
         DatovaSadaNahratZarybnovaciPlan = New DataSet
         OlePripojeniZarybnovaciPlan.Fill(DatovaSadaNahratZarybnovaciPlan, TabulkaZarybnovaciPlan)
-        Dim OleNahravaniZarybnovaciPlan As New OleDbDataAdapter("SELECT * FROM " & TabulkaZarybnovaciPlan, OleSpojeniExterni)
-        ExternePoleZarybnovaciPlan = New DataTable
-        OleNahravaniZarybnovaciPlan.Fill(ExternePoleZarybnovaciPlan)
         ' Needed so Update can generate the INSERT.
         Dim OleZapisDoZarybnovaciPlan As New OleDbCommandBuilder(OlePripojeniZarybnovaciPlan)
         Dim ZapisDoZarybnovaciPlan As DataRow
@@ -500,7 +501,7 @@ Partial Public Class NahraniDat
                 OlePripojeniZarybnovaciPlan.Update(DatovaSadaNahratZarybnovaciPlan, TabulkaZarybnovaciPlan)
                 PocetZarybněníPlan = PocetZarybněníPlan + 1
             Catch ex As Exception
-
+                DatovaSadaNahratZarybnovaciPlan.Tables(TabulkaZarybnovaciPlan).RejectChanges()
             End Try
         Next
         ' As in the other methods, the logged count includes only rows whose insert succeeded.

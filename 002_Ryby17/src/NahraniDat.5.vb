@@ -251,8 +251,8 @@ Partial Public Class NahraniDat
                 radek("GDPRplus") = myData.Rows(i)("GDPRplus")
                 radek("CasGDPRplus") = myData.Rows(i)("CasGDPRplus")
 
-                ' If Add or Update throws, the card is silently skipped and not counted in ii, and
-                ' the loop moves on to the next external card.
+                ' If Add or Update throws, the card is logged, dropped from the table and not counted
+                ' in ii, and the loop moves on to the next external card.
                 Try
                     myDataSet1.Tables("Cleni").Rows.Add(radek)
                     ' Update sends every pending change in the table. After a successful call the
@@ -260,6 +260,8 @@ Partial Public Class NahraniDat
                     adapter1.Update(myDataSet1, "Cleni")
                     ii = ii + 1
                 Catch ex As Exception
+                    myDataSet1.Tables("Cleni").RejectChanges()
+                    TextBox1.Text += vbCrLf & "Karty členů - kartu " & myData.Rows(i)("Legitimace").ToString() & " nelze doplnit: " & ex.Message
                 End Try
 
             End If

@@ -205,6 +205,7 @@ Partial Public Class NahraniDat
                         DataAdapterAkt.Update(DatasetAkt, "Cleni")
                     Catch eq As Exception
                         MsgBox("Nepodařilo se uložit změny u čísla legitimace " & DatasetAkt.Tables("Cleni").Rows(j).Item("Legitimace") & vbCrLf & eq.ToString)
+                        DatasetAkt.Tables("Cleni").RejectChanges()
                     End Try
 
                     ' Only the first main row with this card number is merged. Any later row with

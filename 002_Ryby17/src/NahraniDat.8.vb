@@ -167,12 +167,13 @@ Partial Public Class NahraniDat
                         PocetZmen += 1
                     End If
                     ' Update runs once per matched member and writes every row still marked
-                    ' modified. If a save throws, the rows it did not write stay modified and are
-                    ' tried again at the next member's Update.
+                    ' modified. If a save throws, the member's changes are undone in the table, so
+                    ' the next member's Update does not try them again.
                     Try
                         CleniAdapterMain.Update(CleniDataMain, "Cleni")
                     Catch ex As Exception
                         MsgBox("Nepodařilo se uložit změny u čísla legitimace " & CleniDataMain.Tables("Cleni").Rows(j).Item("Legitimace") & vbCrLf & ex.ToString)
+                        CleniDataMain.Tables("Cleni").RejectChanges()
                     End Try
                     ' Only the first main row with this Legitimace is updated. Any later duplicate
                     ' in the main table is skipped.
@@ -233,11 +234,11 @@ Partial Public Class NahraniDat
                 ' A work-duty record counts as already present when IDClena, Hodiny, Datum,
                 ' FormaPlneni and Misto all match. Prace and Kontroloval are not compared, so a
                 ' record that differs only in those is not added.
-                If BrigadyDataMain.Tables("Brigady").Rows(j).Item("IDClena") = BrigadyDataExt.Rows(i).Item("IDClena") _
-                        And BrigadyDataMain.Tables("Brigady").Rows(j).Item("Hodiny") = BrigadyDataExt.Rows(i).Item("Hodiny") _
-                        And BrigadyDataMain.Tables("Brigady").Rows(j).Item("Datum") = BrigadyDataExt.Rows(i).Item("Datum") _
-                        And BrigadyDataMain.Tables("Brigady").Rows(j).Item("FormaPlneni") = BrigadyDataExt.Rows(i).Item("FormaPlneni") _
-                        And BrigadyDataMain.Tables("Brigady").Rows(j).Item("Misto") = BrigadyDataExt.Rows(i).Item("Misto") Then
+                If StejneHodnoty(BrigadyDataMain.Tables("Brigady").Rows(j).Item("IDClena"), BrigadyDataExt.Rows(i).Item("IDClena")) _
+                        And StejneHodnoty(BrigadyDataMain.Tables("Brigady").Rows(j).Item("Hodiny"), BrigadyDataExt.Rows(i).Item("Hodiny")) _
+                        And StejneHodnoty(BrigadyDataMain.Tables("Brigady").Rows(j).Item("Datum"), BrigadyDataExt.Rows(i).Item("Datum")) _
+                        And StejneHodnoty(BrigadyDataMain.Tables("Brigady").Rows(j).Item("FormaPlneni"), BrigadyDataExt.Rows(i).Item("FormaPlneni")) _
+                        And StejneHodnoty(BrigadyDataMain.Tables("Brigady").Rows(j).Item("Misto"), BrigadyDataExt.Rows(i).Item("Misto")) Then
                     JeTam = 1
                     Exit For
                 End If
@@ -261,15 +262,15 @@ Partial Public Class NahraniDat
                     ' record identical to it is therefore treated as present and not added a
                     ' second time.
                     BrigadyDataMain.Tables("Brigady").Rows.Add(NovyRadek)
-                    ' If the insert throws, the error is dropped and the row stays in the table as
-                    ' added. Later Update calls try it again, and later identical external records
-                    ' still match it.
+                    ' If the insert throws, the error is reported and the row is taken out of the
+                    ' table again, so later Update calls do not try it again.
                     BrigadyAdapterMain.Update(BrigadyDataMain, "Brigady")
                     ' Changes is raised only after Update returns, so rows that failed to save are
                     ' not counted.
                     Changes += 1
                 Catch ex As Exception
-
+                    NovyRadek.RejectChanges()
+                    MsgBox("Nepodařilo se uložit brigádu člena " & BrigadyDataExt.Rows(i).Item("IDClena") & vbCrLf & ex.ToString)
                 End Try
             End If
         Next

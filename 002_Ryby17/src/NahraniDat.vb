@@ -32,9 +32,15 @@ Partial Public Class NahraniDat
         objconn.ConnectionString = Provider & CestaEx
         objconn2.ConnectionString = Provider & CestaDb
 
+        ' The whole external table is loaded into memory at once. With zero rows the loop below
+        ' does not run, and the local table stays empty.
+        Dim DaT As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM Cleni", objconn)
+        Dim DtT As DataTable = New DataTable
+        DaT.Fill(DtT)
+
         ' Fill is used here only to execute the DELETE. It opens and closes objconn2 itself and
-        ' returns no rows. The local table is already empty before the external file is opened at
-        ' the step below.
+        ' returns no rows. The external file has already been read at the step above, so a source
+        ' that cannot be read stops the method before the local table is emptied.
         Dim MyCmd As New OleDbDataAdapter("DELETE * FROM Cleni", objconn2)
         Dim MySet As New DataSet()
         MyCmd.Fill(MySet, "Cleni")
@@ -45,12 +51,6 @@ Partial Public Class NahraniDat
         MyCmd = New OleDbDataAdapter("SELECT * FROM Cleni", objconn2)
         MySet = New DataSet()
         MyCmd.Fill(MySet, "Cleni")
-
-        ' The whole external table is loaded into memory at once. With zero rows the loop below
-        ' does not run, and the local table stays empty.
-        Dim DaT As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM Cleni", objconn)
-        Dim DtT As DataTable = New DataTable
-        DaT.Fill(DtT)
 
         ' The builder supplies the InsertCommand used by MyCmd.Update. Each added row has the
         ' Added state, so Update issues only INSERTs here.
@@ -235,13 +235,15 @@ Partial Public Class NahraniDat
             NewRow("GDPRplus") = DtT.Rows(j)("GDPRplus")
             NewRow("CasGDPRplus") = DtT.Rows(j)("CasGDPRplus")
             ' Update runs once per row, so each row goes to the database on its own. A successful
-            ' Update accepts the row, so it is not sent again on later passes. Any exception from
-            ' Add or Update is dropped, and only Vedle shows that the row was not counted.
+            ' Update accepts the row, so it is not sent again on later passes. A row that fails is
+            ' taken out of the table and reported in TextBox1 with the error message.
             Try
                 MySet.Tables("Cleni").Rows.Add(NewRow)
                 MyCmd.Update(MySet, "Cleni")
                 Vedle += 1
             Catch ex As Exception
+                If NewRow.RowState <> DataRowState.Detached Then MySet.Tables("Cleni").Rows.Remove(NewRow)
+                TextBox1.Text = TextBox1.Text & vbCrLf & "Karty členů - záznam " & (j + 1) & " (legitimace " & DtT.Rows(j)("Legitimace").ToString() & ") nenačten: " & ex.Message
             End Try
         Next j
 

@@ -38,7 +38,7 @@ Public Class NajdiCisloIDRS
         ' The list is not cleared, so the designer item "0000000000 Host" stays first, above the
         ' members.
         For k = 0 To dt3.Rows.Count - 1
-            ComboBoxClenMO.Items.Add(Format(dt3.Rows(k)("Legitimace"), "000000000") & " " & dt3.Rows(k)("Jmeno") & " " & dt3.Rows(k)("Prijmeni") & ", " & dt3.Rows(k)("DatumNarozeni"))
+            ComboBoxClenMO.Items.Add(Format(dt3.Rows(k)("Legitimace"), "0000000000") & " " & dt3.Rows(k)("Jmeno") & " " & dt3.Rows(k)("Prijmeni") & ", " & dt3.Rows(k)("DatumNarozeni"))
         Next
     End Sub
 

@@ -114,6 +114,20 @@ Public Class NastaveniVekovychSkupin
                 RokNarozeni = CDate(KartyClenu.DatumNarozeniTextBox.Text).Year
             Catch ex As Exception
                 MsgBox("Chyba v datu narození požadovaného člena (aktuálně zobrazeného na kartě)!")
+                Button1.Visible = True
+                Button2.Visible = True
+                TextBox1.Visible = True
+                TextBox2.Visible = True
+                TextBox3.Visible = True
+                CheckBox1.Visible = True
+                CheckBox2.Visible = True
+                CheckBox3.Visible = True
+                CheckBox4.Visible = True
+                CheckBox5.Visible = True
+                CheckBox6.Visible = True
+                CheckBox7.Visible = True
+                RadioButton1.Visible = True
+                RadioButton2.Visible = True
                 Exit Sub
             End Try
 
@@ -433,6 +447,7 @@ Public Class NastaveniVekovychSkupin
                     Pozice -= 1
                 End If
             Case Else
+                Exit Sub
         End Select
         ' SingleOrDefault throws if two direct child controls share a matching Tag, so 10, 11 and
         ' 12 must stay unique on this form.

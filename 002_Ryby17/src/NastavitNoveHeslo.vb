@@ -11,7 +11,7 @@ Public Class NastavitNoveHeslo
             TextBox2.Focus()
             Exit Sub
         End If
-        If Len(Trim(TextBox2.Text)) < 6 Then
+        If Len(Trim(TextBox2.Text)) < 6 Or Trim(TextBox2.Text) <> TextBox2.Text Then
             MsgBox("Heslo musí být dlouhé nejméně 6 znaků!" & vbCrLf & "(na začátku a na konci nesmí obsahovat mezery)")
             TextBox2.Clear()
             TextBox3.Clear()
@@ -67,6 +67,6 @@ Public Class NastavitNoveHeslo
         End If
         Dim XX As Control = (From XX1 As Control In Me.Controls.OfType(Of Control)() Where XX1.Tag = TagTextBoxu).SingleOrDefault()
         XX.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 End Class

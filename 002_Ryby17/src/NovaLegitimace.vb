@@ -6,7 +6,7 @@ Public Class NovaLegitimace
         Try
             ' Text that does not convert lands in the Catch. TextBox1 allows at most 9 characters,
             ' so the value stays below 10^9.
-            odesilane_cislo_legitimace = CLng(TextBox1.Text)
+            odesilane_cislo_legitimace = Long.Parse(TextBox1.Text)
             If odesilane_cislo_legitimace <= 0 Then
                 MsgBox("Údaj musí být celé kladné číslo větší než nula!")
                 Exit Sub
@@ -35,6 +35,7 @@ Public Class NovaLegitimace
         ' Any row here means another member already holds the number, so nothing is changed.
         If tabulka4.Rows.Count > 0 Then
             MsgBox("Toto číslo legitimace má již přiděleno " + tabulka4.Rows(0).Item("Jmeno").ToString + " " + tabulka4.Rows(0).Item("Prijmeni").ToString + ", dat.nar. " + CStr(CDate(tabulka4.Rows(0).Item("DatumNarozeni"))))
+            Button1.Visible = True
             Exit Sub
         End If
         KartyClenu.CisloLegitimaceLabel.Text = odesilane_cislo_legitimace
@@ -159,7 +160,7 @@ Public Class NovaLegitimace
                 ' holds Foto\. Photos are named by card number, so old 12 and new 57 mean
                 ' Foto\12.jpg is copied to Foto\57.jpg. Kill runs only after a successful copy. A
                 ' missing photo goes to the empty Catch without any message.
-                FileCopy(Mid(AdresaDatabaze, 1, (Len(AdresaDatabaze) - 10)) + "Foto\" + LabelPuvodniCislo.Text + ".jpg", Mid(AdresaDatabaze, 1, (Len(AdresaDatabaze) - 10)) + "Foto\" + TextBox1.Text + ".jpg")
+                FileCopy(Mid(AdresaDatabaze, 1, (Len(AdresaDatabaze) - 10)) + "Foto\" + LabelPuvodniCislo.Text + ".jpg", Mid(AdresaDatabaze, 1, (Len(AdresaDatabaze) - 10)) + "Foto\" + CStr(odesilane_cislo_legitimace) + ".jpg")
                 Kill(Mid(AdresaDatabaze, 1, (Len(AdresaDatabaze) - 10)) + "Foto\" + LabelPuvodniCislo.Text + ".jpg")
             Catch ex18 As Exception
             End Try

@@ -92,6 +92,7 @@ Partial Public Class Obsluha
 
             If DatumPlatnosti < DatumUskuteceni Then
                 MsgBox("Nelze vydat povolenku k lovu ryb na státní rybářský lístek s prošlou dobou platnosti!")
+                Exit Sub
             End If
 
         End If
@@ -111,7 +112,7 @@ Partial Public Class Obsluha
                     ' A number below 100000000000 has fewer than twelve digits, so 12345678901 is
                     ' rejected and 123456789012 passes. Text that is not a number makes CLng
                     ' throw, and the Catch shows the same twelve-digit message.
-                    If CLng(TextBoxKuponi.Text) < 100000000000 Then
+                    If CLng(TextBoxKuponi.Text) < 100000000000 Or CLng(TextBoxKuponi.Text) > 999999999999 Then
                         MsgBox("Číslo kuponu povolenky na " & i & ". řádku musí být dvanáctimístné!")
                         Exit Sub
                     Else
@@ -173,6 +174,9 @@ Partial Public Class Obsluha
 
         If CheckBoxPrispevky.Checked = False Then
             If MsgBox("Nebyla zatržena platba členských příspěvků! Mám to tak ponechat?", vbYesNo) = vbNo Then Exit Sub
+        ElseIf Letopocet < 2019 Or Letopocet > 2025 Then
+            MsgBox("Platbu členských příspěvků lze zaznamenat jen pro roky 2019 až 2025!")
+            Exit Sub
         End If
 
         Try
@@ -223,9 +227,9 @@ Partial Public Class Obsluha
                     Exit Sub
                 End Try
                 PocetPlateb = 1
-                ' A row passes when one amount is zero and the other is not negative. So 200/0 and
-                ' 0/150 pass, 0/0 also passes, and 100/50 or -5/0 are rejected.
-                If (Zaplaceno >= 0 And Zkontrolovano = 0) Or (Zaplaceno = 0 And Zkontrolovano >= 0) Then PocetPlateb = 0
+                ' A row passes when one amount is zero and the other is above zero. So 200/0 and
+                ' 0/150 pass, and 0/0, 100/50 or -5/0 are rejected.
+                If (Zaplaceno > 0 And Zkontrolovano = 0) Or (Zaplaceno = 0 And Zkontrolovano > 0) Then PocetPlateb = 0
                 If PocetPlateb = 1 Then
                     MsgBox("Byla zjištěna chyba v platbě na " & i & ". řádku!" & vbCr & "Číslo (hodnota platby) jedné z kolonek Příjem nebo Výdej musí být větší než nula a druhé rovno nule!")
                     Exit Sub
@@ -379,8 +383,7 @@ Partial Public Class Obsluha
         Next
 
         If CheckBoxPrispevky.Checked = True Then ' Uložení členských příspěvků v tabulce Cleni
-            ' The column list covers only 2019 to 2025. Letopocet must fall in that range, or the
-            ' column name built below does not exist and the assignment throws outside the Try.
+            ' The column list covers only 2019 to 2025; other years were refused before saving.
             Dim AdapterSqlCleni As New OleDbDataAdapter("SELECT ID, Znamka2019, Znamka2020, Znamka2021, Znamka2022, Znamka2023, Znamka2024, Znamka2025, CasZnamka2019, CasZnamka2020, CasZnamka2021, CasZnamka2022, CasZnamka2023, CasZnamka2024, CasZnamka2025 FROM Cleni WHERE Legitimace = " & HledanyClenID, JmenoDB)
             Dim DataSetZnamky As New DataSet
             Dim Prikaz As String

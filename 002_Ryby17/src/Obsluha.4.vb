@@ -26,6 +26,8 @@ Partial Public Class Obsluha
                 Else
                     ZjistiTag -= 1
                 End If
+            Case Else
+                Exit Sub
         End Select
         GroupBox2.Controls.OfType(Of Control).ToList.Union(
         GroupBox5.Controls.OfType(Of Control).ToList).Union(
@@ -110,7 +112,7 @@ Partial Public Class Obsluha
         Dim SouvisejiciPlatiOd As System.Windows.Forms.TextBox = CType(Controls.Find("TextBoxPlatiOd" & sender.name.ToString.Substring(12), True).SingleOrDefault, Windows.Forms.TextBox)
         Dim SouvisejiciPlatiDo As System.Windows.Forms.TextBox = CType(Controls.Find("TextBoxPlatiDo" & sender.name.ToString.Substring(12), True).SingleOrDefault, Windows.Forms.TextBox)
         If Len(sender.Text) = 12 And Mid(sender.Text, 5, 1) = "1" Then
-            Select Case Mid(CStr(sender.Text), 3, 1)
+            Select Case Val(Mid(CStr(sender.Text), 3, 1))
                 Case 1, 2, 6
                     SouvisejiciPlatiOd.Text = "1.1." & Letopocet
                     SouvisejiciPlatiDo.Text = "31.12." & Letopocet

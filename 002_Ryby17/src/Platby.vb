@@ -4,6 +4,7 @@ Imports System.Windows.Forms.Control
 
 Public Class Platby
     Private DTCiselnikPlatby As DataTable   'datová tabulka č-ku plateb
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()    'Podprogram pro UPDATE databáze pomocí  technologie dataset
         ' Writing the focused control (Mono's Validate does nothing) and EndEdit push whatever is
@@ -23,6 +24,7 @@ Public Class Platby
             ' changed or vanished in the database after it was loaded.
             MsgBox("S daty pracuje jiný uživatel, proto je nelze uložit!")
         Catch ex5 As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex5.ToString)
         End Try
     End Sub
@@ -129,11 +131,12 @@ Public Class Platby
     End Sub
 
     ''' <summary>
-    ''' Closing is never cancelled. If the user answers No, or the save fails, unsaved changes are
-    ''' lost.
+    ''' If the user answers No, unsaved changes are lost; a failed save keeps the form open.
     ''' </summary>
     Private Sub Platby_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     ''' <summary>
@@ -207,11 +210,13 @@ Konec:
             Case Keys.Left, Keys.Up     ' pohyb do leva - levá šipka nebo šipka nahoru
                 If Fokus = 10 Then Fokus = 16 : GoTo Skok  ' skok zpět
                 Fokus -= 1      ' posun zpět
+            Case Else
+                Exit Sub
         End Select
 Skok:   ' výběr prvku na základě jeho pozice - určuje se nastaveným "tag"
         ' Each Tag in GroupBox1 must be unique and present. A duplicate makes SingleOrDefault
-        ' throw, and a missing one leaves Nothing to focus. Other keys leave Fokus unchanged, so
-        ' focus stays put.
+        ' throw, and a missing one leaves Nothing to focus. Other keys leave the handler before
+        ' this point, so focus stays put and the control receives them.
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = Fokus).Focus()
         e.Handled = True
     End Sub

@@ -38,14 +38,18 @@ Public Class PovolenkyDetail
         End Try
     End Sub
 
+    Private ZavreniZruseno As Boolean
+
     Private Sub ZavriTo()
+        ZavreniZruseno = False
         Me.Validate()
         Me.PovolenkyBindingSource.EndEdit()
-        ' The close is never cancelled, so unsaved changes are lost if the user answers No or the
-        ' save fails.
+        ' The close is cancelled only when the save fails, so unsaved changes are lost if the user
+        ' answers No.
         If KartyClenuDataSet.HasChanges Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 UpdateDatabase()
+                ZavreniZruseno = KartyClenuDataSet.HasChanges
             End If
         End If
     End Sub
@@ -116,7 +120,11 @@ Public Class PovolenkyDetail
         Dim TableAdapterCiselnikPovolenkuVydal As New System.Data.OleDb.OleDbDataAdapter(CiselnikPovolenkuVydal, objExcelConn)
         Dim DataTableCiselnikPovolenkuVydal As New System.Data.DataTable
 
-        TableAdapterCiselnikPovolenkuVydal.Fill(DataTableCiselnikPovolenkuVydal)
+        Try
+            TableAdapterCiselnikPovolenkuVydal.Fill(DataTableCiselnikPovolenkuVydal)
+        Catch ex As Exception
+            MsgBox("Nepodařilo se načíst číselník povolenku vydal!")
+        End Try
 
         Dim I As Int64
 
@@ -128,6 +136,7 @@ Public Class PovolenkyDetail
 
     Private Sub PovolenkyDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ZavriTo()
+        If ZavreniZruseno Then e.Cancel = True
     End Sub
 
     ''' <summary>
@@ -197,12 +206,14 @@ Public Class PovolenkyDetail
                     lookingFor += 1
                 End If
 
+            Case Else
+                Exit Sub
         End Select
 
         ' Tags 10 to 14 sit on the five input fields and form a ring, so Up on tag 10 goes to 14
         ' and Down on tag 14 goes back to 10. Each tag must belong to exactly one control in
-        ' GroupBox1, or SingleOrDefault finds no single match. Any other key keeps the sender's
-        ' own tag and refocuses the same control.
+        ' GroupBox1, or SingleOrDefault finds no single match. Any other key has left the
+        ' handler above and is left to the control.
         GroupBox1.Controls.OfType(Of Control)().SingleOrDefault(Function(XX) XX.Tag = lookingFor).Focus()
         e.Handled = True
     End Sub

@@ -3,6 +3,7 @@ Public Class PovolenkyVydane
     'Deklarace proměnné -- Tato proměnná bude sloužit k doávní záznamů zpět do databáze pokud uživatel neklikne na [No]
     'v případě pokud bude uživatel on-line se ve vámi prováděnými daty editoval a stejná data dál odesílá na server ---
     Private TempMistoPraceDataTable As New PovolenkyDataSet.PovolenkyDataTable
+    Private UlozeniSelhalo As Boolean = False
 
     Private Sub UpdateDatabase()
         ' Writing the focused control (Mono's Validate does nothing) and EndEdit push the edit
@@ -21,7 +22,8 @@ Public Class PovolenkyVydane
         Catch ex As DBConcurrencyException
             MsgBox("Od načtení dat, která chcete uložit, provedl jiný uživatel jejich změnu. Vaše data nelze nyní uložit - vaše změny budou ignorovány!")
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            UlozeniSelhalo = True
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
         End Try
     End Sub
 
@@ -171,7 +173,9 @@ Public Class PovolenkyVydane
 
     'Podmínky při uzavření formuláře
     Private Sub PovolenkyVydane_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     '------ Pohyb focusu us TextBox na TextBox ---------------
@@ -195,6 +199,8 @@ Public Class PovolenkyVydane
                 Else
                     this -= 1
                 End If
+            Case Else
+                Exit Sub
         End Select
 
         ' Every control reached this way needs a unique numeric Tag, and the tags must run from 10
@@ -223,12 +229,14 @@ Public Class PovolenkyVydane
     Private Sub FiltrHlavníToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrHlavníToolStripMenuItem.Click
         ' Close runs the save prompt in FormClosing before the filter form is shown.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrPovolenek.Show()
     End Sub
 
     'Handler pro Prechod na Filtraci povolenek Detailní
     Private Sub FiltrDetailníToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrDetailníToolStripMenuItem.Click
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrPovolenekDetailní.Show()
     End Sub
 

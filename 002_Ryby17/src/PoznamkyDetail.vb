@@ -4,6 +4,7 @@ Public Class PoznamkyDetail
     ''' for concurrency test
     ''' </summary>
     Private TempPoznamkyDataTable As New KartyClenuDataSet.PoznamkyDataTable
+    Private UlozeniSelhalo As Boolean
 
     ''' <summary>
     ''' Updates database with changed data from form
@@ -30,6 +31,7 @@ Public Class PoznamkyDetail
             Me.ProcessDialogResult(result)
         Catch ex As Exception
             ' condition is met for other error
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & Chr(13) & ex.ToString)
         End Try
     End Sub
@@ -52,9 +54,12 @@ Public Class PoznamkyDetail
     ''' </summary>
     Private Function GetCurrentRowInDB(ByVal RowWithError As KartyClenuDataSet.PoznamkyRow) As KartyClenuDataSet.PoznamkyRow
 
-        ' ClearBeforeFill is True, so each conflict reloads the temp table from scratch.
-        Me.PoznamkyTableAdapter.Fill(Me.TempPoznamkyDataTable)
-        Return Me.TempPoznamkyDataTable.FindByID(RowWithError.ID)
+        ' Only this member's notes, as the form shows them, so the merge brings in no others.
+        Me.TempPoznamkyDataTable.Clear()
+        Dim PoznamkyAdapter As New OleDb.OleDbDataAdapter("SELECT * FROM Poznamky WHERE IDClena = ? ORDER BY Datum DESC", Me.PoznamkyTableAdapter.Connection)
+        PoznamkyAdapter.SelectCommand.Parameters.AddWithValue("IDClena", HledanyClenID)
+        PoznamkyAdapter.Fill(Me.TempPoznamkyDataTable)
+        Return Me.TempPoznamkyDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
 
     End Function
 
@@ -65,7 +70,8 @@ Public Class PoznamkyDetail
       ByVal RowVersion As DataRowVersion) As String
 
         Dim data As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return data
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             ' Each column gets a trailing space, so values 5 and "abc" give "5 abc ".
             data = data + custRow(i, RowVersion).ToString() + " "
         Next
@@ -144,8 +150,10 @@ Public Class PoznamkyDetail
     End Sub
 
     Private Sub PoznamkyDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing is never cancelled here, so answering No drops unsaved edits.
+        ' Answering No drops unsaved edits; a failed save keeps the form open.
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub PohybFocusu(sender As Object, e As KeyEventArgs) Handles PoznamkaTextBox.KeyDown, DatumTextBox.KeyDown
@@ -158,7 +166,7 @@ Public Class PoznamkyDetail
         ' Tags "10" and "11" must each stay on exactly one control in GroupBox1. For keys other
         ' than Enter and the arrows, Otag keeps the sender's own tag, so focus stays put.
         GroupBox1.Controls.OfType(Of Control).Where(Function(XX) XX.Tag = Otag).SingleOrDefault.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

@@ -25,7 +25,7 @@ Public Class VolbaDatabaze
                     Try
                         decompressionStream.CopyTo(decompressedFileStream)
                     Catch ex As Exception
-
+                        Throw
                     End Try
                 End Using
             End Using
@@ -52,10 +52,17 @@ Public Class VolbaDatabaze
         If IO.File.Exists(CestaDoSlozky & "verze17.txt") = True Then
             Dim cteni As New IO.StreamReader(CestaDoSlozky & "verze17.txt")
             Dim ObsahVerze As String
-            ObsahVerze = cteni.ReadToEnd
-            VerzeInternet = Mid(ObsahVerze, 1, 2)
-            PodverzeInternet = Mid(ObsahVerze, 4)
-            cteni.Close()
+            Try
+                ObsahVerze = cteni.ReadToEnd
+                VerzeInternet = Mid(ObsahVerze, 1, 2)
+                PodverzeInternet = Mid(ObsahVerze, 4)
+            Catch ex As Exception
+                MsgBox("Nepodařilo se zjistit, zda neexistuje novější verze programu...")
+                VerzeInternet = 0
+                PodverzeInternet = 0
+            Finally
+                cteni.Close()
+            End Try
         Else
             MsgBox("Nepodařilo se zjistit, zda neexistuje novější verze programu...")
             VerzeInternet = 0
@@ -63,6 +70,7 @@ Public Class VolbaDatabaze
         End If
         For i As Int32 = 1 To 1
             If VerzeInternet = VerzeProgramu And PodverzeInternet <= PodverzeProgramu Then Exit For
+            If VerzeInternet < VerzeProgramu Then Exit For
             If VerzeInternet > VerzeProgramu AndAlso MsgBox("Je dostupná nová verze " & VerzeInternet & "." & PodverzeInternet & ". Bude ale třeba doinstalovat nové verze komponent Crystal Report Runtime Engine a pokud váš operační systém neobsahuje, pak i vyšší verzi Framework (4.6.1). Stažení a instalace je zdarma a postup, včetně odkazů ke stažení, naleznete v novém staženém manuálu. Instalaci příliš neodkládejte, podpora starší verze tímto končí. Instalovat nyní?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit For
             If System.IO.File.Exists(CestaDoSlozky & "Aktualizator17.exe.gz") = True Then
                 Try
@@ -77,9 +85,18 @@ Public Class VolbaDatabaze
                 Exit Sub
             End Try
             Dim dir As New DirectoryInfo(CestaDoSlozky)
-            For Each foundFile As FileInfo In dir.GetFiles("Aktualizator17.exe.gz")
-                Decompress(foundFile)
-            Next foundFile
+            Try
+                For Each foundFile As FileInfo In dir.GetFiles("Aktualizator17.exe.gz")
+                    Decompress(foundFile)
+                Next foundFile
+            Catch ex As Exception
+                Try
+                    IO.File.Delete(CestaDoSlozky & "Aktualizator17.exe")
+                Catch ex2 As Exception
+                End Try
+                MsgBox("Nepodařilo se rozbalit aktualizátor programu...." & Chr(13) & ex.ToString)
+                Exit Sub
+            End Try
             If System.IO.File.Exists(CestaDoSlozky & "Aktualizator17.exe.gz") = True Then
                 Try
                     IO.File.Delete(CestaDoSlozky & "Aktualizator17.exe.gz")

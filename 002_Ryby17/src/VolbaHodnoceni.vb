@@ -13,6 +13,11 @@ Public Class VolbaHodnoceni
     ''' A1 is checked by default.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim rok As Integer
+        If RadioButtonB2.Checked = True AndAlso Not Integer.TryParse(ComboBox1.Text, rok) Then
+            MessageBox.Show("Zadejte rok jako číslo.")
+            Exit Sub
+        End If
         ' Vyznamenani
         If RadioButtonA1.Checked = True Then
             ' Clen puts TitulPred before the name and ", " plus TitulZa after it, leaving out any
@@ -28,7 +33,7 @@ Public Class VolbaHodnoceni
             NadpisSestavy = "Přehled udělených vyznamenání"
             If RadioButtonB2.Checked = True Then
                 ' The year is added as a bare number. It must be appended before ORDER BY.
-                SQLTiskHodnoceni = SQLTiskHodnoceni & " WHERE YEAR(Vyznamenani.Datum) = " & ComboBox1.Text
+                SQLTiskHodnoceni = SQLTiskHodnoceni & " WHERE YEAR(Vyznamenani.Datum) = " & rok.ToString()
                 ' For example, the title becomes "Přehled udělených vyznamenání v roce 2020".
                 NadpisSestavy = NadpisSestavy & " v roce " & ComboBox1.Text
             End If
@@ -52,7 +57,7 @@ Public Class VolbaHodnoceni
                                  "+ Cleni.TitulZa)) AS Clen, Cleni.DatumNarozeni FROM KarnaOpatreni LEFT JOIN Cleni ON KarnaOpatreni.IDClena = Cleni.Legitimace"
             NadpisSestavy = "Přehled uložených kárných opatření"
             If RadioButtonB2.Checked = True Then
-                SQLTiskHodnoceni = SQLTiskHodnoceni & " WHERE YEAR(KarnaOpatreni.Datum) = " & ComboBox1.Text
+                SQLTiskHodnoceni = SQLTiskHodnoceni & " WHERE YEAR(KarnaOpatreni.Datum) = " & rok.ToString()
                 NadpisSestavy = NadpisSestavy & " v roce " & ComboBox1.Text
             End If
             SQLTiskHodnoceni = SQLTiskHodnoceni & " ORDER BY KarnaOpatreni.Datum"

@@ -9,6 +9,7 @@ Public Class VraceniVykazuUlovku
 
         If Len(Trim(TextBox1.Text)) <> 12 Then
             MsgBox("Číslo kuponu povolenky musí být 12-i místné!")
+            Exit Sub
         End If
 
         Dim nastaveni = New OleDbConnection

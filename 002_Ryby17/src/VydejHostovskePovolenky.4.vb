@@ -77,7 +77,8 @@ Partial Public Class VydejHostovskePovolenky
         If HostPlatba = "N" Then
             ' The licence number, issuing office and expiry date are required only when the first
             ' coupon is blank or the second is filled. All coupon checks and duplicate lookups are
-            ' inside the HostPlatba = "N" branch, so any other HostPlatba value skips them.
+            ' inside the HostPlatba = "N" branch, so any other HostPlatba value skips them and only
+            ' the date format of Platí od and Platí do is checked.
             If Trim(TextBoxKupon1.Text) = "" Or Trim(TextBoxKupon2.Text) <> "" Then
                 If Trim(TextBox6.Text) = "" Then
                     MsgBox("Není uvedeno číslo státního rybářského lístku!")
@@ -214,6 +215,25 @@ Partial Public Class VydejHostovskePovolenky
                     Exit Sub
                 End If
             End If
+        Else
+            Try
+                If Trim(TextBoxKupon1.Text) <> "" Then
+                    dt1 = CType(TextBoxPlatiOd1.Text, Date)
+                    dt2 = CType(TextBoxPlatiDo1.Text, Date)
+                End If
+            Catch ex As Exception
+                MsgBox("Chyba v datu údaji Platí od nebo Platí do povolenky na prvním řádku!")
+                Exit Sub
+            End Try
+            Try
+                If Trim(TextBoxKupon2.Text) <> "" Then
+                    dt1 = CType(TextBoxPlatiOd2.Text, Date)
+                    dt2 = CType(TextBoxPlatiDo2.Text, Date)
+                End If
+            Catch ex As Exception
+                MsgBox("Chyba v datu údaji Platí od nebo Platí do povolenky na druhém řádku!")
+                Exit Sub
+            End Try
         End If
         ' kontrola správnosti data doklad
         Try
@@ -305,12 +325,12 @@ Partial Public Class VydejHostovskePovolenky
             novy_radek("Host") = True
             DataSet1.Tables("Povolenky").Rows.Add(novy_radek)
             Try
-                ' Each row is saved by its own Update with no shared transaction. A failure only
-                ' shows the error, and the following rows are still saved and "Hotovo!" still
-                ' appears.
+                ' Each row is saved by its own Update with no shared transaction. A failure here
+                ' shows the error and stops before any following row is saved.
                 _vstup1.Update(DataSet1, "Povolenky")
             Catch ex As Exception
                 MsgBox("Nepodařilo se uložit záznam výdeje povolenky z prvního řádku!" & vbCr & ex.ToString)
+                Exit Sub
             End Try
         End If
         ' uložení vydané povolenky na druhém řádku
@@ -320,7 +340,7 @@ Partial Public Class VydejHostovskePovolenky
             _vstup1.Fill(DataSet1, "Povolenky")
             Dim prikazy As New OleDb.OleDbCommandBuilder(_vstup1)
             novy_radek = DataSet1.Tables("Povolenky").NewRow()
-            novy_radek("IDClena") = 0
+            novy_radek("IDClena") = CType(TextBox2.Text, Long)
             novy_radek("Rok") = Letopocet
             novy_radek("Drzitel") = TextBox1.Text
             novy_radek("Adresa") = TextBox3.Text
@@ -342,6 +362,7 @@ Partial Public Class VydejHostovskePovolenky
                 _vstup1.Update(DataSet1, "Povolenky")
             Catch ex As Exception
                 MsgBox("Nepodařilo se uložit záznam výdeje povolenky ze druhého řádku!" & vbCr & ex.ToString)
+                Exit Sub
             End Try
         End If
         For radek = 1 To 5

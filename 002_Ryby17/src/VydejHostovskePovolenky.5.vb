@@ -22,9 +22,9 @@ Partial Public Class VydejHostovskePovolenky
         Dim DT As DataTable
         Dim CisloLegitimace As Long
         Try
-            ' An empty or non-numeric card number makes CLng throw, which is reported and ends the
-            ' check. Zero is accepted and is looked up like any other number.
-            CisloLegitimace = CLng(TextBox2.Text)
+            ' An empty, non-numeric or decimal card number makes Long.Parse throw, which is reported
+            ' and ends the check. Zero is accepted and is looked up like any other number.
+            CisloLegitimace = Long.Parse(TextBox2.Text)
         Catch ex As Exception
             MsgBox("Není zadáno číslo legitimace!")
             Exit Sub
@@ -155,10 +155,10 @@ Partial Public Class VydejHostovskePovolenky
             ' The third character picks the validity window. Any other value leaves the date boxes
             ' as they were.
             Select Case Mid(TextBoxKupon1.Text, 3, 1)
-                Case 1, 2, 6
+                Case "1", "2", "6"
                     TextBoxPlatiOd1.Text = "1.1." & Letopocet
                     TextBoxPlatiDo1.Text = "31.12." & Letopocet
-                Case 3, 4, 5, 7
+                Case "3", "4", "5", "7"
                     ' For example, a third character of 3 gives 16.4. to 30.11. of Letopocet.
                     TextBoxPlatiOd1.Text = "16.4." & Letopocet
                     TextBoxPlatiDo1.Text = "30.11." & Letopocet
@@ -169,10 +169,10 @@ Partial Public Class VydejHostovskePovolenky
         ' Same rules as the first coupon, applied to the second coupon's date boxes.
         If Len(TextBoxKupon2.Text) = 12 And Mid(TextBoxKupon2.Text, 5, 1) = "1" Then
             Select Case Mid(TextBoxKupon2.Text, 3, 1)
-                Case 1, 2, 6
+                Case "1", "2", "6"
                     TextBoxPlatiOd2.Text = "1.1." & Letopocet
                     TextBoxPlatiDo2.Text = "31.12." & Letopocet
-                Case 3, 4, 5, 7
+                Case "3", "4", "5", "7"
                     TextBoxPlatiOd2.Text = "16.4." & Letopocet
                     TextBoxPlatiDo2.Text = "30.11." & Letopocet
             End Select

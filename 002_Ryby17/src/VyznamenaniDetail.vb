@@ -1,5 +1,6 @@
 Public Class VyznamenaniDetail
     Private TempVyznamenaniDataTable As New KartyClenuDataSet.VyznamenaniDataTable
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' Pushes pending edits from the bound controls into the row before saving.
@@ -19,28 +20,37 @@ Public Class VyznamenaniDetail
             response = MessageBox.Show(CreateMessage(CType(ex.Row, KartyClenuDataSet.VyznamenaniRow)), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
     Private Function CreateMessage(cr As KartyClenuDataSet.VyznamenaniRow) As String
-        Return "Stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf &
+        Dim dbRow As KartyClenuDataSet.VyznamenaniRow = GetCurrentRowInDB(cr)
+        Return "Stav databáze: " & If(dbRow Is Nothing, "", GetRowData(dbRow, DataRowVersion.Default)) & vbCrLf &
                     "Původní data v databázi: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf &
-                    "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf &
+                    "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "", GetRowData(cr, DataRowVersion.Current)) & vbCrLf &
                     "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
     Private Function GetCurrentRowInDB(RowWithError As KartyClenuDataSet.VyznamenaniRow) As KartyClenuDataSet.VyznamenaniRow
         ' Loads the whole table, not only this member's rows, so the row can be found by ID.
         Me.VyznamenaniTableAdapter.Fill(TempVyznamenaniDataTable)
-        Return TempVyznamenaniDataTable.FindByID(RowWithError.ID)
+        Return TempVyznamenaniDataTable.FindByID(If(RowWithError.RowState = DataRowState.Deleted, RowWithError("ID", DataRowVersion.Original), RowWithError.ID))
     End Function
     Private Function GetRowData(custRow As KartyClenuDataSet.VyznamenaniRow, RowVersion As DataRowVersion) As String
         Dim s As String = ""
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             s &= custRow(i, RowVersion).ToString & " "
         Next
         Return s
     End Function
+    Private Sub PonechRadkyClena()
+        ' Keeps only this member's rows in the temp table before it is merged into the view.
+        For Each r As DataRow In TempVyznamenaniDataTable.Select("IDClena <> " & HledanyClenID)
+            TempVyznamenaniDataTable.Rows.Remove(r)
+        Next
+    End Sub
     Private Sub ProcessDialogResult(response As DialogResult)
+        PonechRadkyClena()
         Select Case response
             Case Windows.Forms.DialogResult.Yes
                 ' preserveChanges keeps the user's values but takes the database values as the
@@ -96,7 +106,9 @@ Public Class VyznamenaniDetail
         End Try
     End Sub
     Private Sub VyznamenaniDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         Call ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
     Private Sub VyznamenaniComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles VyznamenaniComboBox.KeyPress
         ' Typed characters are discarded, so the award can only be picked from the list.
@@ -115,7 +127,7 @@ Public Class VyznamenaniDetail
         ' step back, and both wrap around. Any other key leaves the tag unchanged, so focus stays
         ' put.
         GroupBox1.Controls.OfType(Of Control).Where(Function(XX) XX.Tag = ControlTag).SingleOrDefault.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 
     ''' <summary>Mono's AddNew leaves the position on the old row; this moves it to the added one, as .NET does.</summary>

@@ -130,7 +130,7 @@ Public Class ZapisBrigadClenu
         'Nový Row v dataset tabulce
         Dim rrr As DataRow = ds.Tables("Brigady").NewRow
 
-        rrr("IDClena") = CLng(TextBox1.Text)
+        rrr("IDClena") = Long.Parse(TextBox1.Text)
         rrr("Rok") = Letopocet
         rrr("Hodiny") = CSng(TextBox2.Text)
         rrr("Datum") = CDate(TextBox3.Text)
@@ -147,6 +147,7 @@ Public Class ZapisBrigadClenu
         Try : da.Update(ds, "Brigady")
         Catch ex As Exception
             MsgBox("Nepodařilo se uložit záznam brigády člena!" & vbCr & ex.ToString)
+            Exit Sub
         End Try
 
         TextBoxKontrola.Text = TextBrigady & vbCrLf & TextBoxKontrola.Text
@@ -169,7 +170,7 @@ Public Class ZapisBrigadClenu
         Dim CisloLegitimace As Long
         Try
             ' Empty or non-numeric input ends here, so only a number is put into the query.
-            CisloLegitimace = CLng(TextBox1.Text)
+            CisloLegitimace = Long.Parse(TextBox1.Text)
         Catch ex As Exception
             lblJmenoClena.Text = "nenalezeno"
             Exit Sub
@@ -224,7 +225,7 @@ Public Class ZapisBrigadClenu
                                      Where XX.Tag = cislo).SingleOrDefault()
         nextControl.Focus()
 
-        e.Handled = True                      'nasytí všechny předchozí události ve Framu 
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up                      'nasytí všechny předchozí události ve Framu 
     End Sub
 
 End Class

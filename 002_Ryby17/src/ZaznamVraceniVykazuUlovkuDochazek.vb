@@ -3,6 +3,8 @@ Imports System.Math
 
 Public Class ZaznamVraceniVykazuUlovkuDochazek
 
+    Private UlozeniSelhalo As Boolean = False
+
 
     Private Sub UpdateDatabase()
         ' Uložení změněných dat do databáze
@@ -36,9 +38,11 @@ Public Class ZaznamVraceniVykazuUlovkuDochazek
             Me.Close()
         Catch ex As DBConcurrencyException
 
+            UlozeniSelhalo = True
             MsgBox("S daty pracuje jiný uživatel, proto je nelze uložit!")
 
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
@@ -93,6 +97,8 @@ Public Class ZaznamVraceniVykazuUlovkuDochazek
 
 
     Private Sub ZaznamVraceniVykazuUlovkuDochazek_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 End Class

@@ -2,6 +2,7 @@ Imports System.Threading
 Imports System.Data.OleDb
 
 Public Class ZaznamyKontrolRS
+    Private UlozeniSelhalo As Boolean
     Private Sub UpdateDatabase()    'Uložení dat do databáze
         ' Mono's Validate and EndEdit take no value from the controls; validating every control
         ' writes each bound value into the record before it is saved.
@@ -17,6 +18,7 @@ Public Class ZaznamyKontrolRS
         Catch DBException As System.Data.DBConcurrencyException
             MsgBox("S daty pracuje jiný uživatel, proto je nelze uložit!")
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
@@ -63,11 +65,14 @@ Public Class ZaznamyKontrolRS
     Private Sub FiltrToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrToolStripMenuItem.Click
         ' Closing raises FormClosing, so the save prompt comes before the filter form opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrKontrolRS.Show()
     End Sub
 
     Private Sub ZaznamyKontrolRS_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub Zmena()
@@ -142,7 +147,7 @@ Public Class ZaznamyKontrolRS
     End Sub
 
     Private Sub ZavřítToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZavřítToolStripMenuItem.Click
-        ZavriTo()
+        ' Closing raises FormClosing, which asks about saving changes.
         Me.Close()
     End Sub
 
@@ -178,7 +183,7 @@ Public Class ZaznamyKontrolRS
         ' Only the three text boxes carry Tags 10, 11 and 12, so exactly one control matches;
         ' giving another GroupBox1 control one of these Tags makes SingleOrDefault throw.
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = Souradnice).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 
     Private Sub BindingNavigatorAddNewItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorAddNewItem.Click
@@ -192,9 +197,9 @@ Public Class ZaznamyKontrolRS
         Try
             ' Any failure here, such as a missing column or no current row, blanks all three
             ' labels together.
-            LabelClenRS.Text = KontrolyRSDataSet.Tables("KontrolyRS").Rows(KontrolyRSBindingSource.Position)("JmenoRS").ToString
-            LabelRevirNazev.Text = KontrolyRSDataSet.Tables("KontrolyRS").Rows(KontrolyRSBindingSource.Position)("NazevReviru").ToString
-            LabelIDClena.Text = KontrolyRSDataSet.Tables("KontrolyRS").Rows(KontrolyRSBindingSource.Position)("Clen").ToString
+            LabelClenRS.Text = CType(KontrolyRSBindingSource.Current, DataRowView)("JmenoRS").ToString
+            LabelRevirNazev.Text = CType(KontrolyRSBindingSource.Current, DataRowView)("NazevReviru").ToString
+            LabelIDClena.Text = CType(KontrolyRSBindingSource.Current, DataRowView)("Clen").ToString
         Catch ex As Exception
             LabelClenRS.Text = ""
             LabelRevirNazev.Text = ""

@@ -5,6 +5,7 @@ Public Class ZaznamyMajetku
     ''' Holds a fresh copy of the database table for resolving save conflicts.
     ''' </summary>
     Private TempMajetekDataTable As New MajetekDataSet.MajetekDataTable
+    Private UlozeniSelhalo As Boolean = False
 
 
     Private Sub UpdateDatabase()
@@ -32,7 +33,8 @@ Public Class ZaznamyMajetku
             ProcessDialogResult(response)
             'An error occurred
         Catch ex As Exception
-            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!")
+            MsgBox("Chyba při pokusu o uložení dat..." & vbCr & "UPOZORNĚNÍ: Nelze provádět změny v již uložených datech!" & vbCr & ex.Message)
+            UlozeniSelhalo = True
             'An error occurred, but is not handled
         End Try
 
@@ -44,23 +46,26 @@ Public Class ZaznamyMajetku
 
         ' Three versions are shown: the database now, the values as loaded, and the user's edit.
         Return "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf & "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) _
-            & vbCrLf & "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
+            & vbCrLf & "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "", GetRowData(cr, DataRowVersion.Current)) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
     End Function
 
     ' funkce načítá aktuální obsah databáze do pomocné tabulky
     Private Function GetCurrentRowInDB(RowWithError As MajetekDataSet.MajetekRow) As MajetekDataSet.MajetekRow
-        ' Reloads the whole table, because ClearBeforeFill is set. The conflict message and both
-        ' merges read from this fresh copy.
-        MajetekTableAdapter.Fill(TempMajetekDataTable)
-        Return TempMajetekDataTable.FindByID(RowWithError.ID)
+        ' Reloads the rows of the form's own query, so no rows the filter left out come in. The
+        ' conflict message and both merges read from this fresh copy.
+        TempMajetekDataTable.Clear()
+        Dim MyOleDbDataAdapteru2 As New OleDbDataAdapter(SQLMajetek, MajetekTableAdapter.Connection)
+        MyOleDbDataAdapteru2.Fill(TempMajetekDataTable)
+        Return TempMajetekDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
     End Function
 
     ' funkce pro přípravu dat pro zobrazení chyby
     Private Function GetRowData(custRow As MajetekDataSet.MajetekRow, RowVersion As DataRowVersion) As String
         Dim tmpVal As String = ""
 
+        If custRow Is Nothing Then Return tmpVal
         ' Values follow column order, separated by spaces. A null column gives an empty string.
-        For i = 0 To custRow.ItemArray.Length - 1
+        For i = 0 To custRow.Table.Columns.Count - 1
             tmpVal = tmpVal & custRow(i, RowVersion).ToString & " "
         Next
         Return tmpVal
@@ -98,6 +103,7 @@ Public Class ZaznamyMajetku
         ' a při uložení dat se na poslední řádku zkopírovaly data z řádku předešlého
         MajetekBindingSource.EndEdit()
         ' rozhodnutí o uložení změn
+        UlozeniSelhalo = False
         If MajetekDataSet.HasChanges() Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", vbYesNo) = vbYes Then UpdateDatabase()
 
@@ -106,6 +112,7 @@ Public Class ZaznamyMajetku
 
     Private Sub Majetek_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
 
     End Sub
 
@@ -174,15 +181,13 @@ Public Class ZaznamyMajetku
     End Sub
     ' Úprava tlačítka Zavři
     Private Sub ZavřiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZavřiToolStripMenuItem.Click
-        ZavriTo()
-        ' Close raises FormClosing, which calls ZavriTo again. It prompts a second time only if
-        ' changes are still pending.
         Close()
     End Sub
     ' Přechod na Filtraci majetku
     Private Sub FiltrToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrToolStripMenuItem.Click
         ' Closing first lets FormClosing offer to save before the filter screen opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrMajetku.Show()
 
     End Sub
@@ -245,7 +250,7 @@ Public Class ZaznamyMajetku
         ' so focus stays where it is.
         Dim xTag As Control = (From XX As Control In GroupBox1.Controls Where XX.Tag = iTag).SingleOrDefault()
         xTag.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

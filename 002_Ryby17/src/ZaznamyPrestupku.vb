@@ -8,6 +8,7 @@ Imports System.Linq
 Public Class ZaznamyPrestupku
     'Formulář převzat z editačního formuláře člena pro jednodušší práci
     Dim TempPrestupkyDataTable As New PrestupkyRSDataSet.PrestupkyDataTable
+    Dim UlozeniSelhalo As Boolean
     Private Sub UpdateDatabase()
 
         ' Mono's Validate and EndEdit take no value from the controls; validating every control
@@ -35,6 +36,7 @@ Public Class ZaznamyPrestupku
             MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
@@ -48,11 +50,11 @@ Public Class ZaznamyPrestupku
 
         'Build and return the display string.
         Return "Aktuální stav databáze: " & _
-        GetRowData(currentRow, DataRowVersion.Default) & _
+        If(currentRow Is Nothing, "", GetRowData(currentRow, DataRowVersion.Default)) & _
         vbCrLf & "Původní stav databáze: " & _
         GetRowData(cr, DataRowVersion.Original) & _
         vbCrLf & "Požadovaná změna: " & _
-        GetRowData(cr, DataRowVersion.Current) & _
+        If(cr.RowState = DataRowState.Deleted, "", GetRowData(cr, DataRowVersion.Current)) & _
         vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
 
     End Function
@@ -62,11 +64,13 @@ Public Class ZaznamyPrestupku
         '  Summary: retrieve a row from the database that has
         '  values that can replace the current values in the DataSet
         '  when the update encounters an error.
-        PrestupkyTableAdapter.Fill(TempPrestupkyDataTable)
+        TempPrestupkyDataTable.Clear()
+        Dim OleDbDataAdapter1 As New System.Data.OleDb.OleDbDataAdapter(SQLPrestupky, PrestupkyTableAdapter.Connection)
+        OleDbDataAdapter1.Fill(TempPrestupkyDataTable)
 
-        ' ClearBeforeFill is True, so each conflict reloads the whole table and replaces the
-        ' previous snapshot.
-        Return TempPrestupkyDataTable.FindByID(RowWithError.ID)
+        ' Each conflict reloads the rows of the form's own query and replaces the previous
+        ' snapshot, so no rows the filter left out come in.
+        Return CType(TempPrestupkyDataTable.Rows.Find(RowWithError("ID", If(RowWithError.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current))), PrestupkyRSDataSet.PrestupkyRow)
 
     End Function
 
@@ -79,7 +83,7 @@ Public Class ZaznamyPrestupku
         '  are causing a conflict.
         Dim rowData As String = ""
         ' One value per column, in column order, separated by spaces.
-        For i As Integer = 0 To custRow.ItemArray.Length - 1
+        For i As Integer = 0 To custRow.Table.Columns.Count - 1
             rowData = rowData & custRow(i, RowVersion).ToString & " "
         Next
 
@@ -132,8 +136,9 @@ Public Class ZaznamyPrestupku
     Private Sub prestupky_FormClosing(ByVal sender As Object, _
    ByVal e As System.Windows.Forms.FormClosingEventArgs) _
    Handles MyBase.FormClosing
-        ' e.Cancel is never set, so the form closes whatever the answer or the save result.
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
     Private Sub PrestupkyBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles PrestupkyBindingNavigatorSaveItem.Click
         UpdateDatabase()
@@ -177,6 +182,7 @@ Public Class ZaznamyPrestupku
     Private Sub FiltrToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrToolStripMenuItem.Click
         ' Closing first runs the save prompt before the filter form opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrPrestupku.Show()
     End Sub
 
@@ -229,7 +235,7 @@ Public Class ZaznamyPrestupku
         GroupBox1.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = akt).Focus()
 
         '---ZNEPLATNĚNÍ KLAVESOVÉ KOMBINACE---
-        e.Handled = True
+        e.Handled = (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up)
 
 
     End Sub
@@ -237,7 +243,7 @@ Public Class ZaznamyPrestupku
 
     Private Sub TiskToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TiskToolStripMenuItem.Click
         CisloSestavy = 710
-        SQLPrestupekTisk = "SELECT * FROM Prestupky WHERE ID = " & Me.PrestupkyRSDataSet.Prestupky.Rows(PrestupkyBindingSource.Position).Item("ID")
+        SQLPrestupekTisk = "SELECT * FROM Prestupky WHERE ID = " & CType(PrestupkyBindingSource.Current, DataRowView).Row.Item("ID")
         TiskoveSestavy.Show()
     End Sub
 

@@ -36,7 +36,7 @@ Partial Public Class ZaznamyUlovku
                 End If
             Next
             'kontrola čísla revíru - změna *1.1
-            If UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") <= 400000 Or UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") > 499999 Then
+            If (UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") < 400000 Or UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") > 499999) And UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") <> 251008 Then
                 ' Checks later in the row overwrite earlier codes, so a bad district number hides
                 ' a fish or visit error in the same row.
                 kontrola = 27

@@ -41,14 +41,18 @@ Partial Public Class ZaznamyUlovku
         End Try
 
     End Sub
+    Private ZavreniZruseno As Boolean
+
     Private Sub ZavriTo()
+        ZavreniZruseno = False
         Validate()
         UlovkyBindingSource.EndEdit()
 
-        ' The close is never cancelled, so declining or a failed save discards the edits.
+        ' Declining discards the edits; a failed save keeps the form open.
         If UlovkyDataSet.HasChanges Then
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 UpdateDatabase()
+                ZavreniZruseno = UlovkyDataSet.HasChanges
             End If
         End If
     End Sub
@@ -56,6 +60,9 @@ Partial Public Class ZaznamyUlovku
 
     Private Sub ZaznamyUlovku_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ZavriTo()
+        If ZavreniZruseno Then
+            e.Cancel = True
+        End If
 
     End Sub
 
@@ -163,10 +170,10 @@ Partial Public Class ZaznamyUlovku
 
         ' Focus moves to the one control in GroupBox1 or directly on the form that
         ' SideratkoInteger.Sideratko accepts. If two controls match, SingleOrDefault throws. If
-        ' none matches, Focus is called on Nothing and fails. Handled is set for every key, but
-        ' typed characters still arrive through KeyPress.
+        ' none matches, Focus is called on Nothing and fails. Handled is set only for Enter and
+        ' the arrows, so the box still gets its editing keys.
         GroupBox1.Controls.OfType(Of Control).ToList().Union(Me.Controls.OfType(Of Control).ToList()).SingleOrDefault(AddressOf SideratkoInteger.Sideratko).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 
@@ -180,6 +187,7 @@ Partial Public Class ZaznamyUlovku
         ' Closing first runs FormClosing with its save prompt, and only then is the filter form
         ' shown.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrUlovku.Show()
 
     End Sub

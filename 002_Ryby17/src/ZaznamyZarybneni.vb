@@ -2,6 +2,7 @@ Imports System.Data.OleDb
 
 Public Class ZaznamyZarybneni
     Private TempZarybneniDataTable As New ZarybneniDataSet.ZarybneniDataTable
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' Mono's Validate and EndEdit take no value from the controls; validating every control
@@ -20,27 +21,34 @@ Public Class ZaznamyZarybneni
             response = MessageBox.Show(CreateMessage(ex.Row), "Varování: Původní data byla před uložení změněna!", MessageBoxButtons.YesNo)
             ProcessDialogResult(response)
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
     End Sub
 
     Private Function CreateMessage(ByVal cr As ZarybneniDataSet.ZarybneniRow) As String
 
-        Return "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf & "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf & "Požadovaná změna: " & GetRowData(cr, DataRowVersion.Current) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
+        Return "Aktuální stav databáze: " & GetRowData(GetCurrentRowInDB(cr), DataRowVersion.Default) & vbCrLf & "Původní stav databáze: " & GetRowData(cr, DataRowVersion.Original) & vbCrLf & "Požadovaná změna: " & If(cr.RowState = DataRowState.Deleted, "záznam odstraněn", GetRowData(cr, DataRowVersion.Current)) & vbCrLf & "Chcete data uložit, i když byla data během vaší editace změněna?"
 
     End Function
 
     Private Function GetCurrentRowInDB(ByVal RowWithError As ZarybneniDataSet.ZarybneniRow) As ZarybneniDataSet.ZarybneniRow
         ' Nacteni radky se zmenenymi daty
-        ZarybneniTableAdapter.Fill(TempZarybneniDataTable)
-        Dim CurrentCustomerInDB As ZarybneniDataSet.ZarybneniRow = TempZarybneniDataTable.FindByID(RowWithError.ID)
+        ' The form's own query, so the merge brings in no rows the filter left out.
+        TempZarybneniDataTable.Clear()
+        Dim MyAdapter As New OleDb.OleDbDataAdapter(SQLZarybneni, ZarybneniTableAdapter.Connection)
+        MyAdapter.Fill(TempZarybneniDataTable)
+        Dim CurrentCustomerInDB As ZarybneniDataSet.ZarybneniRow = TempZarybneniDataTable.FindByID(If(RowWithError.RowState = DataRowState.Deleted, RowWithError("ID", DataRowVersion.Original), RowWithError.ID))
         Return CurrentCustomerInDB
 
     End Function
 
     Private Function GetRowData(ByVal custRow As ZarybneniDataSet.ZarybneniRow, ByVal RowVersion As DataRowVersion) As String
         Dim TempString As String = ""
-        For I As Integer = 0 To custRow.ItemArray.Length - 1
+        If custRow Is Nothing Then
+            Return "záznam v databázi neexistuje"
+        End If
+        For I As Integer = 0 To custRow.Table.Columns.Count - 1
             TempString = TempString & custRow.Item(I, RowVersion).ToString & " "
         Next
         Return TempString
@@ -98,14 +106,18 @@ Public Class ZaznamyZarybneni
             MsgBox("Nemohu načíst data! Zřejmě v databázi nejsou data nebo není dostupný databázový soubor Data17.mdb!" & vbCrLf & ex.Message)
         End Try
 
-        Dim adp As New OleDbDataAdapter("SELECT Ryba FROM CiselnikRybUlovky WHERE KodRyby > 0", con)
-        Dim dt As New DataTable
-        Dim cnt As Long
-        adp.Fill(dt)
-        RybaComboBox.Items.Clear()
-        For cnt = 0 To dt.Rows.Count - 1
-            RybaComboBox.Items.Add(dt.Rows(cnt).Item("Ryba"))
-        Next
+        Try
+            Dim adp As New OleDbDataAdapter("SELECT Ryba FROM CiselnikRybUlovky WHERE KodRyby > 0", con)
+            Dim dt As New DataTable
+            Dim cnt As Long
+            adp.Fill(dt)
+            RybaComboBox.Items.Clear()
+            For cnt = 0 To dt.Rows.Count - 1
+                RybaComboBox.Items.Add(dt.Rows(cnt).Item("Ryba"))
+            Next
+        Catch ex As Exception
+            MsgBox("Nemohu načíst číselník ryb!" & vbCrLf & ex.Message)
+        End Try
     End Sub
 
     Private Sub ZarybneniBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs) Handles ZarybneniBindingNavigatorSaveItem.Click
@@ -141,13 +153,18 @@ Public Class ZaznamyZarybneni
     End Sub
 
     Private Sub ZaznamyZarybneni_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then
+            e.Cancel = True
+        End If
     End Sub
 
     Private Sub FiltrToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FiltrToolStripMenuItem.Click
         ' Closing runs ZavriTo first, so unsaved changes are offered for saving before the filter
         ' opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         CisloSestavy = 911
         FiltrZarybnovaciPlan.Show()
     End Sub
@@ -184,7 +201,7 @@ Public Class ZaznamyZarybneni
         ' leaves the number unchanged, so focus stays on the same control.
         Dim cary As Control = GroupBox1.Controls.OfType(Of Control)().SingleOrDefault(Function(XX As Control) XX.Tag = CisloKontrolnihoTextboxu)
         cary.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 
     ''' <summary>

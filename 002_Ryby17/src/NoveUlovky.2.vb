@@ -91,8 +91,8 @@ Partial Public Class NoveUlovky
         End Try
         ' A failed parse leaves lRevir at 0, which also fails this range and adds a second error.
         ' Only lChyby > 0 matters, so the double count does no harm. The district must be a
-        ' six-digit number from 400000 to 499999.
-        If lRevir < 400000 Or lRevir > 499999 Then
+        ' six-digit number from 400000 to 499999, or 251008.
+        If (lRevir < 400000 Or lRevir > 499999) And lRevir <> 251008 Then
             lChyby += 1
         End If
         lRevir = -1

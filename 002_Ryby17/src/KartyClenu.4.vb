@@ -7,8 +7,8 @@ Partial Public Class KartyClenu
 
         Try
             ' A failure reading the current row stops here, before any dialog state is changed.
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulPred") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Jmeno") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulPred") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Jmeno") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulZa")
         Catch ez As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -19,20 +19,20 @@ Partial Public Class KartyClenu
         ' Each optional field has its own Try, so a failing field is skipped and the text built so
         ' far is kept.
         Try
-            If Len(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulPred")) > 0 Then
-                PrenosPovolenkaDrzitel = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulPred") & " "
+            If Len(CType(CleniBindingSource.Current, DataRowView).Item("TitulPred")) > 0 Then
+                PrenosPovolenkaDrzitel = CType(CleniBindingSource.Current, DataRowView).Item("TitulPred") & " "
             End If
         Catch es As Exception
         End Try
 
         Try
-            PrenosPovolenkaDrzitel = PrenosPovolenkaDrzitel & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Jmeno") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Prijmeni") 'sestaveni nazvu drzitele
+            PrenosPovolenkaDrzitel = PrenosPovolenkaDrzitel & CType(CleniBindingSource.Current, DataRowView).Item("Jmeno") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Prijmeni") 'sestaveni nazvu drzitele
         Catch ex As Exception
         End Try
 
         Try
-            If Len(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulZa")) > 0 Then
-                PrenosPovolenkaDrzitel = PrenosPovolenkaDrzitel & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulZa") 'pridani finalniho slozky tul.za
+            If Len(CType(CleniBindingSource.Current, DataRowView).Item("TitulZa")) > 0 Then
+                PrenosPovolenkaDrzitel = PrenosPovolenkaDrzitel & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulZa") 'pridani finalniho slozky tul.za
             End If
         Catch ez As Exception
         End Try
@@ -41,35 +41,35 @@ Partial Public Class KartyClenu
         PrenosPovolenkaDrzitel = Mid(Trim(PrenosPovolenkaDrzitel), 1, 40) 'nastaveni max.delky
 
         'prenos legitimace prave prenasaneho clena do promenne
-        PrenosPovolenkaLegitimace = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace")
+        PrenosPovolenkaLegitimace = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace")
 
         'zjisteni adresy a prideleni zaznamu do promenne
         PrenosPovolenkaAdresa = ""
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Ulice"))) > 0 Then
-                PrenosPovolenkaAdresa = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Ulice")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("Ulice"))) > 0 Then
+                PrenosPovolenkaAdresa = CType(CleniBindingSource.Current, DataRowView).Item("Ulice")
             End If
         Catch es As Exception
         End Try
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("CP"))) > 0 Then
-                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("CP")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("CP"))) > 0 Then
+                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & " " & CType(CleniBindingSource.Current, DataRowView).Item("CP")
             End If
         Catch ew As Exception
         End Try
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Mesto"))) > 0 Then
-                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Mesto")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("Mesto"))) > 0 Then
+                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & ", " & CType(CleniBindingSource.Current, DataRowView).Item("Mesto")
             End If
         Catch en As Exception
         End Try
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("PSC"))) > 0 Then
-                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("PSC")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("PSC"))) > 0 Then
+                PrenosPovolenkaAdresa = PrenosPovolenkaAdresa & ", " & CType(CleniBindingSource.Current, DataRowView).Item("PSC")
             End If
         Catch ed As Exception
         End Try
@@ -78,14 +78,14 @@ Partial Public Class KartyClenu
         PrenosPovolenkaAdresa = Mid(Trim(PrenosPovolenkaAdresa), 1, 60)
 
         'prenos datum narozeni prave prenasaneho clena do promenne
-        PrenosPovolenkaDatumNarozeni = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("DatumNarozeni")
+        PrenosPovolenkaDatumNarozeni = CType(CleniBindingSource.Current, DataRowView).Item("DatumNarozeni")
 
         'prenos cisla listku clena do promenne
         PrenosPovolenkaListekCislo = ""
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekCislo"))) > 0 Then
-                PrenosPovolenkaListekCislo = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekCislo")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("ListekCislo"))) > 0 Then
+                PrenosPovolenkaListekCislo = CType(CleniBindingSource.Current, DataRowView).Item("ListekCislo")
             End If
         Catch em As Exception
         End Try
@@ -94,8 +94,8 @@ Partial Public Class KartyClenu
         PrenosPovolenkaListekVydal = ""
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekVydal"))) > 0 Then
-                PrenosPovolenkaListekVydal = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekVydal")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("ListekVydal"))) > 0 Then
+                PrenosPovolenkaListekVydal = CType(CleniBindingSource.Current, DataRowView).Item("ListekVydal")
             End If
         Catch ep As Exception
         End Try
@@ -104,8 +104,8 @@ Partial Public Class KartyClenu
         PrenosPovolenkaListekPlatnost = ""
 
         Try
-            If Len(Trim(KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekPlatnost"))) > 0 Then
-                PrenosPovolenkaListekPlatnost = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("ListekPlatnost")
+            If Len(Trim(CType(CleniBindingSource.Current, DataRowView).Item("ListekPlatnost"))) > 0 Then
+                PrenosPovolenkaListekPlatnost = CType(CleniBindingSource.Current, DataRowView).Item("ListekPlatnost")
             End If
         Catch et As Exception
         End Try
@@ -125,8 +125,8 @@ Partial Public Class KartyClenu
         Try
             ' These values must be set before ShowDialog so they refer to the member on the
             ' current card.
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulPred") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Jmeno") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulPred") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Jmeno") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulZa")
         Catch es As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -138,8 +138,8 @@ Partial Public Class KartyClenu
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
 
         Try
-            HledanyClenID = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace")
-            PrenosClena = KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Legitimace") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulPred") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Jmeno") & " " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("Prijmeni") & ", " & KartyClenuDataSet.Cleni.Rows(CleniBindingSource.Position).Item("TitulZa")
+            HledanyClenID = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace")
+            PrenosClena = CType(CleniBindingSource.Current, DataRowView).Item("Legitimace") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulPred") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Jmeno") & " " & CType(CleniBindingSource.Current, DataRowView).Item("Prijmeni") & ", " & CType(CleniBindingSource.Current, DataRowView).Item("TitulZa")
         Catch es As Exception
             MsgBox("Nelze zobrazit detail člena, protože nemá dokončené založení (uložení) karty člena!")
             Exit Sub
@@ -157,7 +157,7 @@ Partial Public Class KartyClenu
         myConnection.ConnectionString = myProvider & mySource
 
         'test zaplaceni Znamky
-        If KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position).Item("Znamka" + (Letopocet - 1).ToString) = False Then Obsluha.LabelZnamka.Text = "Členská známka " & (Letopocet - 1).ToString
+        If CType(CleniBindingSource.Current, DataRowView).Item("Znamka" + (Letopocet - 1).ToString) = False Then Obsluha.LabelZnamka.Text = "Členská známka " & (Letopocet - 1).ToString
         ' Exactly one control with this name must exist on the form; SingleOrDefault returns
         ' Nothing when none is found and throws when there are several.
         If Not CType(Controls.Find("Znamka" & Letopocet.ToString & "CheckBox", True).SingleOrDefault(), CheckBox).Checked Then
@@ -199,7 +199,7 @@ Partial Public Class KartyClenu
         ' For 2019 the restriction comes from the data set column BrigadniOmezeni2018; for other
         ' years it comes from the BrigadniOmezeni<year>ComboBox on the form.
         If Letopocet = 2019 Then
-            brigomezeni = KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position).Item("BrigadniOmezeni" + (Letopocet - 1).ToString)
+            brigomezeni = CType(CleniBindingSource.Current, DataRowView).Item("BrigadniOmezeni" + (Letopocet - 1).ToString)
         Else
             brigomezeni = Controls.Find("BrigadniOmezeni" & Letopocet.ToString & "ComboBox", True).SingleOrDefault().Text
         End If

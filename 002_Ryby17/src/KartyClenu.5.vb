@@ -90,12 +90,12 @@ Partial Public Class KartyClenu
             VyhledaniParametru = True
         End If
         Try
-            ' This uses the binding position as a row index into the Cleni table, so it is only
-            ' correct while the binding source shows the table rows unsorted and unfiltered. An
-            ' empty or null card number makes CLng throw, and the catch then clears the card.
-            HledanaLegitimace = CLng(Me.KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position)("Legitimace"))
+            ' The card is read through the binding source view, so removed cards, sorting and
+            ' filtering do not shift it. An empty or null card number makes CLng throw, and the
+            ' catch then clears the card.
+            HledanaLegitimace = CLng(CType(CleniBindingSource.Current, DataRowView)("Legitimace"))
             ' When AktivaceParametr1 is True, the card is always cleared and never filled.
-            If AktivaceParametr1 = False And Me.KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position)("Legitimace").ToString <> "" Then
+            If AktivaceParametr1 = False And CType(CleniBindingSource.Current, DataRowView)("Legitimace").ToString <> "" Then
                 DoplneniDat()
             Else
                 SmazaniDat()
@@ -107,7 +107,7 @@ Partial Public Class KartyClenu
         Try
             ' Loaded at once: Mono's background load of ImageLocation never finishes on the first card
             ' shown, and its image loader needs the system's own path separators.
-            PictureBox1.Load((Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & Me.KartyClenuDataSet.Tables("Cleni").Rows(CleniBindingSource.Position)("Legitimace") & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
+            PictureBox1.Load((Mid(AdresaDatabaze, 1, Len(AdresaDatabaze) - 10) & "Foto\" & CType(CleniBindingSource.Current, DataRowView)("Legitimace") & ".jpg").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
 
         End Try

@@ -14,6 +14,10 @@ Public Class FiltrBrigad
         ComboBoxSkupinaClenu.Text = "vše"
         ComboBoxVekovaSkupina.Text = "vše"
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
 
 
         Dim Spojeni As New OleDbConnection

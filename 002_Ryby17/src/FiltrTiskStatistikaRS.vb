@@ -64,5 +64,9 @@ Public Class FiltrTiskStatistikaRS
 
     Private Sub FiltrTiskStatistikaRS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
     End Sub
 End Class

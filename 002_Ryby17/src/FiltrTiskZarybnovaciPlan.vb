@@ -18,6 +18,10 @@ Public Class FiltrTiskZarybnovaciPlan
             Me.Text = "Tisk zarybňovacího plánu"
         End If
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
         NactiReviryARyby(ComboBoxRevir, ComboBoxRyba)
     End Sub
 

@@ -5,6 +5,10 @@ Public Class FiltrVysokeBrigady
 
         Me.Text = "Filtr brigád za rok " & Letopocet
         ComboBoxDataZaRok.Text = Letopocet
+        If ComboBoxDataZaRok.SelectedIndex = -1 Then
+            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
+            ComboBoxDataZaRok.Text = Letopocet
+        End If
         ComboBoxSkupinaClenu.Text = "všechny"
 
         'naplnění Combobox Skupina členu

@@ -117,7 +117,7 @@ Public Class FiltrKontrolRS
         ' carry each tag. Keys other than the arrows and Enter leave the target unchanged, so
         ' focus stays put.
         Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = cilovePole).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 
 End Class

@@ -111,7 +111,7 @@ Public Class NastaveniPotiskuNalepkyPrukazkyCRS
         ' Arrow keys and Enter switch between the two boxes. Any other key keeps the same Tag, so
         ' focus stays put. SingleOrDefault throws if two controls share the Tag.
         Me.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = PozicePrvkuTagHled).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 End Class

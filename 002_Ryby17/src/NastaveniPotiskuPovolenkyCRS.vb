@@ -158,6 +158,6 @@ Public Class NastaveniPotiskuPovolenkyCRS
             End If
         End If
         Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = InputTagChange).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 End Class

@@ -404,6 +404,6 @@ Public Class NastaveniPotiskuPovolenkyMRS
         ' match. SingleOrDefault throws if two controls share a tag, and Focus fails if none has
         ' it.
         Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = InputTagChange).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 End Class

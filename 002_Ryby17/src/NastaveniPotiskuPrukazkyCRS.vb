@@ -353,6 +353,6 @@ Public Class NastaveniPotiskuPrukazkyCRS
         Dim txtBox = (From XX As Control In Controls.OfType(Of Control)() _
        Where XX.Tag = i).SingleOrDefault()
         txtBox.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 End Class

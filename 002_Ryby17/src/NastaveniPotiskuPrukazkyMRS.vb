@@ -183,6 +183,6 @@ Public Class NastaveniPotiskuPrukazkyMRS
         ' SingleOrDefault throws if two controls share a Tag; if no control has the target Tag it
         ' returns Nothing and Focus fails.
         Me.Controls.OfType(Of Control).SingleOrDefault(Function(XX) XX.Tag = aktualnipozice).Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
     End Sub
 End Class

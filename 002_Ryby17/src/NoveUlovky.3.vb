@@ -478,7 +478,7 @@ Partial Public Class NoveUlovky
         ' controls share a Tag, so Tag values 10 to 62 must each be unique across both sets.
         Me.Controls.OfType(Of Control).ToList().Union(GroupBox2.Controls.OfType(Of Control).ToList()).SingleOrDefault(Function(XX) XX.Tag = PrvekAmp).Focus()
         ' Handled does not stop the character itself, so digits typed into a box still appear.
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

@@ -151,6 +151,8 @@ Public Class PlatbyDetail
                 Else
                     index += 1
                 End If
+            Case Else
+                Exit Sub
         End Select
 
         ' Focus the control whose Tag matches the target index.

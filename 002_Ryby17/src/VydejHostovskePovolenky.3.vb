@@ -180,9 +180,11 @@ Partial Public Class VydejHostovskePovolenky
                 Else
                     Currents = Currents + 1
                 End If
+            Case Else
+                Exit Sub
         End Select
-        ' The search covers all five group boxes plus the form itself. Any other key leaves
-        ' Currents unchanged, so focus returns to the same control.
+        ' The search covers all five group boxes plus the form itself. Any other key has left
+        ' the handler above and is left to the control.
         GroupBox1.Controls.OfType(Of Control)().ToList().Union(GroupBox2.Controls.OfType(Of Control)().ToList()).Union(GroupBox3.Controls.OfType(Of Control)().ToList()).Union(GroupBox4.Controls.OfType(Of Control)().ToList()).Union(GroupBox5.Controls.OfType(Of Control)().ToList()).Union(Controls.OfType(Of Control)().ToList()).SingleOrDefault(Function(ctl) ctl.Tag = Currents).Focus()
         e.Handled = True
     End Sub

@@ -356,7 +356,7 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
         Dim XXX = GroupBox1.Controls.
                         OfType(Of Control)().Where(Function(xx) xx.Tag = Aktivni).SingleOrDefault()
         XXX.Focus()
-        e.Handled = True
+        e.Handled = e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Right Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Up
 
     End Sub
 

@@ -62,13 +62,15 @@ Public Class ZarybnovaciPlan
         ByVal RowWithError As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow) _
 As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
 
-        ' Re-reads the whole table with the adapter's own query into the temp table, which is
-        ' reused on the next conflict.
-        ZarybnovaciPlanTableAdapter.Fill(TempZarybnovaciplanDataTable)
+        ' Re-reads the rows with the form's own query into the temp table, which is reused on the
+        ' next conflict, so the merge brings in no rows the filter left out.
+        TempZarybnovaciplanDataTable.Clear()
+        Dim mydataadapter As New OleDb.OleDbDataAdapter(SQLZarybnovaciPlan, ZarybnovaciPlanTableAdapter.Connection)
+        mydataadapter.Fill(TempZarybnovaciplanDataTable)
 
         Dim rowInDB As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
 
-        rowInDB = TempZarybnovaciplanDataTable.FindByID(RowWithError.ID)
+        rowInDB = TempZarybnovaciplanDataTable.FindByID(RowWithError("ID", DataRowVersion.Original))
 
         Return rowInDB
 
@@ -77,8 +79,9 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
     Private Function GetRowData(ByVal custRow As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow, ByVal RowVersion As DataRowVersion) As String
 
         Dim rowText As String = ""
+        If custRow Is Nothing OrElse Not custRow.HasVersion(RowVersion) Then Return rowText
 
-        For i As Integer = 0 To (custRow.ItemArray.Length - 1)
+        For i As Integer = 0 To (custRow.Table.Columns.Count - 1)
             rowText = rowText & custRow.Item(i, RowVersion).ToString & " "
         Next
         Return rowText

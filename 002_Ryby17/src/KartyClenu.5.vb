@@ -125,6 +125,7 @@ Partial Public Class KartyClenu
     Private Sub VšechnyKartyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VšechnyKartyToolStripMenuItem.Click
         ' This card closes before the filter form opens.
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrClenuVse.Show()
     End Sub
 
@@ -207,8 +208,8 @@ Partial Public Class KartyClenu
     End Sub
 
     Private Sub DalšíVSítiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DalšíVSítiToolStripMenuItem.Click
-        ZavriTo()
         Me.Close()
+        If Not IsDisposed Then Exit Sub
         FiltrClenaSit.Show()
     End Sub
 

@@ -2,6 +2,7 @@ Imports System.Threading
 Imports System.Data.OleDb
 
 Public Class PlatbyDetail
+    Private UlozeniSelhalo As Boolean
 
     Private Sub UpdateDatabase()
         ' Validate and EndEdit push the value still being edited into the row, so Update and
@@ -27,6 +28,7 @@ Public Class PlatbyDetail
         Catch concurrencyEx As DBConcurrencyException
             MsgBox("S daty pracuje jiný uživatel, proto je nelze uložit!")
         Catch ex As Exception
+            UlozeniSelhalo = True
             MsgBox("Chyba při pokusu o uložení dat..." & vbCr & ex.ToString)
         End Try
 
@@ -37,8 +39,7 @@ Public Class PlatbyDetail
         Me.Validate()
         Me.PlatbyBindingSource.EndEdit()
 
-        ' Answering No discards nothing and still closes, and a failed save does not cancel the
-        ' close either.
+        ' Answering No discards nothing and still closes; a failed save keeps the form open.
         If Me.KartyClenuDataSet.HasChanges Then
             ' Check changes and close
             If MsgBox("Byly provedeny změny v datatech. Mám změny uložit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
@@ -116,7 +117,9 @@ Public Class PlatbyDetail
     End Sub
 
     Private Sub PlatbyDetail_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        UlozeniSelhalo = False
         ZavriTo()
+        If UlozeniSelhalo Then e.Cancel = True
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

@@ -54,9 +54,9 @@ Partial Public Class NahraniDat
                 ' The key is IDClena, Datum and Misto. A record that differs only in Hodina, Popis
                 ' or the settlement fields counts as present and is not copied. And does not
                 ' short-circuit, so all three comparisons always run.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("IDClena") = dtInsert.Rows(i).Item("IDClena") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Datum") = dtInsert.Rows(i).Item("Datum") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Misto") = dtInsert.Rows(i).Item("Misto") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("IDClena"), dtInsert.Rows(i).Item("IDClena")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Datum"), dtInsert.Rows(i).Item("Datum")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Misto"), dtInsert.Rows(i).Item("Misto")) Then
 
                     k = 1
                     Exit For
@@ -91,7 +91,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -146,12 +146,12 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables.Item("Ulovky").Rows.Count - 1
                 ' The key is Kupon, Revir and Podrevir within year Letopocet. Other columns are
                 ' not compared.
-                If (dsRecords.Tables.Item("Ulovky").Rows(j).Item("Kupon") = _
-                       dtInsert.Rows(i).Item("Kupon") And _
-                    dsRecords.Tables.Item("Ulovky").Rows(j).Item("Revir") = _
-                       dtInsert.Rows(i).Item("Revir") And _
-                    dsRecords.Tables.Item("Ulovky").Rows(j).Item("Podrevir") = _
-                       dtInsert.Rows(i).Item("Podrevir")) Then
+                If (StejneHodnoty(dsRecords.Tables.Item("Ulovky").Rows(j).Item("Kupon"), _
+                       dtInsert.Rows(i).Item("Kupon")) And _
+                    StejneHodnoty(dsRecords.Tables.Item("Ulovky").Rows(j).Item("Revir"), _
+                       dtInsert.Rows(i).Item("Revir")) And _
+                    StejneHodnoty(dsRecords.Tables.Item("Ulovky").Rows(j).Item("Podrevir"), _
+                       dtInsert.Rows(i).Item("Podrevir"))) Then
 
                     k = 1
                     Exit For
@@ -177,6 +177,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, "Ulovky")         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
+                    drNew.RejectChanges()
                     ' Unlike the other imports, a failure here shows a message box, and the loop
                     ' waits until it is closed.
                     MsgBox(ex.ToString)
@@ -231,9 +232,9 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' The key is IDClena, Vyznamenani and Datum. A record differing only in Duvod
                 ' counts as present and is skipped.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("IDClena") = dtInsert.Rows(i).Item("IDClena") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Vyznamenani") = dtInsert.Rows(i).Item("Vyznamenani") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Datum") = dtInsert.Rows(i).Item("Datum") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("IDClena"), dtInsert.Rows(i).Item("IDClena")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Vyznamenani"), dtInsert.Rows(i).Item("Vyznamenani")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Datum"), dtInsert.Rows(i).Item("Datum")) Then
 
                     k = 1
                     Exit For
@@ -255,7 +256,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -305,12 +306,12 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' The key is six columns. Rows differing only in Vek, RybaKG or RybaCena count as
                 ' present and are skipped.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("Rok") = dtInsert.Rows(i).Item("Rok") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Ryba") = dtInsert.Rows(i).Item("Ryba") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Datum") = dtInsert.Rows(i).Item("Datum") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Revir") = dtInsert.Rows(i).Item("Revir") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("Podrevir") = dtInsert.Rows(i).Item("Podrevir") And _
-                    dsRecords.Tables(SourceTable).Rows(j).Item("RybaKS") = dtInsert.Rows(i).Item("RybaKS") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Rok"), dtInsert.Rows(i).Item("Rok")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Ryba"), dtInsert.Rows(i).Item("Ryba")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Datum"), dtInsert.Rows(i).Item("Datum")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Revir"), dtInsert.Rows(i).Item("Revir")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Podrevir"), dtInsert.Rows(i).Item("Podrevir")) And _
+                    StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("RybaKS"), dtInsert.Rows(i).Item("RybaKS")) Then
 
                     k = 1
                     Exit For
@@ -337,7 +338,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -387,7 +388,7 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' Lookup list matched on its single value, so each Kontroloval value is added at
                 ' most once.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("Kontroloval") = dtInsert.Rows(i).Item("Kontroloval") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Kontroloval"), dtInsert.Rows(i).Item("Kontroloval")) Then
 
                     k = 1
                     Exit For
@@ -407,7 +408,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -458,7 +459,7 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' Lookup list matched on its single value, so each MistoPrace value is added at
                 ' most once.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("MistoPrace") = dtInsert.Rows(i).Item("MistoPrace") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("MistoPrace"), dtInsert.Rows(i).Item("MistoPrace")) Then
 
                     k = 1
                     Exit For
@@ -478,7 +479,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -528,7 +529,7 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' Lookup list matched on its single value, so each Prace value is added at most
                 ' once.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("Prace") = dtInsert.Rows(i).Item("Prace") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("Prace"), dtInsert.Rows(i).Item("Prace")) Then
 
                     k = 1
                     Exit For
@@ -548,7 +549,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If
@@ -599,7 +600,7 @@ Partial Public Class NahraniDat
             For j = 0 To dsRecords.Tables(SourceTable).Rows.Count - 1
                 ' Lookup list matched on its single value, so each PovolenkuVydal value is added
                 ' at most once.
-                If dsRecords.Tables(SourceTable).Rows(j).Item("PovolenkuVydal") = dtInsert.Rows(i).Item("PovolenkuVydal") Then
+                If StejneHodnoty(dsRecords.Tables(SourceTable).Rows(j).Item("PovolenkuVydal"), dtInsert.Rows(i).Item("PovolenkuVydal")) Then
 
                     k = 1
                     Exit For
@@ -619,7 +620,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If

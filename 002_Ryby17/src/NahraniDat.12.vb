@@ -33,7 +33,7 @@ Partial Public Class NahraniDat
         For Each drInsert As DataRow In dtInsert.Rows 'Řádky externích dat
             ' Rows added by this loop count too, so an external duplicate is added once. Every key
             ' column of a row is compared (And, not AndAlso).
-            If Not dsRecords.Tables(SourceTable).Rows.Cast(Of DataRow)().Any(Function(drRecord) Klic.Aggregate(True, Function(Shoda, Sloupec) Shoda And CBool(drRecord.Item(Sloupec) = drInsert.Item(Sloupec)))) Then
+            If Not dsRecords.Tables(SourceTable).Rows.Cast(Of DataRow)().Any(Function(drRecord) Klic.Aggregate(True, Function(Shoda, Sloupec) Shoda And StejneHodnoty(drRecord.Item(Sloupec), drInsert.Item(Sloupec)))) Then
 
                 Dim drNew As DataRow = dsRecords.Tables(SourceTable).NewRow()   'Další externí záznam z tabulky
                 For Each Sloupec In Sloupce
@@ -46,7 +46,7 @@ Partial Public Class NahraniDat
                     daRecords.Update(dsRecords, SourceTable)         'Aktualizace databáze
                     PocetNeznamychZaznamu = PocetNeznamychZaznamu + 1
                 Catch ex As Exception
-
+                    drNew.RejectChanges()
                 End Try
 
             End If

@@ -249,13 +249,14 @@ Partial Public Class NahraniDat
                     Try
                         ' Update is called on the whole table after each matched member, but only
                         ' rows still marked as changed are sent. Rows saved earlier were accepted
-                        ' and are not resent. If a save throws, that row stays changed and is sent
-                        ' again by the next member's Update call.
+                        ' and are not resent. If a save throws, that row's changes are undone in
+                        ' the table, so the next member's Update call does not send it again.
                         AdapterCleni.Update(DatasetCleni, "Cleni")
                     Catch exep As Exception
                         ' The loop goes on after a failed save, and PocetZmen has already been
                         ' raised for this member's fields whether or not the save succeeded.
                         MsgBox("Nepodařilo se uložit změny u čísla legitimace " & DatasetCleni.Tables("Cleni").Rows(Rsez)("Legitimace") & vbCrLf & exep.ToString)
+                        DatasetCleni.Tables("Cleni").RejectChanges()
                     End Try
                     ' Only the first local row with this card number is updated. Any later local
                     ' row with the same number is left as it is. If the external table holds the

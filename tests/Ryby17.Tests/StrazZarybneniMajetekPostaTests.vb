@@ -505,6 +505,10 @@ Public Class StrazZarybneniMajetekPostaTests
             Formulare.Hlavni.ÍslaKuponůPovolenekToolStripMenuItem.PerformClick()
             Dim f = Formulare.CarovyKodPovolenky
             f.ComboBox2.Text = "3 - Územní"
+            f.TextBox1.Text = ""
+            Assert.Equal("Doplňte počáteční číslo!", f.LabelKupon.Text)
+            f.Button1.PerformClick()
+            Assert.Equal({"stary.jpg"}, IO.Directory.GetFiles(barCode).Select(AddressOf IO.Path.GetFileName))
             f.TextBox1.Text = "5"
             f.ComboBox6.Text = "3"
             f.ButtonVloz1.PerformClick()

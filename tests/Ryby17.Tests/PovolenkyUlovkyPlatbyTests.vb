@@ -448,6 +448,12 @@ Public Class PovolenkyUlovkyPlatbyTests
             Formulare.FiltrTiskSumare.Button1.PerformClick()
             Assert.Equal({"0|7|6|8"}, Sestava().Rows.Cast(Of DataRow)().Select(Function(r) r("Revir") & "|" & r("Dochazky") & "|" & r("KaprKS") & "|" & r("KaprKG")))
             Assert.Equal("Sestaveno z dat: povolenky vydané vlatní MO, ", Parametr("NadpisSestavy"))
+            Proved(Databaze, "INSERT INTO Povolenky (IDClena, Rok, Drzitel, Kupon, Legitimace, Host) VALUES (101, 2019, 'Jan Novák', '113121900013', 101, 0)")
+            Ulovek(101, "113121900013", 411001, 0, 1, 1, 2)
+            Formulare.Hlavni.SumareUlovkuToolStripMenuItem.PerformClick()
+            Formulare.FiltrTiskSumare.RadioButtonD3.Checked = True
+            Formulare.FiltrTiskSumare.Button1.PerformClick()
+            Assert.Equal({"113121900013"}, Sloupec(Sestava(), "Kupon"))
         End Using
     End Sub
 

@@ -399,6 +399,10 @@ Public Class PovolenkyUlovkyPlatbyTests
         Using obsluha = Pripoj()
             Formulare.Hlavni.VráceníVýkazuÚlovkůToolStripMenuItem.PerformClick()
             Dim filtr = Formulare.FiltrUlovku
+            filtr.RadioButtonB2.Checked = True
+            filtr.Button1.PerformClick()
+            Assert.Equal("Vyberte revír ze seznamu.", obsluha.Zpravy.Last())
+            filtr.RadioButtonB1.Checked = True
             filtr.RadioButtonA2.Checked = True
             filtr.ComboBoxClen.SelectedIndex = filtr.ComboBoxClen.Items.Cast(Of String)().ToList().FindIndex(Function(x) x.StartsWith("0000000101"))
             filtr.Button1.PerformClick()

@@ -260,6 +260,26 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
+    Public Sub J6_OdstraneniKartyBezUlozeni_DalsiKartaOtevreSveBrigady()
+        Ciselniky()
+        Clen(101, "Jan", "Novák")
+        Clen(102, "Petr", "Svoboda")
+        Clen(103, "Karel", "Zeman")
+        Dim skupina As String = Nothing
+        Using obsluha = Pripoj()
+            Dim karta = OtevriKarty()
+            karta.BindingNavigatorMoveNextItem.PerformClick()
+            ' The middle card is removed, the anonymization and the save are declined.
+            obsluha.Odpovedi.Enqueue("Yes") : obsluha.Odpovedi.Enqueue("No")
+            karta.BindingNavigatorDeleteItem.PerformClick()
+            Assert.Equal("103", karta.CisloLegitimaceLabel.Text)
+            Detail(obsluha, karta.TabPage2, karta.Button1, "BrigadyDetail", Sub(f) skupina = CType(f, BrigadyDetail).GroupBox1.Text)
+            Assert.Equal("Brigády 2019 člena 103,  Karel Zeman, ", skupina)
+            karta.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J6_StarsiRokyNactiData_AFotografieZeSlozkyFoto()
         Ciselniky()
         Clen(101, "Jan", "Novák")
@@ -759,6 +779,12 @@ Public Class KartaClenaTests
             o.ComboBox1.SelectedIndex = 0
             o.Button16.PerformClick()
             Assert.Equal("POZOR! Povolenka s číslem kuponu 101011900007 již byla vydána držiteli s číslem legitimace 102!", obsluha.Zpravy.Last())
+            Assert.Equal(2L, Hodnota(Databaze, "SELECT COUNT(*) FROM Povolenky"))
+            ' Issued on a day after the state licence ends (31.12.2099): refused and nothing saved.
+            Napis(o.TextBoxKupon1, "101011900001")
+            Napis(o.TextBoxDatum, "1.1.2100")
+            o.Button16.PerformClick()
+            Assert.Equal("Nelze vydat povolenku k lovu ryb na státní rybářský lístek s prošlou dobou platnosti!", obsluha.Zpravy.Last())
             Assert.Equal(2L, Hodnota(Databaze, "SELECT COUNT(*) FROM Povolenky"))
 
             obsluha.Pri("VraceniVykazuUlovku", Sub(v)

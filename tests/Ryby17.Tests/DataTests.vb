@@ -271,7 +271,10 @@ Public Class DataTests
     <Fact>
     Public Sub NahraniDat_J88_VybraneSkupinyNahradiDatyZJineDatabaze()
         Dim externi = NovaData17(NovaSlozka())
+        ' The other file does not keep card numbers unique and holds 101 twice.
+        Proved(externi, CStr(Hodnota(externi, "SELECT sql FROM sqlite_master WHERE name = 'Cleni'")).Replace("Cleni", "Cleni0").Replace(" UNIQUE", "") & "; DROP TABLE Cleni; ALTER TABLE Cleni0 RENAME TO Cleni")
         Clen(externi, 101, "Jan", "Novák")
+        Clen(externi, 101, "Josef", "Dvojník")
         Clen(externi, 102, "Petr", "Svoboda")
         Proved(externi, "INSERT INTO CiselnikUrady (Urad) VALUES ('MěÚ Zdroj')")
         Proved(externi, "INSERT INTO Brigady (IDClena, Rok, Hodiny, Misto) VALUES (101, 2019, 5, 'Revír'), (101, 2018, 7, 'Sádky')")
@@ -284,6 +287,7 @@ Public Class DataTests
         PrenesData(Formulare.Hlavni.NačístVybranáDataToolStripMenuItem, externi, "CheckBoxA1", "CheckBoxA2", "CheckBoxB11")
 
         Assert.Equal({"101 Jan Novák", "102 Petr Svoboda"}, Radky(Databaze, "SELECT Legitimace, Jmeno, Prijmeni FROM Cleni ORDER BY Legitimace").Select(Function(r) String.Join(" ", r)))
+        Assert.Contains("Karty členů - záznam 2 (legitimace 101) nenačten", Formulare.NahraniDat.TextBox1.Text)
         Assert.Equal({"MěÚ Zdroj"}, Radky(Databaze, "SELECT Urad FROM CiselnikUrady").Select(Function(r) CStr(r(0))))
         ' Brigády of the working year are replaced, those of other years stay.
         Assert.Equal({"101 2019 Revír", "103 2018 Hráz"}, Radky(Databaze, "SELECT IDClena, Rok, Misto FROM Brigady ORDER BY IDClena").Select(Function(r) String.Join(" ", r)))

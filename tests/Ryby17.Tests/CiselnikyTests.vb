@@ -3,7 +3,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports Ryby17
 
 ''' <summary>
-''' The code lists (menu Číselníky, J72–J85): the editors of each list, the copy of the payment list
+''' The code lists (menu Číselníky): the editors of each list, the copy of the payment list
 ''' into another year, the RS members behind their filter, the list of fishing grounds and the
 ''' clean-up of unused entries.
 ''' </summary>
@@ -58,7 +58,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J72_Urady()
+    Public Sub Urady()
         Using Pripoj()
             Formulare.Hlavni.ÚřadyToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikUrady
@@ -73,7 +73,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J73_BrigadyMistoPrace()
+    Public Sub BrigadyMistoPrace()
         Using Pripoj()
             Formulare.Hlavni.BrigádyMístoPráceToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikMistoPrace
@@ -88,7 +88,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J74_BrigadyKontroloval()
+    Public Sub BrigadyKontroloval()
         Using Pripoj()
             Formulare.Hlavni.BrigádyKontrolovalToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikBrigadyKontroloval
@@ -103,7 +103,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J75_BrigadyPopisPrace()
+    Public Sub BrigadyPopisPrace()
         Using Pripoj()
             Formulare.Hlavni.BrigádPopisPráceToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikPopisPrace
@@ -118,7 +118,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J76_PovolenkuVydal()
+    Public Sub PovolenkuVydal()
         Using Pripoj()
             Formulare.Hlavni.PovolenkuVydalToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikPovolenkuVydal
@@ -133,7 +133,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J77_SkupinyClenu()
+    Public Sub SkupinyClenu()
         Using obsluha = Pripoj("Yes", "Yes")
             Formulare.Hlavni.SkupinyČlenůToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikSkupinyClenu
@@ -153,7 +153,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J78_Platby_ZaznamANovyRok()
+    Public Sub Platby_ZaznamANovyRok()
         Proved(Databaze, "INSERT INTO CiselnikPlatby (TextPopis, Castka, Pohyb, PlatnostRok) VALUES ('Členský příspěvek', 600, 'Příjem', 2018), ('Zápisné', 1000, 'Příjem', 2018)")
         Using obsluha = Pripoj("Yes")
             Formulare.Hlavni.ToolStripMenuItem1.PerformClick()
@@ -178,7 +178,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J79_BrigadniZatezAAktivaceFunkci()
+    Public Sub BrigadniZatezAAktivaceFunkci()
         Using Pripoj()
             Formulare.Hlavni.ToolStripMenuItem2.PerformClick()
             Dim f = Formulare.CiselnikBrigadniZatez
@@ -200,7 +200,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J80_ClenoveRS_PresFiltr()
+    Public Sub ClenoveRS_PresFiltr()
         Proved(Databaze, "INSERT INTO CiselnikRS (CisloRS, JmenoRS, Pusobnost, PlatiOd, PlatiDo) VALUES (12, 'Novák Jan', 'místní', 2015, 2020), (11, 'Dvořák Petr', 'místní', 2016, 2021), (10, 'Černý Jiří', 'krajská', 2015, 2020), (9, 'Malý Karel', 'místní', 2010, 2015)")
         Using Pripoj()
             Formulare.Hlavni.ČlenovéRSToolStripMenuItem.PerformClick()
@@ -223,7 +223,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J81_MajetekOdpovedneOsoby()
+    Public Sub MajetekOdpovedneOsoby()
         Using Pripoj()
             Formulare.Hlavni.OdpovědnéOsobyToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikMajetkuOsoby
@@ -241,7 +241,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J82_MajetekMistaUlozeni()
+    Public Sub MajetekMistaUlozeni()
         Using Pripoj()
             Formulare.Hlavni.MístaUloženíToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikMajetkuMista
@@ -259,7 +259,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J83_MajetekSkupiny()
+    Public Sub MajetekSkupiny()
         Using Pripoj()
             Formulare.Hlavni.SkupinyMajetkuToolStripMenuItem.PerformClick()
             Dim f = Formulare.CiselnikMajetekSkupiny
@@ -277,7 +277,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J84_Reviry_SestavaSeznamuReviru()
+    Public Sub Reviry_SestavaSeznamuReviru()
         Proved(Databaze, "INSERT INTO CiselnikReviru (Cislo, Nazev, PodrevirCislo, PodrevirNazev, Hospodar) VALUES (471002, 'Opava 2', 1, 'Opava 2A', 'Novák'), (471001, 'Opava 1', 2, 'Opava 1B', 'Dvořák'), (471001, 'Opava 1', 1, 'Opava 1A', 'Dvořák')")
         Using Pripoj()
             Formulare.Hlavni.RevíryToolStripMenuItem.PerformClick()
@@ -288,7 +288,7 @@ Public Class CiselnikyTests
     End Sub
 
     <Fact>
-    Public Sub J85_VycistitCiselniky_OdstraniJenNepouzite()
+    Public Sub VycistitCiselniky_OdstraniJenNepouzite()
         Proved(Databaze, "INSERT INTO CiselnikUrady (Urad) VALUES ('MěÚ A'), ('MěÚ B'), ('MěÚ C'), ('MěÚ D');" &
                          "INSERT INTO CiselnikKontroloval (Kontroloval) VALUES ('K1'), ('K2'), ('K3');" &
                          "INSERT INTO CiselnikMistoPrace (MistoPrace) VALUES ('M1'), ('M2'), ('M3');" &

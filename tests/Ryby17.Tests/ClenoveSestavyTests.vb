@@ -1,8 +1,8 @@
 Imports Ryby17
 
 ''' <summary>
-''' The member card's prints and changes (J17–J22) and the member reports of Členi › Tiskové sestavy
-''' (J23–J29), run through the program's menus and forms; what is checked is the rows in the database
+''' The member card's prints and changes and the member reports of Členi › Tiskové sestavy,
+''' run through the program's menus and forms; what is checked is the rows in the database
 ''' and the rows the report window shows.
 ''' </summary>
 Public Class ClenoveSestavyTests
@@ -94,11 +94,10 @@ Public Class ClenoveSestavyTests
         Return obsluha.Zpravy.Skip(2).Where(Function(z) Not z.StartsWith("Byly provedeny změny")).ToList()
     End Function
 
-    ' ---------------------------------------------------------------- J17–J22: the member card
+    ' ---------------------------------------------------------------- the member card
 
-    ' J17
     <Fact>
-    Public Sub J17_TiskyKarty_UkazujiDataClena_KartaSRocnimiSoucty()
+    Public Sub TiskyKarty_UkazujiDataClena_KartaSRocnimiSoucty()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Clen(102, "Petr", "Svoboda", "1980-01-01")
@@ -133,9 +132,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J18
     <Fact>
-    Public Sub J18_VekoveSkupinyVsechClenu_PodleRokuNarozeni_KartaUkazeNove()
+    Public Sub VekoveSkupinyVsechClenu_PodleRokuNarozeni_KartaUkazeNove()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1950-05-15")
         Clen(103, "Karel", "Bílý", "2004-03-10")
@@ -159,9 +157,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J19
     <Fact>
-    Public Sub J19_PrenosNastaveni_ZLoniDoLetos_PrepiseARazitkuje()
+    Public Sub PrenosNastaveni_ZLoniDoLetos_PrepiseARazitkuje()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15", stav2019:="---", skupina2019:="---")
         Proved(Databaze, "UPDATE Cleni SET Skupina2018 = 'Mládež', VekovaSkupina2018 = 'Dorost', BrigadniOmezeni2018 = 'Dorost'")
@@ -178,9 +175,8 @@ Public Class ClenoveSestavyTests
                                                          "(CasSkupina2019 IS NOT NULL AND CasSkupina2019 = CasVekovaSkupina2019 AND CasSkupina2019 = CasStavClenstvi2019 AND CasSkupina2019 = CasBrigadniOmezeni2019) FROM Cleni"))
     End Sub
 
-    ' J20
     <Fact>
-    Public Sub J20_BytInformovan_UkazeUdajeClena()
+    Public Sub BytInformovan_UkazeUdajeClena()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Clen(102, "Petr", "Svoboda", "1980-01-01")
@@ -196,9 +192,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J21
     <Fact>
-    Public Sub J21_BytVymazan_KartaIFotografieZmizi_PovolenkyAUlovkyBezOsobnichUdaju()
+    Public Sub BytVymazan_KartaIFotografieZmizi_PovolenkyAUlovkyBezOsobnichUdaju()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Clen(102, "Petr", "Svoboda", "1980-06-15")
@@ -234,9 +229,8 @@ Public Class ClenoveSestavyTests
         Assert.Equal({"Jan Adam", "Lovec"}, Hodnoty("SELECT Lovec FROM MimoradneUlovky ORDER BY IDClena"))
     End Sub
 
-    ' J22
     <Fact>
-    Public Sub J22_ObsluhaClenaVSiti_KartaJenHledanehoClena_DalsiVSitiSeVrati()
+    Public Sub ObsluhaClenaVSiti_KartaJenHledanehoClena_DalsiVSitiSeVrati()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Clen(102, "Petr", "Svoboda", "1980-01-01")
@@ -258,11 +252,10 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' ---------------------------------------------------------------- J23–J29: Členi › Tiskové sestavy
+    ' ---------------------------------------------------------------- Členi › Tiskové sestavy
 
-    ' J23
     <Fact>
-    Public Sub J23_SeznamyClenu_UkazouVybraneCleny()
+    Public Sub SeznamyClenu_UkazouVybraneCleny()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "1980-01-01", skupina2019:="Mládež")
@@ -276,9 +269,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J24
     <Fact>
-    Public Sub J24_NesplnenePovinnosti_NezaplacenaZnamka()
+    Public Sub NesplnenePovinnosti_NezaplacenaZnamka()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15", znamka2019:=True)
         Clen(102, "Petr", "Adam", "1980-01-01")
@@ -290,9 +282,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J25
     <Fact>
-    Public Sub J25_PotiskPrukazuCRSAMRS_ClenoveRoku()
+    Public Sub PotiskPrukazuCRSAMRS_ClenoveRoku()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "1980-01-01")
@@ -309,9 +300,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J26
     <Fact>
-    Public Sub J26_StitkyAdresaALegitimace()
+    Public Sub StitkyAdresaALegitimace()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "1980-01-01")
@@ -327,9 +317,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J27
     <Fact>
-    Public Sub J27_VyznamenaniAKarnaOpatreni_ZaRokNeboVse()
+    Public Sub VyznamenaniAKarnaOpatreni_ZaRokNeboVse()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Proved(Databaze, "INSERT INTO Vyznamenani (IDClena, Vyznamenani, Datum, Duvod) VALUES (101, 'Čestné uznání', '2019-03-01 00:00:00', 'Brigády'), (101, 'Medaile', '2018-03-01 00:00:00', 'Výbor'), (999, 'Plaketa', '2019-05-01 00:00:00', 'Host');" &
@@ -350,9 +339,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J28
     <Fact>
-    Public Sub J28_LetosUkoncili_ClenoveLoniKteriLetosNejsou()
+    Public Sub LetosUkoncili_ClenoveLoniKteriLetosNejsou()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "1980-01-01", stav2019:="Ukončil")
@@ -366,9 +354,8 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J29
     <Fact>
-    Public Sub J29_PodkladyNaSchuzi_PoctyClenuPodleSkupin()
+    Public Sub PodkladyNaSchuzi_PoctyClenuPodleSkupin()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "1980-01-01")
@@ -391,10 +378,10 @@ Public Class ClenoveSestavyTests
         Formulare.KartyClenu.VěkovéSkupinyToolStripMenuItem1.PerformClick()
     End Sub
 
-    ' J18: a member moves up in the year he reaches 16, 19 and 61; unticked years and cards without
+    ' a member moves up in the year he reaches 16, 19 and 61; unticked years and cards without
     ' a birth date keep their groups.
     <Fact>
-    Public Sub J18_MezeVekovychSkupin_NezaskrtnutyRokACleniBezDataNarozeni()
+    Public Sub MezeVekovychSkupin_NezaskrtnutyRokACleniBezDataNarozeni()
         Ciselniky()
         For Each c In {({"101", "2004"}), ({"102", "2003"}), ({"103", "2001"}), ({"104", "2000"}), ({"105", "1959"}), ({"106", "1958"})}
             Clen(CLng(c(0)), "Jan", "Člen" & c(0), c(1) & "-12-31")
@@ -414,10 +401,10 @@ Public Class ClenoveSestavyTests
                      Hodnoty("SELECT Legitimace || '|' || VekovaSkupina2019 || '|' || VekovaSkupina2020 || '|' || IFNULL(VekovaSkupina2021, '') FROM Cleni ORDER BY Legitimace"))
     End Sub
 
-    ' J18: for the card shown only its boxes change, and the database when the card is saved; a limit
+    ' for the card shown only its boxes change, and the database when the card is saved; a limit
     ' that is not a number changes nothing.
     <Fact>
-    Public Sub J18_JenTentoClen_ZmeniKartuAzPoUlozeni_ChybnaMezNicNezmeni()
+    Public Sub JenTentoClen_ZmeniKartuAzPoUlozeni_ChybnaMezNicNezmeni()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1950-05-15")
         Using obsluha = Pripoj()
@@ -439,10 +426,10 @@ Public Class ClenoveSestavyTests
         Assert.Equal({"Důchodci|Důchodci|1"}, Hodnoty("SELECT VekovaSkupina2019 || '|' || VekovaSkupina2025 || '|' || (CasVekovaSkupina2019 IS NOT NULL) FROM Cleni"))
     End Sub
 
-    ' J19: only ticked settings go over; an empty source keeps the target, an equal value gets no
+    ' only ticked settings go over; an empty source keeps the target, an equal value gets no
     ' new stamp; the same year, no setting ticked or No to the question change nothing.
     <Fact>
-    Public Sub J19_PrenosNastaveni_PrazdnyZdrojAStejnaHodnota_ChybnaVolbaNicNezmeni()
+    Public Sub PrenosNastaveni_PrazdnyZdrojAStejnaHodnota_ChybnaVolbaNicNezmeni()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15", stav2019:="---", skupina2019:="Senioři", vekova2019:="Dospělí", omezeni2019:="Žádné")
         Proved(Databaze, "UPDATE Cleni SET Skupina2018 = NULL, VekovaSkupina2018 = 'Dospělí', StavClenstvi2018 = 'Čestné', BrigadniOmezeni2018 = 'Funkcionář'")
@@ -473,10 +460,10 @@ Public Class ClenoveSestavyTests
                                                                   "(CasSkupina2019 IS NOT NULL) || '|' || (CasVekovaSkupina2019 IS NOT NULL) || '|' || (CasStavClenstvi2019 IS NOT NULL) || '|' || (CasBrigadniOmezeni2019 IS NOT NULL) FROM Cleni"))
     End Sub
 
-    ' J21: a card not saved yet cannot be erased; Storno and No to the first question leave the card
+    ' a card not saved yet cannot be erased; Storno and No to the first question leave the card
     ' and the photo.
     <Fact>
-    Public Sub J21_BytVymazan_NeulozenaKarta_StornoANeNicNesmazou()
+    Public Sub BytVymazan_NeulozenaKarta_StornoANeNicNesmazou()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         IO.Directory.CreateDirectory(IO.Path.Combine(Slozka, "Foto"))
@@ -503,10 +490,10 @@ Public Class ClenoveSestavyTests
         Assert.True(IO.File.Exists(IO.Path.Combine(Slozka, "Foto", "101.jpg")))
     End Sub
 
-    ' J21: Být vymazán › Povolenky a úlovky anonymises the member's permits and extraordinary catches
+    ' Být vymazán › Povolenky a úlovky anonymises the member's permits and extraordinary catches
     ' and keeps his card; No to the last warning keeps everything.
     <Fact>
-    Public Sub J21_PovolenkyAUlovky_AnonymizujeBezVymazuKarty()
+    Public Sub PovolenkyAUlovky_AnonymizujeBezVymazuKarty()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Proved(Databaze, "INSERT INTO Povolenky (IDClena, Rok, Kupon, Drzitel, Adresa, DatumNarozeni) VALUES (101, 2019, '1000001', 'Jan Adam', 'Lesní 12, Kopřivnice', '1970-05-15 00:00:00');" &
@@ -524,9 +511,9 @@ Public Class ClenoveSestavyTests
         Assert.Equal({"101"}, Hodnoty("SELECT Legitimace FROM Cleni"))
     End Sub
 
-    ' J22: what the counter filter refuses.
+    ' what the counter filter refuses.
     <Fact>
-    Public Sub J22_ObsluhaVSiti_NeplatneANenalezeneZadaniKartuNeotevre()
+    Public Sub ObsluhaVSiti_NeplatneANenalezeneZadaniKartuNeotevre()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-05-15")
         Using obsluha = Pripoj()
@@ -543,9 +530,9 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J23: state, group, age group, order and year of the member lists.
+    ' state, group, age group, order and year of the member lists.
     <Fact>
-    Public Sub J23_SeznamyClenu_StavSkupinaVekovaSkupinaRazeniARok()
+    Public Sub SeznamyClenu_StavSkupinaVekovaSkupinaRazeniARok()
         Ciselniky()
         Clen(101, "Jan", "Novák", "1970-05-15")
         Clen(102, "Petr", "Adam", "2008-01-01", stav2019:="Čestné", skupina2019:="Mládež", vekova2019:="Děti")
@@ -582,10 +569,10 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J24: unpaid stamp (a stamp never set counts as unpaid), brigade hours under the duty of the
+    ' unpaid stamp (a stamp never set counts as unpaid), brigade hours under the duty of the
     ' member's category (work and payment both count), unreturned catch report of the year.
     <Fact>
-    Public Sub J24_NesplnenePovinnosti_ZnamkaBrigadyAVykazy()
+    Public Sub NesplnenePovinnosti_ZnamkaBrigadyAVykazy()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-01-01", znamka2019:=True)
         Clen(102, "Jan", "Bílý", "1970-01-01")
@@ -613,9 +600,9 @@ Public Class ClenoveSestavyTests
         End Using
     End Sub
 
-    ' J25, J26: the group and age-group filters of the card and label prints.
+    ' the group and age-group filters of the card and label prints.
     <Fact>
-    Public Sub J25_J26_FiltrPrukazu_SkupinaAVekovaSkupina()
+    Public Sub FiltrPrukazu_SkupinaAVekovaSkupina()
         Ciselniky()
         Clen(101, "Jan", "Adam", "1970-01-01")
         Clen(102, "Petr", "Bílý", "2008-01-01", skupina2019:="Mládež", vekova2019:="Děti")

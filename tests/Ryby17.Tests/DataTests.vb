@@ -155,7 +155,7 @@ Public Class DataTests
 #Region "Backup, restore, compaction, licence"
 
     <Fact>
-    Public Sub Zaloha_J86_KopiiDatabazeZapiseDoZvolenehoSouboru()
+    Public Sub Zaloha_KopiiDatabazeZapiseDoZvolenehoSouboru()
         Pripoj().Dispose()
         Proved(Databaze, "INSERT INTO CiselnikUrady (Urad) VALUES ('MěÚ Vzorov')")
         Dim zaloha = IO.Path.Combine(Slozka, "zaloha.mdb")
@@ -166,9 +166,9 @@ Public Class DataTests
         Assert.Equal(IO.File.ReadAllBytes(Databaze), IO.File.ReadAllBytes(zaloha))
     End Sub
 
-    ''' <summary>J87 ends the program with End, so it runs as its own process.</summary>
+    ''' <summary>Loading a backup ends the program with End, so it runs as its own process.</summary>
     <Fact>
-    Public Sub NacteniZalohy_J87_PrepiseDatabaziZeZalohyAUkonciProgram()
+    Public Sub NacteniZalohy_PrepiseDatabaziZeZalohyAUkonciProgram()
         Using program As New ProgramVProcesu()
             Dim zaloha = IO.Path.Combine(program.Slozka, "zaloha.mdb")
             IO.File.Copy(program.Databaze, zaloha)
@@ -207,7 +207,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub Komprimace_J91_ZkomprimujeDatabaziVeJejiSlozce()
+    Public Sub Komprimace_ZkomprimujeDatabaziVeJejiSlozce()
         Pripoj().Dispose()
         DataMO(Databaze)
         ' A compacted copy left by an earlier run.
@@ -222,9 +222,9 @@ Public Class DataTests
         Assert.Equal(IO.File.ReadAllBytes(Databaze), IO.File.ReadAllBytes(IO.Path.Combine(Slozka, "KompData.mdb")))
     End Sub
 
-    ''' <summary>J92 ends the program with End, so it runs as its own process; the next start checks the file.</summary>
+    ''' <summary>Loading a licence ends the program with End, so it runs as its own process; the next start checks the file.</summary>
     <Fact>
-    Public Sub NacteniLicence_J92_ZkopirujeSouborAUkonciProgramDalsiStartJeDemo()
+    Public Sub NacteniLicence_ZkopirujeSouborAUkonciProgramDalsiStartJeDemo()
         Using program As New ProgramVProcesu()
             Dim licence = IO.Path.Combine(program.Slozka, "nova.lic")
             IO.File.WriteAllText(licence, "12345712300100202001.01.2019ČRS MO Vzorov                               ABCDEFGHIJKLMNO" & vbCrLf)
@@ -269,7 +269,7 @@ Public Class DataTests
 #Region "Data groups from another database"
 
     <Fact>
-    Public Sub NahraniDat_J88_VybraneSkupinyNahradiDatyZJineDatabaze()
+    Public Sub NahraniDat_VybraneSkupinyNahradiDatyZJineDatabaze()
         Dim externi = NovaData17(NovaSlozka())
         ' The other file does not keep card numbers unique and holds 101 twice.
         Proved(externi, CStr(Hodnota(externi, "SELECT sql FROM sqlite_master WHERE name = 'Cleni'")).Replace("Cleni", "Cleni0").Replace(" UNIQUE", "") & "; DROP TABLE Cleni; ALTER TABLE Cleni0 RENAME TO Cleni")
@@ -295,7 +295,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub DoplneniDat_J89_DoplniChybejiciAClenyMeniPodleCasuZmen()
+    Public Sub DoplneniDat_DoplniChybejiciAClenyMeniPodleCasuZmen()
         Dim externi = NovaData17(NovaSlozka())
         Clen(externi, 101, "Jan", "Novák", casJmeno:="2019-05-01 00:00:00", casPrijmeni:="2019-01-01 00:00:00")
         Clen(externi, 102, "Petr", "Svoboda")
@@ -351,7 +351,7 @@ Public Class DataTests
 #Region "Export for the ČRS Council"
 
     <Fact>
-    Public Sub ExportCRS_J90_SouborExportuDrziPovolenkyUlovkyAKontroly()
+    Public Sub ExportCRS_SouborExportuDrziPovolenkyUlovkyAKontroly()
         Pripoj().Dispose()
         DataMO(Databaze)
         Vzor("VzorSumareCRS")
@@ -391,7 +391,7 @@ Public Class DataTests
 #Region "ÚS Ostrava"
 
     <Fact>
-    Public Sub ImportCelosvazove_J93_UlovkyClenuPrecteZPovolenekVlastniMO()
+    Public Sub ImportCelosvazove_UlovkyClenuPrecteZPovolenekVlastniMO()
         Dim soubor = SouborUSOstrava()
         Pripoj().Dispose()
         Clen(Databaze, 102, "Petr", "Svoboda")
@@ -406,7 +406,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub ImportCiziPovolenky_J94_UlovkyNaRevíruSecteZaKazdouCiziMO()
+    Public Sub ImportCiziPovolenky_UlovkyNaRevíruSecteZaKazdouCiziMO()
         Dim soubor = SouborUSOstrava()
         Pripoj().Dispose()
 
@@ -417,7 +417,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub ImportKontrol_J95_KontrolyStrazcuMOZapsaneJinouMOPrecte()
+    Public Sub ImportKontrol_KontrolyStrazcuMOZapsaneJinouMOPrecte()
         Dim soubor = SouborUSOstrava()
         Pripoj().Dispose()
         Proved(Databaze, "INSERT INTO CiselnikRS (CisloRS, JmenoRS) VALUES (555, 'Strážce Jedna'), (556, 'Strážce Dva')")
@@ -454,7 +454,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub ZrusitImport_J96_OdstraniPraveImportovanaData()
+    Public Sub ZrusitImport_OdstraniPraveImportovanaData()
         Dim soubor = SouborUSOstrava()
         Pripoj().Dispose()
         DataMO(Databaze)
@@ -494,7 +494,7 @@ Public Class DataTests
 
     ''' <summary>The demo's MO number 0 is no MO of ÚS Ostrava (7000 to 7999): the export refuses it.</summary>
     <Fact>
-    Public Sub ExportUSOstrava_J97_CisloMODemoverzeOdmitne()
+    Public Sub ExportUSOstrava_CisloMODemoverzeOdmitne()
         Pripoj().Dispose()
         DataMO(Databaze)
         Vzor("ExportBRIROZA")
@@ -510,11 +510,11 @@ Public Class DataTests
     End Sub
 
     ''' <summary>
-    ''' J98 writes its file beside Ryby17.exe (the path is cut from the program's own path), so it
+    ''' The export writes its file beside Ryby17.exe (the path is cut from the program's own path), so it
     ''' runs as its own process: inside the test host that path would be the host's.
     ''' </summary>
     <Fact>
-    Public Sub KontrolniHlaseni_J98_ZapiseSouborSPoctyZaznamuVedleProgramu()
+    Public Sub KontrolniHlaseni_ZapiseSouborSPoctyZaznamuVedleProgramu()
         Using program As New ProgramVProcesu()
             DataMO(program.Databaze)
             Dim hlavni = SpustAPripoj(program)
@@ -535,9 +535,9 @@ Public Class DataTests
 
 #Region "Servis"
 
-    ''' <summary>J99 and J100 hand the manual and the address to the desktop; nothing here opens them.</summary>
+    ''' <summary>The manual and web menu items hand the manual and the address to the desktop; nothing here opens them.</summary>
     <Fact>
-    Public Sub PriruckaAWeb_J99_J100_BezProgramuKOtevreniOznamiChybu()
+    Public Sub PriruckaAWeb_BezProgramuKOtevreniOznamiChybu()
         Using obsluha = Pripoj()
             Formulare.Hlavni.OtevřiPříručkuToolStripMenuItem.PerformClick()
             Formulare.Hlavni.OtevřiWebToolStripMenuItem.PerformClick()
@@ -548,7 +548,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub NastaveniPotisku_J101_PetFormularuUloziPosunyASestavyJePouziji()
+    Public Sub NastaveniPotisku_PetFormularuUloziPosunyASestavyJePouziji()
         Pripoj().Dispose()
         Clen(Databaze, 101, "Jan", "Novák")
         For Each ciselnik In {"CiselnikSkupinyClenu (SkupinaClenu) VALUES ('---')", "CiselnikRS (CisloRS) VALUES (555)", "CiselnikMistoPrace (MistoPrace) VALUES ('Hráz')",
@@ -615,7 +615,7 @@ Public Class DataTests
     End Sub
 
     <Fact>
-    Public Sub Kontakt_J102_UkazeAdresuAutora()
+    Public Sub Kontakt_UkazeAdresuAutora()
         Using obsluha = Pripoj()
             Formulare.Hlavni.KontaktToolStripMenuItem.PerformClick()
             Assert.Equal("Ing.Petr Vzorový" & vbCr & vbCr & "e-mail: kontakt@vyvojar.example" & vbCr & "www.vyvojar.example", obsluha.Zpravy.Last())
@@ -623,12 +623,12 @@ Public Class DataTests
     End Sub
 
     ''' <summary>
-    ''' J103 downloads beside Ryby17.exe (the path is cut from the program's own path), so it runs as
+    ''' The forced update downloads beside Ryby17.exe (the path is cut from the program's own path), so it runs as
     ''' its own process. There is no network here: the program reports the failed download (a
     ''' message) and goes on.
     ''' </summary>
     <Fact>
-    Public Sub VynucenaAktualizace_J103_StazeniSelzeAProgramBeziDal()
+    Public Sub VynucenaAktualizace_StazeniSelzeAProgramBeziDal()
         Using program As New ProgramVProcesu()
             Dim hlavni = SpustAPripoj(program)
             ' Servis › Vynucená aktualizace.

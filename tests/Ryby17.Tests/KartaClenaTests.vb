@@ -3,7 +3,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports Ryby17
 
 ''' <summary>
-''' The member card file and the jobs of the card (J6–J16): Členi › Karty členů through the member
+''' The member card file and the jobs of the card: Členi › Karty členů through the member
 ''' filter, the card's record forms, the counter service and the change of the card number, each run
 ''' through the program's own forms and checked in Data17.mdb, in the report window and in the photo
 ''' folder.
@@ -101,10 +101,10 @@ Public Class KartaClenaTests
         Return Radky(Databaze, sql, hodnoty).Select(Function(r) String.Join("|", r.Select(Function(v) If(IsDBNull(v), "", CStr(v))))).ToList()
     End Function
 
-    ' ---------------------------------------------------------------- J6: the card file
+    ' ---------------------------------------------------------------- the card file
 
     <Fact>
-    Public Sub J6_NovaKartaSeZalozi_Ulozi_ANajdeSePodlePrijmeniCislaICtecky()
+    Public Sub NovaKartaSeZalozi_Ulozi_ANajdeSePodlePrijmeniCislaICtecky()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Using obsluha = Pripoj()
@@ -156,7 +156,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_KontrolaCiselniku_PrazdnySeznamZastavi_PrazdneUradyJenVaruji()
+    Public Sub KontrolaCiselniku_PrazdnySeznamZastavi_PrazdneUradyJenVaruji()
         Using obsluha = Pripoj()
             Formulare.Hlavni.KartyČlenůToolStripMenuItem.PerformClick()
             Assert.Equal("Nemáte naplněný číselník Skupiny členů! Nelze pokračovat....", obsluha.Zpravy.Last())
@@ -176,7 +176,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_Demoverze_DesataKartaProjde_JedenactaNe()
+    Public Sub Demoverze_DesataKartaProjde_JedenactaNe()
         Ciselniky()
         For i = 1 To 9
             Clen(100 + i, "Člen", "Číslo " & i)
@@ -204,7 +204,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_UlozeniZmenyRazitkujeJenZmenenaPole()
+    Public Sub UlozeniZmenyRazitkujeJenZmenenaPole()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
@@ -226,7 +226,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_OdstraneniKarty_DvaDotazy_PakAnonymizaceAUlozeni()
+    Public Sub OdstraneniKarty_DvaDotazy_PakAnonymizaceAUlozeni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
@@ -260,7 +260,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_OdstraneniKartyBezUlozeni_DalsiKartaOtevreSveBrigady()
+    Public Sub OdstraneniKartyBezUlozeni_DalsiKartaOtevreSveBrigady()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
@@ -280,7 +280,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_StarsiRokyNactiData_AFotografieZeSlozkyFoto()
+    Public Sub StarsiRokyNactiData_AFotografieZeSlozkyFoto()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Brigady (IDClena, Rok, Hodiny, FormaPlneni) VALUES (101, 2018, 4, 'práce'), (101, 2018, 1.5, 'práce');" &
@@ -303,7 +303,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_VsechnyKarty_UkazouIKartyMimoSmartFiltr()
+    Public Sub VsechnyKarty_UkazouIKartyMimoSmartFiltr()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda", "Ukončil")
@@ -322,7 +322,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J6_J16_CisloLegitimace_NeplatneAObsazeneSeNezapise()
+    Public Sub CisloLegitimace_NeplatneAObsazeneSeNezapise()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Using obsluha = Pripoj()
@@ -346,10 +346,10 @@ Public Class KartaClenaTests
         Assert.Equal({"101"}, Zaznamy("SELECT Legitimace FROM Cleni"))
     End Sub
 
-    ' ---------------------------------------------------------------- J7–J13: the record forms of the card
+    ' ---------------------------------------------------------------- the record forms of the card
 
     <Fact>
-    Public Sub J7_Brigady_PridaniZmenaOdstraneni_KartaUkazeSoucet()
+    Public Sub Brigady_PridaniZmenaOdstraneni_KartaUkazeSoucet()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
@@ -392,7 +392,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J8_Povolenky_PridaniSTlacitkyDat_ZmenaOdstraneni()
+    Public Sub Povolenky_PridaniSTlacitkyDat_ZmenaOdstraneni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Povolenky (IDClena, Rok, Kupon, Legitimace, Vraceno, Host) VALUES (101, 2019, '100001190001', 101, 0, 0), (101, 2019, '100001190002', 101, 0, 0)")
@@ -430,7 +430,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J8_Demoverze_JedenactouPovolenkuRokuNezalozi()
+    Public Sub Demoverze_JedenactouPovolenkuRokuNezalozi()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         For i = 1 To 10
@@ -451,7 +451,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J9_Platby_ZCiselnikuPlateb_DokladSeUkaze_ZmenaOdstraneni()
+    Public Sub Platby_ZCiselnikuPlateb_DokladSeUkaze_ZmenaOdstraneni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Platby (IDClena, Rok, TextPopis, CastkaPrijem, CastkaVydej, Datum, Doklad, Hotovost) VALUES (101, 2019, 'Starý dluh', 50, 0, '2019-01-05 00:00:00', '201900001', 0), (101, 2019, 'Omyl', 10, 0, '2019-01-06 00:00:00', '201900001', 0)")
@@ -500,7 +500,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J9_J15_BezCiselnikuPlatebRokuSePlatbyAniObsluhaNeotevrou()
+    Public Sub BezCiselnikuPlatebRokuSePlatbyAniObsluhaNeotevrou()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "UPDATE CiselnikPlatby SET PlatnostRok = 2018")
@@ -524,7 +524,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J10_Ulovky_ZmenaAOdstraneni_KartaUkazeSoucet()
+    Public Sub Ulovky_ZmenaAOdstraneni_KartaUkazeSoucet()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Ulovek(101, "100001191234", 2, 4.5)
@@ -553,7 +553,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J10_Ulovky_ChybnyKuponNedovoliFormularZavrit()
+    Public Sub Ulovky_ChybnyKuponNedovoliFormularZavrit()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Ulovek(101, "100001191234", 2, 4.5)
@@ -583,7 +583,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J11_KarnaOpatreni_PridaniBezPlatiDo_ZmenaOdstraneni()
+    Public Sub KarnaOpatreni_PridaniBezPlatiDo_ZmenaOdstraneni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO KarnaOpatreni (IDClena, Organ, Opatreni, Odklad, Datum) VALUES (101, 'Výbor', 'Důtka', 'bez odkladu', '2018-03-01 00:00:00'), (101, 'Výbor', 'Pokuta', '', '2018-04-01 00:00:00')")
@@ -618,7 +618,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J12_Vyznamenani_PridaniZmenaOdstraneni()
+    Public Sub Vyznamenani_PridaniZmenaOdstraneni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Vyznamenani (IDClena, Vyznamenani, Datum, Duvod) VALUES (101, 'Čestné uznání', '2018-03-01 00:00:00', 'Brigády'), (101, 'Čestné uznání', '2018-05-01 00:00:00', 'Omyl')")
@@ -647,7 +647,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J13_Poznamky_PridaniZmenaOdstraneni()
+    Public Sub Poznamky_PridaniZmenaOdstraneni()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Poznamky (IDClena, Datum, Poznamka) VALUES (101, '2018-03-01 00:00:00', 'Volat ráno'), (101, '2018-05-01 00:00:00', 'Omyl')")
@@ -673,10 +673,10 @@ Public Class KartaClenaTests
                      Zaznamy("SELECT ID, Datum, Poznamka FROM Poznamky ORDER BY ID"))
     End Sub
 
-    ' ---------------------------------------------------------------- J14, J15, J16
+    ' ---------------------------------------------------------------- returned reports, Obsluha and new card number
 
     <Fact>
-    Public Sub J14_ZaznamVraceniVykazu_ZatrzenyVykazSeUlozi()
+    Public Sub ZaznamVraceniVykazu_ZatrzenyVykazSeUlozi()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO Povolenky (IDClena, Rok, Kupon, Legitimace, Vraceno, Host) VALUES (101, 2019, '100001190001', 101, 0, 0), (101, 2019, '100001190002', 101, 0, 0), (101, 2018, '100001180001', 101, 0, 0)")
@@ -709,7 +709,7 @@ Public Class KartaClenaTests
     End Function
 
     <Fact>
-    Public Sub J15_Obsluha_PovolenkaPlatbaZnamkaABrigady_DokladAPotisk_KartaSeVrati()
+    Public Sub Obsluha_PovolenkaPlatbaZnamkaABrigady_DokladAPotisk_KartaSeVrati()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "UPDATE Nastaveni SET Zadne2018 = 10;" &
@@ -760,7 +760,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J15_Obsluha_Generuj_DuplicitniKupon_ChybiVydal_VraceniVykazu()
+    Public Sub Obsluha_Generuj_DuplicitniKupon_ChybiVydal_VraceniVykazu()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
@@ -807,7 +807,7 @@ Public Class KartaClenaTests
     End Sub
 
     <Fact>
-    Public Sub J16_NovaLegitimace_PreneseZaznamyVsechTabulekIFotografii()
+    Public Sub NovaLegitimace_PreneseZaznamyVsechTabulekIFotografii()
         Ciselniky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")

@@ -2,7 +2,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Imports Ryby17
 
 ''' <summary>
-''' The jobs of the menus Brigády, Povolenky, Úlovky and Platby (J30–J49): each started from the
+''' The jobs of the menus Brigády, Povolenky, Úlovky and Platby: each started from the
 ''' main window's menu, run through the program's own forms, checked in Data17.mdb and in the
 ''' rows the report window shows.
 ''' </summary>
@@ -55,7 +55,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     ' ---------------------------------------------------------------- Brigády
 
     <Fact>
-    Public Sub J30_ZapisBrigad_HodinyPodleLegitimaceDoBrigad()
+    Public Sub ZapisBrigad_HodinyPodleLegitimaceDoBrigad()
         Clen(101, "Jan", "Novák")
         Proved(Databaze, "INSERT INTO CiselnikMistoPrace (MistoPrace) VALUES ('Revír'); INSERT INTO CiselnikPrace (Prace) VALUES ('sečení'); INSERT INTO CiselnikKontroloval (Kontroloval) VALUES ('Hospodář')")
         Using obsluha = Pripoj()
@@ -87,7 +87,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J31_PrehledBrigad_KazdyFiltrVyberaSveRadky()
+    Public Sub PrehledBrigad_KazdyFiltrVyberaSveRadky()
         Brigady()
         Using obsluha = Pripoj()
             ' The card numbers of the report's rows and the filter description it prints.
@@ -109,7 +109,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J32_SumarBrigadDlePracovist_HodinyPraceZaRokPoMistech()
+    Public Sub SumarBrigadDlePracovist_HodinyPraceZaRokPoMistech()
         Brigady()
         Using obsluha = Pripoj()
             Formulare.Hlavni.SestavaZaPracovištěToolStripMenuItem.PerformClick()
@@ -119,7 +119,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J33_BrigadniPrukazy_ClenoveRokuPodleSkupiny()
+    Public Sub BrigadniPrukazy_ClenoveRokuPodleSkupiny()
         Brigady()
         Clen(103, "Karel", "Adam")
         Using obsluha = Pripoj()
@@ -135,7 +135,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J34_VysokeBrigady_OknoSestavyPouzijeMinimalniPocetHodin()
+    Public Sub VysokeBrigady_OknoSestavyPouzijeMinimalniPocetHodin()
         Brigady()
         Clen(103, "Karel", "Adam")
         Using obsluha = Pripoj()
@@ -160,7 +160,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J35_VydejHostovskePovolenky_DrzitelZLoniPovolenkaPlatbaDokladAPotisk()
+    Public Sub VydejHostovskePovolenky_DrzitelZLoniPovolenkaPlatbaDokladAPotisk()
         CiselnikyPovolenek()
         Proved(Databaze, "INSERT INTO Povolenky (IDClena, Rok, Drzitel, Kupon, Legitimace, Adresa, DatumNarozeni, Vraceno, ListekCislo, ListekVydal, ListekPlatnost, PovolenkuVydal, ZMO, Host) VALUES " &
                "(0, 2018, 'Karel Host', '611011800003', 0, 'Brno 1', '1975-03-02 00:00:00', 1, 'L123', 'MÚ Brno', '31.12.2022', 'Pokladní A', 'MO Brno', 1), " &
@@ -250,7 +250,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J36_VraceniVykazu_UlovkyVracenoAKontrolyRSVeSmycceKuponu()
+    Public Sub VraceniVykazu_UlovkyVracenoAKontrolyRSVeSmycceKuponu()
         Ulovky()
         Proved(Databaze, "DELETE FROM Ulovky; INSERT INTO CiselnikRS (CisloRS, JmenoRS) VALUES (12, 'Karel Strážný')")
         Using obsluha = Pripoj()
@@ -278,7 +278,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J36_VraceniVykazu_DalsiZVykazuBezRSAPrazdnyVykaz()
+    Public Sub VraceniVykazu_DalsiZVykazuBezRSAPrazdnyVykaz()
         Ulovky()
         Proved(Databaze, "DELETE FROM Ulovky")
         Using obsluha = Pripoj("Yes")
@@ -305,7 +305,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J37_VydanePovolenky_FiltrPotiskAAnonymizaceDrzitele()
+    Public Sub VydanePovolenky_FiltrPotiskAAnonymizaceDrzitele()
         Povolenky()
         Using obsluha = Pripoj("Yes", "Yes", "OK")
             Formulare.Hlavni.VydanéPovolenkyToolStripMenuItem.PerformClick()
@@ -331,7 +331,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J38_VydanePovolenkySestava_PopisZadanyPredSestavou()
+    Public Sub VydanePovolenkySestava_PopisZadanyPredSestavou()
         Povolenky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.VydanéPovolenkyToolStripMenuItem1.PerformClick()
@@ -348,7 +348,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J39_NevraceneSumare_PouzePovolenkySNevracenymVykazem()
+    Public Sub NevraceneSumare_PouzePovolenkySNevracenymVykazem()
         Povolenky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.NevrácenéSumářeÚlovkůADocházekToolStripMenuItem.PerformClick()
@@ -362,7 +362,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J40_CleniSVydanouPovolenkou_ClenoveSPovolenkouZvolenehoRoku()
+    Public Sub CleniSVydanouPovolenkou_ClenoveSPovolenkouZvolenehoRoku()
         Povolenky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.ČleniSVydanouPovolenkouToolStripMenuItem.PerformClick()
@@ -378,7 +378,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J41_KontrolaPlatebPovolenek_PovolenkyBezPlatbyDrzitele()
+    Public Sub KontrolaPlatebPovolenek_PovolenkyBezPlatbyDrzitele()
         Povolenky()
         Proved(Databaze, "INSERT INTO Platby (IDClena, Rok, TextPopis, CastkaPrijem, CastkaVydej, Datum, Doklad) VALUES (101, 2019, 'Povolenka host', 800, 0, '2019-01-10 00:00:00', '201900003'), (102, 2019, 'Vratka', 0, 100, '2019-02-10 00:00:00', '201900004')")
         Using obsluha = Pripoj()
@@ -394,7 +394,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     ' ---------------------------------------------------------------- Úlovky
 
     <Fact>
-    Public Sub J42_ZaznamyUlovku_FiltrUpravaKontrolaDatAInfoPovolenka()
+    Public Sub ZaznamyUlovku_FiltrUpravaKontrolaDatAInfoPovolenka()
         Ulovky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.VráceníVýkazuÚlovkůToolStripMenuItem.PerformClick()
@@ -434,7 +434,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J43_SumareUlovku_ZaRevirySPodreviryACelkovy()
+    Public Sub SumareUlovku_ZaRevirySPodreviryACelkovy()
         Ulovky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.SumareUlovkuToolStripMenuItem.PerformClick()
@@ -462,7 +462,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J44_MimoradneUlovky_NovyZaznamSLovcemZeSeznamuClenu()
+    Public Sub MimoradneUlovky_NovyZaznamSLovcemZeSeznamuClenu()
         Clen(101, "Jan", "Novák")
         Using obsluha = Pripoj()
             Formulare.Hlavni.MimořádnéÚlovkyToolStripMenuItem.PerformClick()
@@ -485,7 +485,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J44_MimoradneUlovky_ZKartyClenaJenJehoUlovky()
+    Public Sub MimoradneUlovky_ZKartyClenaJenJehoUlovky()
         Clen(101, "Jan", "Novák")
         Clen(102, "Petr", "Svoboda")
         Proved(Databaze, "INSERT INTO CiselnikSkupinyClenu (SkupinaClenu) VALUES ('Výbor'); INSERT INTO CiselnikRS (CisloRS, JmenoRS) VALUES (12, 'Karel Strážný'); " &
@@ -507,7 +507,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J45_SestavaMimoradnychUlovku_PodleRokuRybyARaviru()
+    Public Sub SestavaMimoradnychUlovku_PodleRokuRybyARaviru()
         Proved(Databaze, "INSERT INTO MimoradneUlovky (IDClena, Ryba, Hmotnost, Delka, Lovec, Revir, Datum) VALUES " &
                "(101, 'kapr obecný', 12.5, 85, 'Novák Jan', 411001, '2019-06-12 00:00:00'), (0, 'štika obecná', 6, 90, 'Host', 413002, '2019-07-01 00:00:00'), (101, 'kapr obecný', 9, 70, 'Novák Jan', 411001, '2018-06-12 00:00:00')")
         Using obsluha = Pripoj()
@@ -527,7 +527,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J46_SestavaUlovkuClenu_UlovkyRokuPoClenech()
+    Public Sub SestavaUlovkuClenu_UlovkyRokuPoClenech()
         Ulovky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.SestavaÚlovkůČlenůToolStripMenuItem.PerformClick()
@@ -539,7 +539,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     ' ---------------------------------------------------------------- Platby
 
     <Fact>
-    Public Sub J47_ZaznamyPlateb_NovaPlatbaClenaSCastkouZCiselnikuADoklad()
+    Public Sub ZaznamyPlateb_NovaPlatbaClenaSCastkouZCiselnikuADoklad()
         Clen(101, "Jan", "Novák")
         CiselnikyPovolenek()
         Proved(Databaze, "INSERT INTO Platby (IDClena, Rok, TextPopis, CastkaPrijem, CastkaVydej, Datum, PlatilPrevzal, Hotovost, Doklad, Pokladni) VALUES (0, 2019, 'Vratka', 0, 100, '2019-03-01 00:00:00', 'host', 0, '201900001', 'Pokladní A')")
@@ -575,7 +575,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J48_SestavyPlateb_PrehledAUzaverkaPodleFiltru()
+    Public Sub SestavyPlateb_PrehledAUzaverkaPodleFiltru()
         CiselnikyPovolenek()
         Proved(Databaze, "INSERT INTO Platby (IDClena, Rok, TextPopis, CastkaPrijem, CastkaVydej, Datum, PlatilPrevzal, Hotovost, Doklad, Pokladni) VALUES " &
                "(0, 2019, 'Vratka', 0, 100, '2019-03-01 00:00:00', 'host', 0, '201900001', 'Pokladní A'), (101, 2019, 'Povolenka host', 800, 0, '2019-04-20 00:00:00', 'Novák', 1, '201900002', 'Pokladní A'), " &
@@ -599,7 +599,7 @@ Public Class PovolenkyUlovkyPlatbyTests
     End Sub
 
     <Fact>
-    Public Sub J49_ZaznamPlatbyHosta_PlatbaBezPovolenkyADoklad()
+    Public Sub ZaznamPlatbyHosta_PlatbaBezPovolenkyADoklad()
         CiselnikyPovolenek()
         Dim doklad As DataTable = Nothing
         Using obsluha = Pripoj("OK", "Yes")

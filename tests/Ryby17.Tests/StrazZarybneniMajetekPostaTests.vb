@@ -4,7 +4,7 @@ Imports System.Drawing
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' The fishing guard, stocking, asset, post, barcode and login jobs (J50–J71), each started from the
+''' The fishing guard, stocking, asset, post, barcode and login jobs, each started from the
 ''' main window's menu of a program connected as a user connects it, on data typed into its forms.
 ''' </summary>
 Public Class StrazZarybneniMajetekPostaTests
@@ -59,7 +59,7 @@ Public Class StrazZarybneniMajetekPostaTests
     ' ---------------------------------------------------------------- Rybářská stráž
 
     <Fact>
-    Public Sub J50_ZaznamKontrolyRSSDoplnenymiUdaji()
+    Public Sub ZaznamKontrolyRSSDoplnenymiUdaji()
         Clen(123, "Jan", "Novák")
         Revir(411001, "Labe 1")
         Straz(42, "Karel Strážný", "místní", 2018, 2020)
@@ -85,7 +85,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J50_FiltrKontrolVybiraRokStrazceAOdmitaChybneCislo()
+    Public Sub FiltrKontrolVybiraRokStrazceAOdmitaChybneCislo()
         Clen(123, "Jan", "Novák")
         Straz(42, "Karel Strážný", "místní", 2018, 2020)
         Straz(7, "Petr Hlídač", "krajská", 2010, 2025)
@@ -110,7 +110,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J51_ZaznamPrestupkuSIdentifikaciClenaATiskem()
+    Public Sub ZaznamPrestupkuSIdentifikaciClenaATiskem()
         Clen(123, "Jan", "Novák")
         Clen(200, "Eva", "Malá")
         Using obsluha = Pripoj()
@@ -137,7 +137,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J51_FiltrPrestupkuPodleClenaJmenaARoku()
+    Public Sub FiltrPrestupkuPodleClenaJmenaARoku()
         Clen(123, "Jan", "Novák")
         Clen(200, "Eva", "Malá")
         Proved(Databaze, "INSERT INTO Prestupky (IDClena, Osoba, Datum) VALUES (123, 'Jan Novák', '2019-07-14 00:00:00'), (200, 'Eva Malá', '2019-03-01 00:00:00'), (123, 'Jan Novák', '2018-01-05 00:00:00'), (0, 'Host O''Neill', '2019-08-01 00:00:00')")
@@ -166,7 +166,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J52_SestavaClenuRSMistniSPlatnymOdznakem()
+    Public Sub SestavaClenuRSMistniSPlatnymOdznakem()
         Straz(42, "Karel Strážný", "místní", 2018, 2020)
         Straz(7, "Petr Hlídač", "krajská", 2010, 2025)
         Straz(9, "Old Hlídač", "místní", 2010, 2015)
@@ -183,7 +183,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J53_StatistikaKontrolPocitaKontrolyKazdehoStrazce()
+    Public Sub StatistikaKontrolPocitaKontrolyKazdehoStrazce()
         Revir(411001, "Labe 1")
         Straz(42, "Karel Strážný", "místní", 2018, 2020)
         Straz(7, "Petr Hlídač", "krajská", 2010, 2025)
@@ -209,7 +209,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J54_StatistikaKontrolClenuMO()
+    Public Sub StatistikaKontrolClenuMO()
         Clen(123, "Jan", "Novák")
         Clen(200, "Eva", "Malá")
         Proved(Databaze, "INSERT INTO KontrolyRS (IDClena, Rok, CisloRS, Datum, Revir) VALUES (123, 2019, 42, '2019-05-01 00:00:00', 411001), (123, 2019, 7, '2019-06-02 00:00:00', 411001), (200, 2019, 7, '2019-06-03 00:00:00', 411001), (200, 2018, 7, '2018-06-03 00:00:00', 411001), (0, 2019, 7, '2019-06-03 00:00:00', 411001)")
@@ -222,7 +222,7 @@ Public Class StrazZarybneniMajetekPostaTests
     ' ---------------------------------------------------------------- Zarybnění
 
     <Fact>
-    Public Sub J55_ZarybnovaciPlanKopieZMinulehoRokuZaznamATisk()
+    Public Sub ZarybnovaciPlanKopieZMinulehoRokuZaznamATisk()
         Revir(411001, "Labe 1")
         Proved(Databaze, "INSERT INTO ZarybnovaciPlan (Rok, Revir, Podrevir, Ryba, Vek, RybaKS) VALUES (2018, 411001, 1, 'Kapr', '2', 800), (2018, 411001, 1, 'Stika', '1', 50)")
         Using obsluha = Pripoj()
@@ -252,7 +252,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J55_KopiePlanuJenDoPrazdnehoRokuAZRokuSDaty()
+    Public Sub KopiePlanuJenDoPrazdnehoRokuAZRokuSDaty()
         Proved(Databaze, "INSERT INTO ZarybnovaciPlan (Rok, Revir, Podrevir, Ryba, Vek, RybaKS) VALUES (2019, 411001, 1, 'Kapr', '2', 800)")
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZarybňovacíPlánToolStripMenuItem.PerformClick()
@@ -272,7 +272,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J56_NasazeniRybZaznamATisk()
+    Public Sub NasazeniRybZaznamATisk()
         Revir(411001, "Labe 1")
         Using obsluha = Pripoj()
             Formulare.Hlavni.NasazeníRybToolStripMenuItem.PerformClick()
@@ -299,7 +299,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J57_PrehledHospodareniPlanNasazeniAUlovky()
+    Public Sub PrehledHospodareniPlanNasazeniAUlovky()
         Revir(411001, "Labe 1")
         Proved(Databaze, "INSERT INTO ZarybnovaciPlan (Rok, Revir, Podrevir, Ryba, Vek, RybaKS) VALUES (2019, 411001, 1, 'Kapr', '2', 800)")
         Proved(Databaze, "INSERT INTO Zarybneni (Rok, Revir, Podrevir, Ryba, Vek, RybaKS, RybaKG, RybaCena, Datum) VALUES (2019, 411001, 1, 'Kapr', '2', 750, 375.5, 30000, '2019-04-20 00:00:00')")
@@ -315,7 +315,7 @@ Public Class StrazZarybneniMajetekPostaTests
     ' ---------------------------------------------------------------- Majetek
 
     <Fact>
-    Public Sub J58_ZaznamMajetkuAHledaniPodleNazvu()
+    Public Sub ZaznamMajetkuAHledaniPodleNazvu()
         Proved(Databaze, "INSERT INTO CiselnikMajetekSkupiny (Skupina) VALUES ('Lodě'); INSERT INTO CiselnikMajetekOsoby (Osoba) VALUES ('Hospodář'); INSERT INTO CiselnikMajetekMista (Misto) VALUES ('Klubovna'), ('Sklad')")
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZáznamyMajetkuToolStripMenuItem1.PerformClick()
@@ -339,7 +339,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J58_MajetekVyzadujeVsechnyTriCiselniky()
+    Public Sub MajetekVyzadujeVsechnyTriCiselniky()
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZáznamyMajetkuToolStripMenuItem1.PerformClick()
             Proved(Databaze, "INSERT INTO CiselnikMajetekSkupiny (Skupina) VALUES ('Lodě')")
@@ -354,7 +354,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J59_SestavyMajetkuFiltrOsobyAVolbaSestavy()
+    Public Sub SestavyMajetkuFiltrOsobyAVolbaSestavy()
         Proved(Databaze, "INSERT INTO CiselnikMajetekSkupiny (Skupina) VALUES ('Lodě'), ('Sítě'); INSERT INTO CiselnikMajetekOsoby (Osoba) VALUES ('Hospodář'), ('Předseda'); INSERT INTO CiselnikMajetekMista (Misto) VALUES ('Sklad')")
         Proved(Databaze, "INSERT INTO Majetek (Nazev, InventarniCislo, Skupina, Osoba, Misto, Kusu) VALUES ('Pramice', 'INV-7', 'Lodě', 'Hospodář', 'Sklad', 2), ('Vezírek', 'INV-8', 'Sítě', 'Předseda', 'Sklad', 1), ('Kánoe', 'INV-9', 'Lodě', 'Předseda', 'Sklad', 1)")
         Using obsluha = Pripoj()
@@ -380,7 +380,7 @@ Public Class StrazZarybneniMajetekPostaTests
     ' ---------------------------------------------------------------- Pošta
 
     <Fact>
-    Public Sub J60_KnihaPostyZaznamyAVlozeniAdresyAObsahu()
+    Public Sub KnihaPostyZaznamyAVlozeniAdresyAObsahu()
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZáznamyPoštyToolStripMenuItem.PerformClick()
             Formulare.FiltrPosty.ProsinecToolStripMenuItem.PerformClick()
@@ -416,7 +416,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J60_FiltrPostyDruhObdobiATextAChybneDatum()
+    Public Sub FiltrPostyDruhObdobiATextAChybneDatum()
         Proved(Databaze, "INSERT INTO Posta (Doruceno, Dorucena, Odeslana, Adresa1, Obsah) VALUES ('2019-02-05 00:00:00', 1, 0, 'Rybářský svaz', 'Známky'), ('2019-03-09 00:00:00', 0, 1, 'Obecní úřad', 'Žádost'), ('2019-07-01 00:00:00', 1, 0, 'Obecní úřad', 'Odpověď')")
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZáznamyPoštyToolStripMenuItem.PerformClick()
@@ -444,7 +444,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J61_TiskovaSestavaPostyZaCtvrtleti()
+    Public Sub TiskovaSestavaPostyZaCtvrtleti()
         Proved(Databaze, "INSERT INTO Posta (Doruceno, Dorucena, Odeslana, Adresa1, Obsah, ZpusobDoruceni, Postovne) VALUES ('2019-02-05 00:00:00', 1, 0, 'Rybářský svaz', 'Známky', 'Obyčejně', 0), ('2019-03-09 00:00:00', 0, 1, 'Obecní úřad', 'Žádost', 'Doporučeně', 45), ('2019-07-01 00:00:00', 1, 0, 'Obecní úřad', 'Odpověď', 'Obyčejně', 0)")
         Using obsluha = Pripoj()
             Formulare.Hlavni.TiskováSestavaPoštyToolStripMenuItem.PerformClick()
@@ -458,7 +458,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J62_J63_ObalkaZKnihyPostySeZpatecniAdresouABezNi()
+    Public Sub ObalkaZKnihyPostySeZpatecniAdresouABezNi()
         Proved(Databaze, "INSERT INTO Posta (Doruceno, Dorucena, Odeslana, Adresa1, Adresa2, Adresa3, Adresa4, PSC) VALUES ('2019-02-05 00:00:00', 1, 0, 'Rybářský svaz', 'Žitná 25', 'Praha 1', '', '11000')")
         Using obsluha = Pripoj()
             Formulare.Hlavni.ZpátečníAdresaToolStripMenuItem.PerformClick()
@@ -497,7 +497,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Function
 
     <Fact>
-    Public Sub J64_CaroveKodyKuponuPovolenek()
+    Public Sub CaroveKodyKuponuPovolenek()
         Dim barCode = IO.Path.Combine(Slozka, "BarCode")
         IO.Directory.CreateDirectory(barCode)
         IO.File.WriteAllText(IO.Path.Combine(barCode, "stary.jpg"), "x")
@@ -525,7 +525,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J65_CaroveKodyCiselLegitimaci()
+    Public Sub CaroveKodyCiselLegitimaci()
         Proved(Databaze, "INSERT INTO CiselnikSkupinyClenu (SkupinaClenu) VALUES ('Dospělí'), ('Mládež')")
         Clen(101, "A", "A") : Clen(105, "B", "B") : Clen(107, "C", "C") : Clen(110, "D", "D") : Clen(300, "E", "E", "Mládež")
         Using obsluha = Pripoj()
@@ -561,7 +561,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Function
 
     <Fact>
-    Public Sub J66_ZmenaVlastnihoHesla()
+    Public Sub ZmenaVlastnihoHesla()
         Using obsluha = PripojSPrihlasenim()
             Assert.Equal(HashHesla("rybar123"), Hodnota(Databaze, "SELECT Heslo FROM Uzivatele WHERE Uzivatel = 'admin'"))
             obsluha.Pri("NastavitNoveHeslo", Sub(okno)
@@ -577,7 +577,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J66_NoveHesloMusiSouhlasitAMitSestZnaku()
+    Public Sub NoveHesloMusiSouhlasitAMitSestZnaku()
         Using obsluha = PripojSPrihlasenim()
             obsluha.Pri("NastavitNoveHeslo", Sub(okno)
                                                  Dim h = CType(okno, NastavitNoveHeslo)
@@ -595,7 +595,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J67_EditaceUzivateluSpravcemANoveHeslo()
+    Public Sub EditaceUzivateluSpravcemANoveHeslo()
         Using obsluha = PripojSPrihlasenim()
             Formulare.Hlavni.EditaceUživatelůToolStripMenuItem.PerformClick()
             Dim e = Formulare.EditaceUzivatelu
@@ -624,7 +624,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J67_J70_JenSpravceEdituje()
+    Public Sub JenSpravceEdituje()
         Proved(Databaze, "INSERT INTO Uzivatele (Uzivatel, PopisUzivatele, Heslo, P1) VALUES ('pokladni', 'Pokladní', ?, 0)", HashHesla("penize1"))
         Proved(Databaze, "UPDATE Uzivatele SET P2 = 1 WHERE Uzivatel = 'admin'")
         Dim obsluha As New Obsluha("OK", "OK", Databaze)
@@ -647,7 +647,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J68_J69_J71_StatistikaPripojeni()
+    Public Sub StatistikaPripojeni()
         Dim pred40 = Date.Now.AddDays(-40).ToString("yyyy-MM-dd HH:mm:ss"), pred29 = Date.Now.AddDays(-29).ToString("yyyy-MM-dd HH:mm:ss"), dnes = Date.Now.ToString("yyyy-MM-dd HH:mm:ss")
         Proved(Databaze, "INSERT INTO Pripojeni (Uzivatel, Datum, Pripojen) VALUES ('admin', ?, 'N'), ('pokladni', ?, 'A'), ('admin', ?, 'A')", pred40, pred29, dnes)
         Spravce = ChrW(0)
@@ -664,7 +664,7 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
-    Public Sub J70_PrihlasovaniHeslemVypnoutAZapnout()
+    Public Sub PrihlasovaniHeslemVypnoutAZapnout()
         Spravce = ChrW(0)
         Using obsluha = Pripoj("Yes", "OK", "No", "Yes", "OK")
             Formulare.Hlavni.DeaktivaceAktivacePřihlášeníHeslemToolStripMenuItem.PerformClick()

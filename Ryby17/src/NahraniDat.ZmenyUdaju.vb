@@ -23,28 +23,24 @@ Partial Public Class NahraniDat
         Dim StringDataSourceAkt As String
         Dim StringDataSourceExt As String
 
-        Dim ConnectionAkt As New System.Data.OleDb.OleDbConnection
         Dim ConnectionExt As New System.Data.OleDb.OleDbConnection
+        Dim ConnectionAkt As New System.Data.OleDb.OleDbConnection
 
         StringProvider = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         StringDataSourceExt = "Data Source = " & AdresaExternichDat
         StringDataSourceAkt = "Data Source = " & AdresaDatabaze
 
-        ' The connection names are crossed: ConnectionAkt opens the external file and
-        ' ConnectionExt opens AdresaDatabaze. The adapters below cross them back, so the dataset
-        ' still loads from the main database. Swapping only one pair would make Update write into
-        ' the external copy.
-        ConnectionAkt.ConnectionString = StringProvider & StringDataSourceExt
-        ConnectionExt.ConnectionString = StringProvider & StringDataSourceAkt
+        ConnectionExt.ConnectionString = StringProvider & StringDataSourceExt
+        ConnectionAkt.ConnectionString = StringProvider & StringDataSourceAkt
 
         ' ID is selected although nothing compares it. The command builder can only generate an
         ' UPDATE if the SELECT returns a primary key or unique column. Rows with ID 0 or below are
         ' never read or merged.
-        Dim DataAdapterAkt As New OleDbDataAdapter("SELECT ID, Legitimace, TitulPred, CasTitulPred, Jmeno, CasJmeno, Prijmeni, CasPrijmeni, TitulZa, CasTitulZa, DatumNarozeni, CasDatumNarozeni, ClenOdRoku, CasClenOdRoku, BrigadniVyuziti, CasBrigadniVyuziti, Email, CasEmail, Telefon, CasTelefon, Ulice, CasUlice, CP, CasCP, Mesto, CasMesto, PSC, CasPSC, PlatceBrigad, CasPlatceBrigad, Zena, CasZena, Znacka, CasZnacka, ListekVydal, CasListekVydal, ListekPlatnost, CasListekPlatnost, ListekCislo, CasListekCislo, Upozorneni, CasUpozorneni, GDPR, CasGDPR, GDPRplus, CasGDPRplus FROM Cleni WHERE ID>0", ConnectionExt)
+        Dim DataAdapterAkt As New OleDbDataAdapter("SELECT ID, Legitimace, TitulPred, CasTitulPred, Jmeno, CasJmeno, Prijmeni, CasPrijmeni, TitulZa, CasTitulZa, DatumNarozeni, CasDatumNarozeni, ClenOdRoku, CasClenOdRoku, BrigadniVyuziti, CasBrigadniVyuziti, Email, CasEmail, Telefon, CasTelefon, Ulice, CasUlice, CP, CasCP, Mesto, CasMesto, PSC, CasPSC, PlatceBrigad, CasPlatceBrigad, Zena, CasZena, Znacka, CasZnacka, ListekVydal, CasListekVydal, ListekPlatnost, CasListekPlatnost, ListekCislo, CasListekCislo, Upozorneni, CasUpozorneni, GDPR, CasGDPR, GDPRplus, CasGDPRplus FROM Cleni WHERE ID>0", ConnectionAkt)
         Dim DatasetAkt As New DataSet
         DataAdapterAkt.Fill(DatasetAkt, "Cleni")
 
-        Dim DataAdapterExt As New OleDbDataAdapter("SELECT ID, Legitimace, TitulPred, CasTitulPred, Jmeno, CasJmeno, Prijmeni, CasPrijmeni, TitulZa, CasTitulZa, DatumNarozeni, CasDatumNarozeni, ClenOdRoku, CasClenOdRoku, BrigadniVyuziti, CasBrigadniVyuziti, Email, CasEmail, Telefon, CasTelefon, Ulice, CasUlice, CP, CasCP, Mesto, CasMesto, PSC, CasPSC, PlatceBrigad, CasPlatceBrigad, Zena, CasZena, Znacka, CasZnacka, ListekVydal, CasListekVydal, ListekPlatnost, CasListekPlatnost, ListekCislo, CasListekCislo, Upozorneni, CasUpozorneni, GDPR, CasGDPR, GDPRplus, CasGDPRplus FROM Cleni WHERE ID>0", ConnectionAkt)
+        Dim DataAdapterExt As New OleDbDataAdapter("SELECT ID, Legitimace, TitulPred, CasTitulPred, Jmeno, CasJmeno, Prijmeni, CasPrijmeni, TitulZa, CasTitulZa, DatumNarozeni, CasDatumNarozeni, ClenOdRoku, CasClenOdRoku, BrigadniVyuziti, CasBrigadniVyuziti, Email, CasEmail, Telefon, CasTelefon, Ulice, CasUlice, CP, CasCP, Mesto, CasMesto, PSC, CasPSC, PlatceBrigad, CasPlatceBrigad, Zena, CasZena, Znacka, CasZnacka, ListekVydal, CasListekVydal, ListekPlatnost, CasListekPlatnost, ListekCislo, CasListekCislo, Upozorneni, CasUpozorneni, GDPR, CasGDPR, GDPRplus, CasGDPRplus FROM Cleni WHERE ID>0", ConnectionExt)
         Dim DataTableExt As New DataTable
         DataAdapterExt.Fill(DataTableExt)
 

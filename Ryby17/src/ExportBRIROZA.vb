@@ -39,7 +39,7 @@ Public Class ExportBRIROZA
         Dat2Adapter.Fill(MojeData2, "Clenove")
         ' The command builder must exist before Update, because it supplies the insert and update
         ' commands for Dat2Adapter.
-        Dim Velin As New OleDb.OleDbCommandBuilder(Dat2Adapter)
+        Dim TvurcePrikazu As New OleDb.OleDbCommandBuilder(Dat2Adapter)
 
         LabelClenu.Text = CStr(MojeData1.Tables.Item("Cleni").Rows.Count)
         LabelClenu.Refresh()
@@ -112,7 +112,7 @@ Public Class ExportBRIROZA
         Dim MojeData2 As New DataSet
         Dat1Adapter.Fill(MojeData1, "KontrolyRS")
         Dat2Adapter.Fill(MojeData2, "KontrolyRS")
-        Dim Velin As New OleDb.OleDbCommandBuilder(Dat2Adapter)
+        Dim TvurcePrikazu As New OleDb.OleDbCommandBuilder(Dat2Adapter)
 
         LabelKontrolyRS.Text = CStr(MojeData1.Tables.Item("KontrolyRS").Rows.Count)
         LabelKontrolyRS.Refresh()
@@ -175,7 +175,7 @@ Public Class ExportBRIROZA
         Dim MojeData2 As New DataSet
         Dat1Adapter.Fill(MojeData1, "Ulovky") 'naplneni Datasetu z Adapteru
         Dat2Adapter.Fill(MojeData2, "Ulovky") 'naplneni Datasetu z Adapteru
-        Dim Velin As New OleDb.OleDbCommandBuilder(Dat2Adapter)
+        Dim TvurcePrikazu As New OleDb.OleDbCommandBuilder(Dat2Adapter)
 
         LabelUlovky.Text = CStr(MojeData1.Tables.Item("Ulovky").Rows.Count)
         LabelUlovky.Refresh()
@@ -262,7 +262,7 @@ Public Class ExportBRIROZA
         Dat1Adapter = New OleDb.OleDbDataAdapter("SELECT * FROM Identifikace", Cnx)
         MojeData1 = New DataSet
         Dat1Adapter.Fill(MojeData1, "Identifikace") 'naplneni Datasetu z Adapteru zapis dat
-        Dim Velin As New OleDb.OleDbCommandBuilder(Dat1Adapter)
+        Dim TvurcePrikazu As New OleDb.OleDbCommandBuilder(Dat1Adapter)
 
         ' Date part of the code. Month 3 and day 15 add 45, then the year and 1421 are added on
         ' top.

@@ -18,16 +18,16 @@ Public Class FiltrTiskStatistikaRS
                 Test = 0
             End If
             Dim Spojeni2JetAkt As New OleDbConnection()
-            Dim Enginge2 As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
+            Dim Provider2 As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
             Dim DataSource2 = "Data Source = " & AdresaDatabaze
-            Spojeni2JetAkt.ConnectionString = Enginge2 & DataSource2
+            Spojeni2JetAkt.ConnectionString = Provider2 & DataSource2
             Dim Prikaz2 = "SELECT * FROM CiselnikReviru WHERE Cislo = " & Test
-            Dim Povoz2 As New OleDbDataAdapter(Prikaz2, Spojeni2JetAkt)
-            Dim Louka2 As New DataTable()
-            Povoz2.Fill(Louka2)
+            Dim AdapterReviru2 As New OleDbDataAdapter(Prikaz2, Spojeni2JetAkt)
+            Dim TabulkaReviru2 As New DataTable()
+            AdapterReviru2.Fill(TabulkaReviru2)
             ' If no district has this number, Rows(0) throws and the catch shows "*" with Test
             ' back to 0.
-            LabelRevir.Text = Louka2.Rows(0).Item("Nazev")
+            LabelRevir.Text = TabulkaReviru2.Rows(0).Item("Nazev")
         Catch ex As Exception
             LabelRevir.Text = "*"
             Test = 0

@@ -175,18 +175,18 @@ Partial Public Class KartyClenu
 
         'test navratu povolenek
         Dim NevracenePovolenky = New OleDbDataAdapter("SELECT Kupon FROM Povolenky WHERE Rok = " & Letopocet - 1 & " AND IDClena = " & HledanyClenID & " AND Vraceno = 0", CleniTableAdapter.Connection) 'vyber zaznamu z tabulky Povolenku
-        Dim PoleNevracenychPovoleneky As New DataTable 'priprava prazdneho Data Table
-        NevracenePovolenky.Fill(PoleNevracenychPovoleneky) 'naplneni pole
-        If PoleNevracenychPovoleneky.Rows.Count = 0 Then
+        Dim NevraceneKupony As New DataTable 'priprava prazdneho Data Table
+        NevracenePovolenky.Fill(NevraceneKupony) 'naplneni pole
+        If NevraceneKupony.Rows.Count = 0 Then
             Obsluha.LabelPovolenky.ForeColor = Color.Black
             Obsluha.LabelPovolenky.Text = "Nevrácené výkazy - 0"
         Else
             Obsluha.LabelPovolenky.ForeColor = Color.Red
             Obsluha.LabelPovolenky.Text = "Nevrácené výkazy : "
-            For c = 0 To PoleNevracenychPovoleneky.Rows.Count - 1
+            For c = 0 To NevraceneKupony.Rows.Count - 1
                 ' Every coupon gets ", " after it, so coupons 12 and 15 give "Nevrácené výkazy :
                 ' 12, 15, ".
-                Obsluha.LabelPovolenky.Text = Obsluha.LabelPovolenky.Text & PoleNevracenychPovoleneky.Rows(c).Item("Kupon").ToString & ", "
+                Obsluha.LabelPovolenky.Text = Obsluha.LabelPovolenky.Text & NevraceneKupony.Rows(c).Item("Kupon").ToString & ", "
             Next
         End If
 

@@ -91,15 +91,15 @@ Partial Public Class KartyClenu
         If Odpoved = MsgBoxResult.No Then Exit Sub
         Odpoved = MsgBox("Poslední varování před anonymizací dat vydaných povolenek a mimořádných úlovků spojených s číslem legitimace " & HledanyClenID & "." & vbNewLine & "Mám akci dokončit?", MsgBoxStyle.YesNo)
         If Odpoved = MsgBoxResult.No Then Exit Sub
-        Dim OLEConnectionString As New OleDbConnection
+        Dim OLESpojeni As New OleDbConnection
         Dim ConnS As String
         Dim OLEProvider As String
         ' The Jet 4.0 OLE DB provider is 32-bit only, so the process must run as 32-bit.
         OLEProvider = "PROVIDER=Microsoft.Jet.OLEDB.4.0" & ";"
         ConnS = "Data Source = " & AdresaDatabaze
-        OLEConnectionString.ConnectionString = OLEProvider & ConnS
+        OLESpojeni.ConnectionString = OLEProvider & ConnS
         ' Fill is used only to execute the UPDATE, which returns no rows.
-        Dim adp As New OleDbDataAdapter("UPDATE MimoradneUlovky SET Lovec = 'Lovec' WHERE IDClena = " & HledanyClenID, OLEConnectionString)
+        Dim adp As New OleDbDataAdapter("UPDATE MimoradneUlovky SET Lovec = 'Lovec' WHERE IDClena = " & HledanyClenID, OLESpojeni)
         Dim dt As New DataTable
         Try
             adp.Fill(dt)
@@ -109,7 +109,7 @@ Partial Public Class KartyClenu
             Anonymizace = 1
         End Try
         ' Only the birth year is kept. For example, 15.6.1980 becomes "1.1.1980".
-        adp = New OleDbDataAdapter("UPDATE Povolenky SET Drzitel = 'Držitel', Adresa = 'Trvalé bydlistě', DatumNarozeni = '1.1.' & YEAR(DatumNarozeni) WHERE IDClena = " & HledanyClenID, OLEConnectionString)
+        adp = New OleDbDataAdapter("UPDATE Povolenky SET Drzitel = 'Držitel', Adresa = 'Trvalé bydlistě', DatumNarozeni = '1.1.' & YEAR(DatumNarozeni) WHERE IDClena = " & HledanyClenID, OLESpojeni)
         dt = New DataTable
         Try
             adp.Fill(dt)

@@ -34,72 +34,72 @@ Partial Public Class NoveUlovky
         ' The builder derives the INSERT from the SELECT * above, so every column name set below
         ' must exist in Ulovky.
         Dim commandBuilder As New OleDbCommandBuilder(adapter)
-        Dim vtyler As DataRow = dataSet.Tables("Ulovky").NewRow
-        vtyler("Rok") = Letopocet
-        vtyler("IDClena") = IDClenaUlovky
+        Dim NovyRadek As DataRow = dataSet.Tables("Ulovky").NewRow
+        NovyRadek("Rok") = Letopocet
+        NovyRadek("IDClena") = IDClenaUlovky
 
-        vtyler("Kupon") = LabelKupon.Text
-        vtyler("Revir") = RevirTextBox.Text
-        vtyler("Podrevir") = PodrevirTextBox.Text
-        vtyler("Dochazky") = DochazkyTextBox.Text
+        NovyRadek("Kupon") = LabelKupon.Text
+        NovyRadek("Revir") = RevirTextBox.Text
+        NovyRadek("Podrevir") = PodrevirTextBox.Text
+        NovyRadek("Dochazky") = DochazkyTextBox.Text
 
         ' Values are stored as text and converted to each column's type on assignment. TestDat has
         ' already replaced blank species boxes with 0.
-        vtyler("KaprKS") = KaprKsTextBox.Text
-        vtyler("KaprKG") = KaprKgTextBox.Text
-        vtyler("LinKS") = LinKsTextBox.Text
-        vtyler("LinKG") = LinKgTextBox.Text
-        vtyler("CejnKS") = CejnKsTextBox.Text
-        vtyler("CejnKG") = CejnKgTextBox.Text
-        vtyler("TloustKS") = TloustKsTextBox.Text
-        vtyler("TloustKG") = TloustKgTextBox.Text
-        vtyler("OkounKS") = OkounKsTextBox.Text
-        vtyler("OkounKG") = OkounKgTextBox.Text
-        vtyler("ParmaKS") = ParmaKsTextBox.Text
-        vtyler("ParmaKG") = ParmaKgTextBox.Text
-        vtyler("OstroretkaKS") = OstroretkaKsTextBox.Text
-        vtyler("OstroretkaKG") = OstroretkaKgTextBox.Text
-        vtyler("PodoustevKS") = PodoustevKsTextBox.Text
-        vtyler("PodoustevKG") = PodoustevKgTextBox.Text
-        vtyler("StikaKS") = StikaKsTextBox.Text
-        vtyler("StikaKG") = StikaKgTextBox.Text
-        vtyler("CandatKS") = CandatKsTextBox.Text
-        vtyler("CandatKG") = CandatKgTextBox.Text
-        vtyler("SumecKS") = SumecKsTextBox.Text
-        vtyler("SumecKG") = SumecKgTextBox.Text
-        vtyler("UhorKS") = UhorKsTextBox.Text
-        vtyler("UhorKG") = UhorKgTextBox.Text
-        vtyler("PObecnyKS") = PObecnyKsTextBox.Text
-        vtyler("PObecnyKG") = PObecnyKgTextBox.Text
-        vtyler("PDuhovyKS") = PDuhovyKsTextBox.Text
-        vtyler("PDuhovyKG") = PDuhovyKgTextBox.Text
-        vtyler("LipanKS") = LipanKsTextBox.Text
-        vtyler("LipanKG") = LipanKgTextBox.Text
-        vtyler("SivenKS") = SivenKsTextBox.Text
-        vtyler("SivenKG") = SivenKgTextBox.Text
-        vtyler("BolenKS") = BolenKsTextBox.Text
-        vtyler("BolenKG") = BolenKgTextBox.Text
-        vtyler("MarenaKS") = MarenaKsTextBox.Text
-        vtyler("MarenaKG") = MarenaKgTextBox.Text
-        vtyler("HlavatkaKS") = HlavatkaKsTextBox.Text
-        vtyler("HlavatkaKG") = HlavatkaKgTextBox.Text
-        vtyler("AmurKS") = AmurKsTextBox.Text
-        vtyler("AmurKG") = AmurKgTextBox.Text
-        vtyler("TolstolobikKS") = TolstolobikKsTextBox.Text
-        vtyler("TolstolobikKG") = TolstolobikKgTextBox.Text
-        vtyler("KarasKS") = KarasKsTextBox.Text
-        vtyler("KarasKG") = KarasKgTextBox.Text
-        vtyler("MnikKS") = MnikKsTextBox.Text
-        vtyler("MnikKG") = MnikKgTextBox.Text
+        NovyRadek("KaprKS") = KaprKsTextBox.Text
+        NovyRadek("KaprKG") = KaprKgTextBox.Text
+        NovyRadek("LinKS") = LinKsTextBox.Text
+        NovyRadek("LinKG") = LinKgTextBox.Text
+        NovyRadek("CejnKS") = CejnKsTextBox.Text
+        NovyRadek("CejnKG") = CejnKgTextBox.Text
+        NovyRadek("TloustKS") = TloustKsTextBox.Text
+        NovyRadek("TloustKG") = TloustKgTextBox.Text
+        NovyRadek("OkounKS") = OkounKsTextBox.Text
+        NovyRadek("OkounKG") = OkounKgTextBox.Text
+        NovyRadek("ParmaKS") = ParmaKsTextBox.Text
+        NovyRadek("ParmaKG") = ParmaKgTextBox.Text
+        NovyRadek("OstroretkaKS") = OstroretkaKsTextBox.Text
+        NovyRadek("OstroretkaKG") = OstroretkaKgTextBox.Text
+        NovyRadek("PodoustevKS") = PodoustevKsTextBox.Text
+        NovyRadek("PodoustevKG") = PodoustevKgTextBox.Text
+        NovyRadek("StikaKS") = StikaKsTextBox.Text
+        NovyRadek("StikaKG") = StikaKgTextBox.Text
+        NovyRadek("CandatKS") = CandatKsTextBox.Text
+        NovyRadek("CandatKG") = CandatKgTextBox.Text
+        NovyRadek("SumecKS") = SumecKsTextBox.Text
+        NovyRadek("SumecKG") = SumecKgTextBox.Text
+        NovyRadek("UhorKS") = UhorKsTextBox.Text
+        NovyRadek("UhorKG") = UhorKgTextBox.Text
+        NovyRadek("PObecnyKS") = PObecnyKsTextBox.Text
+        NovyRadek("PObecnyKG") = PObecnyKgTextBox.Text
+        NovyRadek("PDuhovyKS") = PDuhovyKsTextBox.Text
+        NovyRadek("PDuhovyKG") = PDuhovyKgTextBox.Text
+        NovyRadek("LipanKS") = LipanKsTextBox.Text
+        NovyRadek("LipanKG") = LipanKgTextBox.Text
+        NovyRadek("SivenKS") = SivenKsTextBox.Text
+        NovyRadek("SivenKG") = SivenKgTextBox.Text
+        NovyRadek("BolenKS") = BolenKsTextBox.Text
+        NovyRadek("BolenKG") = BolenKgTextBox.Text
+        NovyRadek("MarenaKS") = MarenaKsTextBox.Text
+        NovyRadek("MarenaKG") = MarenaKgTextBox.Text
+        NovyRadek("HlavatkaKS") = HlavatkaKsTextBox.Text
+        NovyRadek("HlavatkaKG") = HlavatkaKgTextBox.Text
+        NovyRadek("AmurKS") = AmurKsTextBox.Text
+        NovyRadek("AmurKG") = AmurKgTextBox.Text
+        NovyRadek("TolstolobikKS") = TolstolobikKsTextBox.Text
+        NovyRadek("TolstolobikKG") = TolstolobikKgTextBox.Text
+        NovyRadek("KarasKS") = KarasKsTextBox.Text
+        NovyRadek("KarasKG") = KarasKgTextBox.Text
+        NovyRadek("MnikKS") = MnikKsTextBox.Text
+        NovyRadek("MnikKG") = MnikKgTextBox.Text
 
-        vtyler("JesenKS") = JesenKsTextBox.Text
-        vtyler("JesenKG") = JesenKgTextBox.Text
-        vtyler("OstatniKS") = OstatniKsTextBox.Text
-        vtyler("OstatniKG") = OstatniKgTextBox.Text
-        vtyler("CelkemKS") = CelkemKsLabel.Text
-        vtyler("CelkemKG") = CelkemKgLabel.Text
+        NovyRadek("JesenKS") = JesenKsTextBox.Text
+        NovyRadek("JesenKG") = JesenKgTextBox.Text
+        NovyRadek("OstatniKS") = OstatniKsTextBox.Text
+        NovyRadek("OstatniKG") = OstatniKgTextBox.Text
+        NovyRadek("CelkemKS") = CelkemKsLabel.Text
+        NovyRadek("CelkemKG") = CelkemKgLabel.Text
 
-        dataSet.Tables("Ulovky").Rows.Add(vtyler)
+        dataSet.Tables("Ulovky").Rows.Add(NovyRadek)
         Try
             adapter.Update(dataSet, "Ulovky")
             ' Callers read CisloChyby after TestDat. A value of 0 lets them close or clear the

@@ -14,10 +14,10 @@ Partial Public Class Obsluha
         LabelRokBrigadLoni.Text = "Za rok " & Letopocet - 1
         LabelRokBrigadLetos.Text = "Za rok " & Letopocet
         CheckBoxPrispevky.Text = "rok " & Letopocet & " placeno"
-        Dim zprravaTX As String = "POZOR, členské příspěvky za rok " & Letopocet & " má již člen zaplaceny (evidovaná platba)!"
+        Dim zpravaTX As String = "POZOR, členské příspěvky za rok " & Letopocet & " má již člen zaplaceny (evidovaná platba)!"
         ' KartyClenu must hold a checkbox named "Znamka" & year & "CheckBox" for the current year.
         ' If it doesn't, .Checked is read on Nothing and throws.
-        If CType(KartyClenu.Controls.Find("Znamka" & Letopocet & "CheckBox", True).SingleOrDefault, CheckBox).Checked = True Then LabelPrispevky.Text = zprravaTX
+        If CType(KartyClenu.Controls.Find("Znamka" & Letopocet & "CheckBox", True).SingleOrDefault, CheckBox).Checked = True Then LabelPrispevky.Text = zpravaTX
         ' Turns the label red only when its text starts with "POZOR", so both the message set
         ' above and any designer text that starts with it qualify.
         If InStr(1, LabelPrispevky.Text, "POZOR") = 1 Then LabelPrispevky.ForeColor = Color.Red

@@ -40,10 +40,10 @@ Partial Public Class Obsluha
         Dim DatumPrevzeti As Date
         Dim DatumUskuteceni As Date
         Dim i As Short
-        Dim JmenoDB As New OleDbConnection
+        Dim SpojeniDB As New OleDbConnection
         Dim RetezecPripojeniDB1 As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         Dim RetezecPripojeniDB2 As String = "Data Source = " & AdresaDatabaze 'nastavení databáze v prostředí Windows 7 a další
-        JmenoDB.ConnectionString = RetezecPripojeniDB1 & RetezecPripojeniDB2
+        SpojeniDB.ConnectionString = RetezecPripojeniDB1 & RetezecPripojeniDB2
         Povoleni = 0
         ' Povoleni records that at least one coupon row is filled. Only then is permit printing
         ' offered at the end.
@@ -150,7 +150,7 @@ Partial Public Class Obsluha
                 End Try
                 ' Kupon is matched as text against the numeric form of the entry, for the same
                 ' year only. One match is enough to block the whole save.
-                DatovyAdapterKontrola = New OleDbDataAdapter("SELECT Kupon, Legitimace FROM Povolenky WHERE Rok =  " & Letopocet & " AND Kupon = '" & CLng(TextBoxKuponi.Text) & "'", JmenoDB)
+                DatovyAdapterKontrola = New OleDbDataAdapter("SELECT Kupon, Legitimace FROM Povolenky WHERE Rok =  " & Letopocet & " AND Kupon = '" & CLng(TextBoxKuponi.Text) & "'", SpojeniDB)
                 DatovaTabulkaKontrola = New DataTable
                 DatovyAdapterKontrola.Fill(DatovaTabulkaKontrola)
                 If DatovaTabulkaKontrola.Rows.Count > 0 Then
@@ -251,7 +251,7 @@ Partial Public Class Obsluha
                 ' The Fill loads the year's rows so the table has the schema that NewRow and the
                 ' OleDbCommandBuilder need. The builder must exist before Update so that an INSERT
                 ' can be generated.
-                Dim AdapterSqlPovolenky As New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, JmenoDB)
+                Dim AdapterSqlPovolenky As New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, SpojeniDB)
                 Dim DataSetPovolenky As New DataSet
                 Dim RadkyPovolenek As DataRow
                 Dim Prikaz As String
@@ -297,7 +297,7 @@ Partial Public Class Obsluha
         ' This conversion cannot fail, because the same box passed the Single check above. A zero
         ' value stores no record.
         If CSng(Me.TextBoxBrigady1.Text) > 0 Then ' Uložení placení brigád za Letopocet - 1
-            Dim AdapterSqlBrigady1 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet - 1, JmenoDB)
+            Dim AdapterSqlBrigady1 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet - 1, SpojeniDB)
             Dim DataSetBrigady1 As New DataSet
             Dim RadkyBrigady1 As DataRow
             Dim Prikaz As String
@@ -322,7 +322,7 @@ Partial Public Class Obsluha
         End If
 
         If CSng(TextBoxBrigady2.Text) > 0 Then ' Uložení placení brigád za Letopocet
-            Dim AdapterSqlBrigady2 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, JmenoDB)
+            Dim AdapterSqlBrigady2 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, SpojeniDB)
             Dim DataSetBrigady2 As New DataSet
             Dim RadkyBrigady2 As DataRow
             Dim Prikaz As String
@@ -347,7 +347,7 @@ Partial Public Class Obsluha
 
         For i = 1 To 6 ' Uložení plateb
             If Trim(CType(Me.Controls.Find("ComboBoxText" & i.ToString, True).SingleOrDefault, ComboBox).Text) <> "---" Then
-                Dim AdapterSqlPlatby As New OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, JmenoDB)
+                Dim AdapterSqlPlatby As New OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, SpojeniDB)
                 Dim DataSetPlatby As New DataSet
                 Dim RadkyPlateb As DataRow
                 Dim Prikaz As String
@@ -384,7 +384,7 @@ Partial Public Class Obsluha
 
         If CheckBoxPrispevky.Checked = True Then ' Uložení členských příspěvků v tabulce Cleni
             ' The column list covers only 2019 to 2025; other years were refused before saving.
-            Dim AdapterSqlCleni As New OleDbDataAdapter("SELECT ID, Znamka2019, Znamka2020, Znamka2021, Znamka2022, Znamka2023, Znamka2024, Znamka2025, CasZnamka2019, CasZnamka2020, CasZnamka2021, CasZnamka2022, CasZnamka2023, CasZnamka2024, CasZnamka2025 FROM Cleni WHERE Legitimace = " & HledanyClenID, JmenoDB)
+            Dim AdapterSqlCleni As New OleDbDataAdapter("SELECT ID, Znamka2019, Znamka2020, Znamka2021, Znamka2022, Znamka2023, Znamka2024, Znamka2025, CasZnamka2019, CasZnamka2020, CasZnamka2021, CasZnamka2022, CasZnamka2023, CasZnamka2024, CasZnamka2025 FROM Cleni WHERE Legitimace = " & HledanyClenID, SpojeniDB)
             Dim DataSetZnamky As New DataSet
             Dim Prikaz As String
             AdapterSqlCleni.Fill(DataSetZnamky, "Cleni")

@@ -14,13 +14,13 @@ Partial Public Class VydejHostovskePovolenky
 
         'Přidám seznam osob které vydaly povolenku do comboboxu 1
         Dim VydalDataAdapter As New OleDb.OleDbDataAdapter("SELECT PovolenkuVydal FROM CiselnikPovolenkuVydal", vzdalenePripojeni)
-        Dim VydalDataTabel As New DataTable
+        Dim VydalTabulka As New DataTable
         Dim Vydal As Long
         Dim VydalInt As Long
-        VydalDataAdapter.Fill(VydalDataTabel)
-        For Vydal = 0 To VydalDataTabel.Rows.Count - 1
+        VydalDataAdapter.Fill(VydalTabulka)
+        For Vydal = 0 To VydalTabulka.Rows.Count - 1
             VydalInt = Vydal
-            ComboBox1.Items.Add(VydalDataTabel.Rows(VydalInt).Item("PovolenkuVydal"))
+            ComboBox1.Items.Add(VydalTabulka.Rows(VydalInt).Item("PovolenkuVydal"))
         Next Vydal
 
         'Přidám seznam *** pro všechny comboboxy**************

@@ -15,10 +15,10 @@ Partial Public Class VydejHostovskePovolenky
                                "MO, byla by mu tato povolenka přiřazena! Chcete ověřit, že toto číslo " &
                                "žádný člen vyší MO nemá?", MsgBoxStyle.YesNo)
         If OdpovedVokno2 = MsgBoxResult.No Then Exit Sub
-        Dim VstpniACK As New OleDbConnection
+        Dim SpojeniDatabaze As New OleDbConnection
         Dim ConstrRyb As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         Dim ConSTrDT As String = "Data Source = " + AdresaDatabaze
-        VstpniACK.ConnectionString = ConstrRyb + ConSTrDT
+        SpojeniDatabaze.ConnectionString = ConstrRyb + ConSTrDT
         Dim DT As DataTable
         Dim CisloLegitimace As Long
         Try
@@ -31,7 +31,7 @@ Partial Public Class VydejHostovskePovolenky
         End Try
         ' OLE DB binds "?" placeholders by position, so the parameter name added below is not used
         ' for matching.
-        Dim DatA As New OleDbDataAdapter("SELECT Legitimace, Jmeno, Prijmeni, DatumNarozeni FROM Cleni WHERE Legitimace = ?", VstpniACK)
+        Dim DatA As New OleDbDataAdapter("SELECT Legitimace, Jmeno, Prijmeni, DatumNarozeni FROM Cleni WHERE Legitimace = ?", SpojeniDatabaze)
         DatA.SelectCommand.Parameters.AddWithValue("@Legitimace", CisloLegitimace)
         DT = New DataTable
         ' Fill opens and closes the connection itself, so no explicit Open or Close is needed.
@@ -63,13 +63,13 @@ Partial Public Class VydejHostovskePovolenky
         NactiHostaPovolenky.Show()
     End Sub
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
-        Dim VstpniACK As New OleDbConnection
+        Dim SpojeniDatabaze As New OleDbConnection
         Dim ConstrRyb As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         Dim ConSTrDT As String = "Data Source = " + AdresaDatabaze
-        VstpniACK.ConnectionString = ConstrRyb + ConSTrDT
+        SpojeniDatabaze.ConnectionString = ConstrRyb + ConSTrDT
         ' Descending ID order puts the highest-ID payment of the current year in row 0. Only that
         ' row is used.
-        Dim DatA As New OleDbDataAdapter("SELECT ID, Doklad FROM Platby WHERE Rok = " & Letopocet & " ORDER BY ID DESC", VstpniACK)
+        Dim DatA As New OleDbDataAdapter("SELECT ID, Doklad FROM Platby WHERE Rok = " & Letopocet & " ORDER BY ID DESC", SpojeniDatabaze)
         Dim DT As DataTable
         DT = New DataTable
         DatA.Fill(DT)

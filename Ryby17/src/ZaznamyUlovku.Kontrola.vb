@@ -6,7 +6,7 @@ Partial Public Class ZaznamyUlovku
         UpdateDatabase()
         'test dat
         Dim tblUlovky As Long
-        Dim zprava As Long
+        Dim radek As Long
         Dim kontrola As Long = 0
         Dim pocetKapitolDoTestu As Long
         'počet dat které máme testovat
@@ -15,9 +15,9 @@ Partial Public Class ZaznamyUlovku
         pocetKapitolDoTestu = tblUlovky - 1
         ' With an empty table the loop runs from 0 to -1, does nothing, and the no-error message
         ' is shown.
-        For zprava = 0 To pocetKapitolDoTestu
+        For radek = 0 To pocetKapitolDoTestu
             'kontrola části docházky
-            If UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Dochazky") <= 0 Then
+            If UlovkyDataSet.Tables("Ulovky").Rows(radek).Item("Dochazky") <= 0 Then
                 kontrola = 1
             End If
             'kontrola části ryb
@@ -27,7 +27,7 @@ Partial Public Class ZaznamyUlovku
                 If nazev <> "docházky" Then
                     ' And binds tighter than Or, so a fish is flagged only when exactly one of its
                     ' Ks and Kg values is positive. Both zero or both positive passes.
-                    If UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item(nazev & "Ks") <= 0 And UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item(nazev & "Kg") > 0 Or UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item(nazev & "Kg") <= 0 And UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item(nazev & "Ks") > 0 Then
+                    If UlovkyDataSet.Tables("Ulovky").Rows(radek).Item(nazev & "Ks") <= 0 And UlovkyDataSet.Tables("Ulovky").Rows(radek).Item(nazev & "Kg") > 0 Or UlovkyDataSet.Tables("Ulovky").Rows(radek).Item(nazev & "Kg") <= 0 And UlovkyDataSet.Tables("Ulovky").Rows(radek).Item(nazev & "Ks") > 0 Then
                         ' The error code is the enum value plus one, so the Case texts for 2 to 26
                         ' must follow the order of NazvyRyb. Reordering the enum changes which
                         ' fish a message names.
@@ -36,18 +36,18 @@ Partial Public Class ZaznamyUlovku
                 End If
             Next
             'kontrola čísla revíru - změna *1.1
-            If (UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") < 400000 Or UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") > 499999) And UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Revir") <> 251008 Then
+            If (UlovkyDataSet.Tables("Ulovky").Rows(radek).Item("Revir") < 400000 Or UlovkyDataSet.Tables("Ulovky").Rows(radek).Item("Revir") > 499999) And UlovkyDataSet.Tables("Ulovky").Rows(radek).Item("Revir") <> 251008 Then
                 ' Checks later in the row overwrite earlier codes, so a bad district number hides
                 ' a fish or visit error in the same row.
                 kontrola = 27
             End If
             'kontrola čísla podrevíru
-            If UlovkyDataSet.Tables("Ulovky").Rows(zprava).Item("Podrevir") < 0 Then
+            If UlovkyDataSet.Tables("Ulovky").Rows(radek).Item("Podrevir") < 0 Then
                 kontrola = 28
             End If
             'předání kontroly pro ukončení cyklu test chybovosti
             If kontrola > 0 Then
-                ' This stops at the first faulty row, so zprava still holds that row's index for
+                ' This stops at the first faulty row, so radek still holds that row's index for
                 ' the jump below.
                 Exit For
             End If
@@ -56,7 +56,7 @@ Partial Public Class ZaznamyUlovku
         If kontrola > 0 Then
             ' The index comes from the DataTable, so this relies on the binding source listing
             ' rows in the same order.
-            UlovkyBindingSource.Position = zprava
+            UlovkyBindingSource.Position = radek
             Dim vypis As String = ""
             'najde chyby
             Select Case kontrola

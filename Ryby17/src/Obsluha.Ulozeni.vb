@@ -254,7 +254,6 @@ Partial Public Class Obsluha
                 Dim AdapterSqlPovolenky As New OleDbDataAdapter("SELECT * FROM Povolenky WHERE Rok =  " & Letopocet, SpojeniDB)
                 Dim DataSetPovolenky As New DataSet
                 Dim RadkyPovolenek As DataRow
-                Dim Prikaz As String
                 AdapterSqlPovolenky.Fill(DataSetPovolenky, "Povolenky")
                 Dim PrikazovyPovolenky As New OleDbCommandBuilder(AdapterSqlPovolenky)
                 RadkyPovolenek = DataSetPovolenky.Tables("Povolenky").NewRow
@@ -288,7 +287,7 @@ Partial Public Class Obsluha
                     AdapterSqlPovolenky.Update(DataSetPovolenky, "Povolenky")
                 Catch ex As Exception
 
-                    MsgBox("Nepodařilo se uložit záznam výdeje povolenky z " & i & ". řádku!" & vbCr & CStr(ex.ToString))
+                    MsgBox("Nepodařilo se uložit záznam výdeje povolenky z " & i & ". řádku!" & vbCr & ex.ToString)
 
                 End Try
             End If
@@ -300,7 +299,6 @@ Partial Public Class Obsluha
             Dim AdapterSqlBrigady1 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet - 1, SpojeniDB)
             Dim DataSetBrigady1 As New DataSet
             Dim RadkyBrigady1 As DataRow
-            Dim Prikaz As String
             AdapterSqlBrigady1.Fill(DataSetBrigady1, "Brigady")
             Dim PrikazovyBrigady1 As New OleDbCommandBuilder(AdapterSqlBrigady1)
             RadkyBrigady1 = DataSetBrigady1.Tables("Brigady").NewRow
@@ -317,7 +315,7 @@ Partial Public Class Obsluha
             Try
                 AdapterSqlBrigady1.Update(DataSetBrigady1, "Brigady")
             Catch ex As Exception
-                MsgBox("Nepodařilo se uložit záznam placených brigád za rok " & (Letopocet - 1) & "!" & vbCr & CStr(ex.ToString))
+                MsgBox("Nepodařilo se uložit záznam placených brigád za rok " & (Letopocet - 1) & "!" & vbCr & ex.ToString)
             End Try
         End If
 
@@ -325,7 +323,6 @@ Partial Public Class Obsluha
             Dim AdapterSqlBrigady2 As New OleDbDataAdapter("SELECT * FROM Brigady WHERE Rok = " & Letopocet, SpojeniDB)
             Dim DataSetBrigady2 As New DataSet
             Dim RadkyBrigady2 As DataRow
-            Dim Prikaz As String
             AdapterSqlBrigady2.Fill(DataSetBrigady2, "Brigady")
             Dim PrikazovyBrigady2 As New OleDbCommandBuilder(AdapterSqlBrigady2)
             RadkyBrigady2 = DataSetBrigady2.Tables("Brigady").NewRow
@@ -341,7 +338,7 @@ Partial Public Class Obsluha
             Try
                 AdapterSqlBrigady2.Update(DataSetBrigady2, "Brigady")
             Catch ex As Exception
-                MsgBox("Nepodařilo se uložit záznam placených brigád za rok " & Letopocet & "!" & vbCr & CStr(ex.ToString))
+                MsgBox("Nepodařilo se uložit záznam placených brigád za rok " & Letopocet & "!" & vbCr & ex.ToString)
             End Try
         End If
 
@@ -350,7 +347,6 @@ Partial Public Class Obsluha
                 Dim AdapterSqlPlatby As New OleDbDataAdapter("SELECT * FROM Platby WHERE Rok = " & Letopocet, SpojeniDB)
                 Dim DataSetPlatby As New DataSet
                 Dim RadkyPlateb As DataRow
-                Dim Prikaz As String
                 AdapterSqlPlatby.Fill(DataSetPlatby, "Platby")
                 Dim PrikazovyPlatby As New OleDbCommandBuilder(AdapterSqlPlatby)
                 RadkyPlateb = DataSetPlatby.Tables("Platby").NewRow
@@ -377,7 +373,7 @@ Partial Public Class Obsluha
                 Try
                     AdapterSqlPlatby.Update(DataSetPlatby, "Platby")
                 Catch ex As Exception
-                    MsgBox("Nepodařilo se uložit záznam platby z " & i & ". řádku!" & vbCr & CStr(ex.ToString))
+                    MsgBox("Nepodařilo se uložit záznam platby z " & i & ". řádku!" & vbCr & ex.ToString)
                 End Try
             End If
         Next
@@ -386,7 +382,6 @@ Partial Public Class Obsluha
             ' The column list covers only 2019 to 2025; other years were refused before saving.
             Dim AdapterSqlCleni As New OleDbDataAdapter("SELECT ID, Znamka2019, Znamka2020, Znamka2021, Znamka2022, Znamka2023, Znamka2024, Znamka2025, CasZnamka2019, CasZnamka2020, CasZnamka2021, CasZnamka2022, CasZnamka2023, CasZnamka2024, CasZnamka2025 FROM Cleni WHERE Legitimace = " & HledanyClenID, SpojeniDB)
             Dim DataSetZnamky As New DataSet
-            Dim Prikaz As String
             AdapterSqlCleni.Fill(DataSetZnamky, "Cleni")
             Dim PrikazovyCleni As New OleDbCommandBuilder(AdapterSqlCleni)
             ' Rows(0) requires a Cleni row whose Legitimace equals HledanyClenID. With no such row
@@ -396,7 +391,7 @@ Partial Public Class Obsluha
             Try
                 AdapterSqlCleni.Update(DataSetZnamky, "Cleni")
             Catch ex As Exception
-                MsgBox("Nepodařilo se uložit záznam členských příspěvků!" & vbCr & CStr(ex.ToString))
+                MsgBox("Nepodařilo se uložit záznam členských příspěvků!" & vbCr & ex.ToString)
             End Try
         End If
         MsgBox("Hotovo!")

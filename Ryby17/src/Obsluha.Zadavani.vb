@@ -11,8 +11,6 @@ Partial Public Class Obsluha
     , TextBoxBrigady1.KeyDown, TextBoxBrigady2.KeyDown _
     , TextBoxDatum.KeyDown, TextBoxDoklad.KeyDown
         Dim ZjistiTag As Integer = CInt(CType(sender, Control).Tag)
-        Dim mod1 As Integer = (ZjistiTag Mod 10)
-        Dim int1 As Integer = ZjistiTag - mod1
         Select Case e.KeyCode
             Case Keys.Enter, Keys.Right, Keys.Down
                 If ZjistiTag = 43 Then

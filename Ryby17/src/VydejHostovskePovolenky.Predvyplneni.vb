@@ -161,8 +161,6 @@ Partial Public Class VydejHostovskePovolenky
         ' Every control wired here needs an integer Tag, and each value from 10 to 41 must sit on
         ' exactly one control.
         Dim Currents As Integer = CInt(DirectCast(sender, Control).Tag)
-        Dim Mensi = Currents Mod 10
-        Dim Vetsi = Currents - Mensi
 
         Select Case e.KeyCode
             Case Keys.Left, Keys.Up

@@ -773,7 +773,7 @@ Public Class KartaClenaTests
             Assert.Equal("201900008", o.TextBoxDoklad.Text)
 
             Napis(o.TextBoxKupon1, "101011900007")
-            o.ComboBox1.Text = ""
+            o.ComboBox1.SelectedIndex = -1
             o.Button16.PerformClick()
             Assert.Equal("Pro uložení záznamů je třeba zvolit (doplnit) údaj Povolenku vydal a platby přijal!", obsluha.Zpravy.Last())
             o.ComboBox1.SelectedIndex = 0

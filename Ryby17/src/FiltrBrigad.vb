@@ -14,10 +14,7 @@ Public Class FiltrBrigad
         ComboBoxSkupinaClenu.Text = "vše"
         ComboBoxVekovaSkupina.Text = "vše"
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
 
 
         Dim Spojeni As New OleDbConnection

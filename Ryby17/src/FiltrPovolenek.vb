@@ -24,10 +24,7 @@ Public Class FiltrPovolenek
         ' With DropDownList style, setting Text only selects a matching item. If Letopocet is not
         ' among the listed years, it is added to the list.
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
         If CisloSestavy = 0 Then
             ' For report 0 the year cannot be changed, so RokTisku comes from the text set from
             ' Letopocet.

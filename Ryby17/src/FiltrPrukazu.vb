@@ -17,10 +17,7 @@ Public Class FiltrPrukazu
         ComboBoxSkupinaClenu.Text = "vše"
         ComboBoxVekovaSkupina.Text = "vše"
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
 
         ' Only report 403 lets the user pick a year; the other reports use Letopocet.
         If CisloSestavy = 403 Then

@@ -15,10 +15,7 @@ Public Class FiltrTiskClenu
         ' Setting Text on a drop-down list selects the matching item, so "vše" must stay in the
         ' item lists.
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
         ComboBoxStav.SelectedIndex = 0
         ComboBoxSkupinaClenu.Text = "vše"
         ComboBoxVekovaSkupina.Text = "vše"

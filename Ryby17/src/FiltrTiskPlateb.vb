@@ -10,10 +10,7 @@ Public Class FiltrTiskPlateb
         Me.Text = "Tisk plateb - rok " & Letopocet
         ComboBoxMesic.Text = "leden"
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
 
         'deklarace naší datových proměnných
         Dim provider As String

@@ -64,9 +64,6 @@ Public Class FiltrTiskStatistikaRS
 
     Private Sub FiltrTiskStatistikaRS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
     End Sub
 End Class

@@ -343,9 +343,6 @@ Public Class FiltrTiskSumare
         ' Defaults the data year to Letopocet. The list is sorted, running from 2014 to 2025; a
         ' Letopocet that is not in it is added.
         ComboBoxDataZaRok.Text = Letopocet 'odpovídá químu roku
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
     End Sub
 End Class

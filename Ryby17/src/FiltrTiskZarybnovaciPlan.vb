@@ -18,10 +18,7 @@ Public Class FiltrTiskZarybnovaciPlan
             Me.Text = "Tisk zarybňovacího plánu"
         End If
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
         NactiReviryARyby(ComboBoxRevir, ComboBoxRyba)
     End Sub
 

@@ -10,10 +10,7 @@ Public Class FiltrTiskZarybnění
 
     Private Sub FiltrTiskZarybnění_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
         NactiReviryARyby(ComboBoxRevir, ComboBoxRyba)
     End Sub
 

@@ -5,10 +5,7 @@ Public Class FiltrVysokeBrigady
 
         Me.Text = "Filtr brigád za rok " & Letopocet
         ComboBoxDataZaRok.Text = Letopocet
-        If ComboBoxDataZaRok.SelectedIndex = -1 Then
-            ComboBoxDataZaRok.Items.Add(CStr(Letopocet))
-            ComboBoxDataZaRok.Text = Letopocet
-        End If
+        DoplnLetopocet(ComboBoxDataZaRok)
         ComboBoxSkupinaClenu.Text = "všechny"
 
         'naplnění Combobox Skupina členu

@@ -415,4 +415,12 @@ Module Module1
         Next
     End Sub
 
+    ' A year list of a report filter holds fixed years; a Letopocet that is not among them is
+    ' added and selected.
+    Public Sub DoplnLetopocet(SeznamRoku As ComboBox)
+        If SeznamRoku.SelectedIndex = -1 Then
+            SeznamRoku.Items.Add(CStr(Letopocet))
+            SeznamRoku.Text = Letopocet
+        End If
+    End Sub
 End Module

@@ -217,6 +217,7 @@ Public Class Form1
                         ' A failing row only raises ERR. The loop continues with the next source
                         ' row.
                         ERR = ERR + 1
+                        adoset.Tables("Brigady").RejectChanges()
                         ' Example of a log line: "Brigady2016: ID zaznamu: 42". The number is the
                         ' ID in the old table, so the row can be found there.
                         ZapisChyby("Brigady" & Rok & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
@@ -267,6 +268,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikKontroloval").RejectChanges()
                     ZapisChyby("CiselnikKontroloval: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -305,6 +307,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikMajetekMista").RejectChanges()
                     ZapisChyby("CiselnikMajetekMista: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -343,6 +346,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikMajetekOsoby").RejectChanges()
                     ZapisChyby("CiselnikMajetekOsoby: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -381,6 +385,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikMajetekSkupiny").RejectChanges()
                     ZapisChyby("CiselnikMajetekSkupiny: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -418,6 +423,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikMistoPrace").RejectChanges()
                     ZapisChyby("CiselnikMistoPrace: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
 
                 End Try
@@ -460,6 +466,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikPlatby").RejectChanges()
                     ZapisChyby("CiselnikPlatby: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -497,6 +504,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikPovolenkuVydal").RejectChanges()
                     ZapisChyby("CiselnikPovolenkuVydal: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -534,6 +542,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikPrace").RejectChanges()
                     ZapisChyby("CiselnikPrace: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -577,6 +586,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikRS").RejectChanges()
                     ZapisChyby("CiselnikRS: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -615,6 +625,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikSkupinyClenu").RejectChanges()
                     ZapisChyby("CiselnikSkupinyClenu: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
 
                 End Try
@@ -654,6 +665,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("CiselnikUrady").RejectChanges()
                     ZapisChyby("CiselnikUrady: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
 
                 End Try
@@ -879,6 +891,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Cleni").RejectChanges()
                     ' Logged with the ID from the old Cleni table.
                     ZapisChyby("Cleni: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
@@ -925,6 +938,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("KarnaOpatreni").RejectChanges()
                     ZapisChyby("KarnaOpatreni: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -973,6 +987,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("KontrolyRS").RejectChanges()
                         ' The year is part of the log text, for example "KontrolyRS2018: ID
                         ' zaznamu: 7", because IDs repeat across the year tables.
                         ZapisChyby("KontrolyRS" & Rok & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
@@ -1025,6 +1040,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Majetek").RejectChanges()
                     ZapisChyby("Majetek: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -1076,6 +1092,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("MimoradneUlovky").RejectChanges()
                     ' Logged with the source ID, as for the other tables.
                     ZapisChyby("MimoradneUlovky: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
@@ -1263,6 +1280,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("Platby").RejectChanges()
                         ' Logged as, for example, "Platby2015: ID zaznamu: 301".
                         ZapisChyby("Platby" & Rok & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                     End Try
@@ -1323,6 +1341,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Posta").RejectChanges()
                     ' Logged with the ID from the old Posta table.
                     ZapisChyby("Posta: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
@@ -1383,6 +1402,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("Povolenky").RejectChanges()
                         ' The year is part of the log line because IDs repeat across the year
                         ' tables.
                         ZapisChyby("Povolenky" & Rok & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
@@ -1426,6 +1446,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Poznamky").RejectChanges()
                     ZapisChyby("Poznamky: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
             Next
@@ -1474,6 +1495,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Prestupky").RejectChanges()
                     ' Logged with the source ID.
                     ZapisChyby("Prestupky: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
 
@@ -1880,6 +1902,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("Ulovky").RejectChanges()
                         ' Logged as, for example, "Ulovky2019: ID zaznamu: 88".
                         ZapisChyby("Ulovky" & Rok & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                     End Try
@@ -1933,6 +1956,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("Uzivatele").RejectChanges()
                         ' Logged with the ID from the old Uzivatele table.
                         ZapisChyby("Uzivatele" & ": ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                     End Try
@@ -1952,6 +1976,7 @@ Public Class Form1
                         OK = OK + 1
                     Catch ex As Exception
                         ERR = ERR + 1
+                        adoset.Tables("Uzivatele").RejectChanges()
                     End Try
                 End If
             Next
@@ -1993,6 +2018,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Vyznamenani").RejectChanges()
                     ' Logged with the source ID.
                     ZapisChyby("Vyznamenani: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
@@ -2042,6 +2068,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("Zarybneni").RejectChanges()
                     ' Logged with the source ID.
                     ZapisChyby("Zarybneni: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try
@@ -2085,6 +2112,7 @@ Public Class Form1
                     OK = OK + 1
                 Catch ex As Exception
                     ERR = ERR + 1
+                    adoset.Tables("ZarybnovaciPlan").RejectChanges()
                     ' Logged with the source ID.
                     ZapisChyby("ZarybnovaciPlan: " & "ID zaznamu: " & dtab.Rows(PocetL).Item("ID"))
                 End Try

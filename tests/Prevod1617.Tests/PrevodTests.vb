@@ -77,11 +77,16 @@ Public Class PrevodTests
     Public Sub PrevedData_VadnyRadekJdeDoLoguAOstatniSePrevedou()
         Dim slozka = NovaSlozka()
         Dim cil = NovaData17(slozka)
-        Dim okno = Preved(StaraDatabaze.Vytvor(slozka), cil)
+        Dim zdroj = StaraDatabaze.Vytvor(slozka)
+        ' Card 101 twice: the new database refuses the second one, the member after it is still copied.
+        Proved(zdroj, "INSERT INTO Cleni (Legitimace, Jmeno, Prijmeni) VALUES (101, 'Jana', 'Dvořáková'), (103, 'Petr', 'Malý');")
+        Dim okno = Preved(zdroj, cil)
 
         Assert.Equal(1L, Hodnota(cil, "SELECT COUNT(*) FROM Brigady WHERE Rok = 2017"))
         Assert.Contains("Brigady2017: ID zaznamu: 2", IO.File.ReadAllLines("ChybyPrevodu.log"))
         Assert.Contains("Převod záznamů brigád za rok 2017 dokončen! Převedeno záznamů: 1, chyb (nepřevedené záznamy): 1", okno.TextBox1.Text)
+        Assert.Equal("Malý", Hodnota(cil, "SELECT Prijmeni FROM Cleni WHERE Legitimace = 103"))
+        Assert.Contains("Převod záznamů karet členů dokončen! Převedeno záznamů: 2, chyb (nepřevedené záznamy): 1", okno.TextBox1.Text)
         okno.Close()
     End Sub
 

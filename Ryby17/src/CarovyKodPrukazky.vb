@@ -66,8 +66,8 @@ Public Class CarovyKodPrukazky
         For i0 As Integer = 0 To TabulkaZiskanychDat0.Rows.Count - 1
             ComboBoxOdCisla.Items.Add(TabulkaZiskanychDat0.Rows(i0).Item("Legitimace"))
         Next
-        ' With no members, the list stays empty and CLng(ComboBoxOdCisla.Text) in Button1_Click
-        ' throws.
+        ' With no members, the list stays empty; Button1_Click then finds no members either, so it
+        ' never reads the empty start number.
         If TabulkaZiskanychDat0.Rows.Count > 0 Then
             ComboBoxOdCisla.Text = TabulkaZiskanychDat0.Rows(0).Item("Legitimace")
         End If

@@ -63,7 +63,12 @@ Partial Public Class KartyClenu
         DoplneniDat()
     End Sub
     Private Sub BýtInformovánToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BýtInformovánToolStripMenuItem.Click
-        HledanyClenID = CisloLegitimaceLabel.Text
+        Try
+            HledanyClenID = CisloLegitimaceLabel.Text
+        Catch ex As Exception
+            MsgBox("Nelze tisknout údaje člena, protože nemá dokončené založení (uložení) karty člena!")
+            Exit Sub
+        End Try
         ' Every year column 2014–2025 is listed by name, so a new year needs its columns added
         ' here. Yes/no fields are returned as 'Ano'/'NE' text, and Foto is always NULL.
         SQLFiltrPrukazu = "SELECT Legitimace, TitulPred, Jmeno, Prijmeni, TitulZa, DatumNarozeni, ClenOdRoku, Email, Telefon, Ulice, CP, Mesto, PSC, BrigadniVyuziti, ListekVydal, ListekCislo, ListekPlatnost, " _
@@ -123,7 +128,12 @@ Partial Public Class KartyClenu
         End If
     End Sub
     Private Sub PovolenkyÚlovkyToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PovolenkyÚlovkyToolStripMenuItem.Click
-        HledanyClenID = CisloLegitimaceLabel.Text
+        Try
+            HledanyClenID = CisloLegitimaceLabel.Text
+        Catch ex As Exception
+            MsgBox("Nelze anonymizovat povolenky a úlovky člena, protože nemá dokončené založení (uložení) karty člena!")
+            Exit Sub
+        End Try
         AnonymizacePMU()
     End Sub
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click

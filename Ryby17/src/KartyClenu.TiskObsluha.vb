@@ -14,8 +14,13 @@ Partial Public Class KartyClenu
         If ComboBoxHledejCisloLegitimace.Focused = True Then KurzorCleni = 2
         If TextBoxCtecka.Focused = True Then KurzorCleni = 3
         UpdateDatabaseObsluha()
-        ' An empty or non-numeric card label throws here, before any of the checks below.
-        HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        ' A card without a number yet (empty label) stops here, before any of the checks below.
+        Try
+            HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        Catch ex As Exception
+            MsgBox("Nelze otevřít obsluhu člena, protože nemá dokončené založení (uložení) karty člena!")
+            Exit Sub
+        End Try
         TestCiselnikuPlateb()
         ' Any result other than "N" lets the payment form open.
         If TestCiselniku <> "N" Then
@@ -165,13 +170,23 @@ Partial Public Class KartyClenu
         SQLFiltrPrukazu = "SELECT STR(Legitimace) AS Legitimace, NULL AS Foto, Jmeno AS CeleJmeno, TRIM(SWITCH((TitulZa IS NULL OR TitulZa = '') AND (TitulPred IS NULL OR TitulPred = ''), Prijmeni, (TitulZa IS NOT NULL AND TitulZa <> '') AND (TitulPred IS NULL OR TitulPred = ''), Prijmeni + ', ' + TitulZa, (TitulZa IS NULL OR TitulZa = '') AND (TitulPred IS NOT NULL AND TitulPred <> ''), TitulPred + ' ' + Prijmeni, (TitulZa IS NOT NULL AND TitulZa <> '') AND (TitulPred IS NOT NULL AND TitulPred <> ''), TitulPred + ' ' + Prijmeni + ', ' + TitulZa)) AS CelePrijmeni, DatumNarozeni, BrigadniOmezeni" & Letopocet & " AS BrigadniOmezeni, STR(ClenOdRoku) AS ClenOdRoku, VekovaSkupina" & Letopocet & " AS VekovaSkupina, Skupina" & Letopocet & " AS SkupinaClenu, (Ulice + ' č.p. ' + CP) AS UliceCP, (Mesto + ', ' + STR(PSC)) AS MestoPSC FROM Cleni WHERE Cleni.Legitimace = " & CisloLegitimaceLabel.Text
         CisloSestavy = 151
         ' The sticker report also gets the member's number through HledanyClenID.
-        HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        Try
+            HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        Catch ex As Exception
+            MsgBox("Nelze tisknout nálepku průkazu člena, protože nemá dokončené založení (uložení) karty člena!")
+            Exit Sub
+        End Try
 
         TiskoveSestavy.Show()
     End Sub
 
     Private Sub KartaČlenaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KartaČlenaToolStripMenuItem.Click
-        HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        Try
+            HledanyClenID = CLng(CisloLegitimaceLabel.Text)
+        Catch ex As Exception
+            MsgBox("Nelze tisknout kartu člena, protože nemá dokončené založení (uložení) karty člena!")
+            Exit Sub
+        End Try
         ' The year columns and subqueries are fixed to 2014–2025. The subqueries filter on
         ' HledanaLegitimace, set when the card last changed, while the outer WHERE uses the number
         ' on the label, so the two must be the same member. SUM returns NULL for a year with no

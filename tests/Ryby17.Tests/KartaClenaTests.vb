@@ -512,6 +512,10 @@ Public Class KartaClenaTests
             Assert.Equal({"Nemáte naplněný číselník Platby pro tento rok! Nelze pokračovat....", "Nemáte naplněný číselník Platby pro tento rok! Nelze pokračovat...."}, obsluha.Zpravy.Skip(2))
             Assert.True(karta.Visible)
             Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is PlatbyDetail OrElse TypeOf f Is Ryby17.Obsluha)
+            ' A new card without a number yet.
+            karta.BindingNavigatorAddNewItem.PerformClick()
+            karta.ObsluhaToolStripMenuItem.PerformClick()
+            Assert.Equal("Nelze otevřít obsluhu člena, protože nemá dokončené založení (uložení) karty člena!", obsluha.Zpravy.Last())
             karta.Close()
         End Using
     End Sub

@@ -304,6 +304,7 @@ As ZarybnovaciPlanDataSet.ZarybnovaciPlanRow
                 stazeniUlovky.Update(DataSetUlovky, "ZarybnovaciPlan")
 
             Catch ex As Exception
+                DataSetUlovky.Tables("ZarybnovaciPlan").RejectChanges()
             End Try
         Next
 

@@ -48,15 +48,14 @@ Public Class KonecProgramu
             SaveFileDialog1.FileName = "Data17.mdb"
             SaveFileDialog1.Title = "Žáloha databáze"
             SaveFileDialog1.Filter = "(*.mdb)|*.mdb"
-            ' This copy is taken after the encryption dialog has run. Cancelling leaves through
-            ' Exit Sub without reaching End.
+            ' This copy is taken after the encryption dialog has run. Cancelling makes no copy, but
+            ' the program still ends: the database is already encrypted and the logout written.
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 FileCopy(AdresaDatabaze, SaveFileDialog1.FileName)
                 MsgBox("Záloha databáze vytvořena na adrese " & Chr(13) & SaveFileDialog1.FileName)
             Else
                 MsgBox("Akce zrušena!")
-                Me.Close()
-                Exit Sub
+                End
             End If
         Catch ex As Exception
             MsgBox("Nepodařilo se vytvořit zálohu databáze!" & Chr(13) & ex.ToString)
@@ -87,6 +86,7 @@ Public Class KonecProgramu
             MsgBox("Nepodařilo se vytvořit zálohu databáze!" & Chr(13) & ex.ToString)
         End Try
 
+        Odpojeni()
         JakSifrovat = "S"c
         DialogSifrovani.ShowDialog()
         Me.DestroyHandle()

@@ -151,7 +151,41 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub Konec_ZrusenaSifrovanaZaloha_HlavniOknoZustanePouzitelne()
+    Public Sub Konec_NezasifrovanaZaloha_ZapiseOdhlaseni()
+        Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
+        Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
+        Dim nezasifrovana = ProgramVProcesu.StredPrvku(New KonecProgramu().Button2)
+        Dim heslo = ProgramVProcesu.StredPrvku(New OveritUzivatele().TextBox1)
+        NastavHesloAdmina("rybar123")
+        Using program As New ProgramVProcesu()
+            IO.File.Copy(Databaze, program.Databaze, True)
+            Dim zaloha = IO.Path.Combine(program.Slozka, "Zaloha.mdb")
+            program.Spust()
+            program.Potvrd("Ryby17")
+            program.Potvrd("Ryby17")
+            program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
+            program.Klikni(program.CekejNaOkno("Přihlášení"), heslo)
+            program.Napis("rybar123")
+            program.Stiskni("Return")
+            program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
+            program.Klikni(program.CekejNaOkno("Ukončení programu"), nezasifrovana)
+            program.Potvrd("Ryby17")
+            program.CekejNaOkno("Žáloha databáze")
+            program.Stiskni("ctrl+a")
+            program.Napis(zaloha)
+            program.Stiskni("Return")
+            program.Potvrd("Ryby17")
+            Assert.True(program.Proces.WaitForExit(30000), "Program po záloze běží dál.")
+            Assert.True(IO.File.Exists(zaloha))
+            AdresaDatabaze = program.Databaze
+        End Using
+        JakSifrovat = "D"c
+        Formulare.DialogSifrovani.ShowDialog()
+        Assert.Equal("admin|N", Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
+    End Sub
+
+    <Fact>
+    Public Sub Konec_ZrusenaSifrovanaZaloha_ProgramSkonci()
         Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
         Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
         Dim sifrovanaZaloha = ProgramVProcesu.StredPrvku(New KonecProgramu().Button3)
@@ -160,14 +194,13 @@ Public Class StartTests
             program.Potvrd("Ryby17")
             program.Potvrd("Ryby17")
             program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
-            Dim hlavni = program.CekejNaOkno("Ryby 17.4")
-            program.Klikni(hlavni, konec)
+            program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
             program.Klikni(program.CekejNaOkno("Ukončení programu"), sifrovanaZaloha)
             program.Klikni(program.CekejNaOkno("Žáloha databáze"), New Drawing.Point(5, 5))
             program.Stiskni("Escape")
             program.Potvrd("Ryby17")
-            program.Klikni(hlavni, konec)
-            program.CekejNaOkno("Ukončení programu")
+            Assert.True(program.Proces.WaitForExit(30000), "Program po zrušené záloze běží dál.")
+            Assert.Equal("DBSIFRA1", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(program.Databaze), 0, 8))
         End Using
     End Sub
 

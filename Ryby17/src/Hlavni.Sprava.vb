@@ -270,7 +270,7 @@ Partial Public Class Hlavni
         End If
 
         Try
-            My.Computer.Network.DownloadFile("http://www.updates.example/podpora/Aktualizator.exe.gz", AdresaSouboru & "Aktualizator.exe.gz")
+            My.Computer.Network.DownloadFile("https://www.updates.example/podpora/Aktualizator.exe.gz", AdresaSouboru & "Aktualizator.exe.gz")
         Catch ex As Exception
             MsgBox("Nepodařilo se stáhnout aktuálizátor programu...." & vbCr & ex.ToString)
         End Try

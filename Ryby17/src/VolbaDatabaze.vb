@@ -79,7 +79,7 @@ Public Class VolbaDatabaze
                 End Try
             End If
             Try
-                My.Computer.Network.DownloadFile("http://updates.example/podpora/Aktualizator17.exe.gz", CestaDoSlozky & "Aktualizator17.exe.gz")
+                My.Computer.Network.DownloadFile("https://updates.example/podpora/Aktualizator17.exe.gz", CestaDoSlozky & "Aktualizator17.exe.gz")
             Catch ex As Exception
                 MsgBox("Nepodařilo se stáhnout aktuálizátor programu...." & Chr(13) & ex.ToString)
                 Exit Sub

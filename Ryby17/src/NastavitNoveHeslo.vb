@@ -46,8 +46,8 @@ Public Class NastavitNoveHeslo
         DtSet = New System.Data.DataSet
         Adapter.Fill(DtSet, "Uzivatele")
         Dim pzz As New System.Data.OleDb.OleDbCommandBuilder(Adapter)
-        DtSet.Tables("Uzivatele").Rows(0).Item("Heslo") = TotalPocet
         Try
+            DtSet.Tables("Uzivatele").Rows(0).Item("Heslo") = TotalPocet
             Adapter.Update(DtSet, "Uzivatele")
         Catch ex As Exception
             MsgBox("Nepodařilo se uložit změnu hesla! - " & ex.ToString)

@@ -595,6 +595,20 @@ Public Class StrazZarybneniMajetekPostaTests
     End Sub
 
     <Fact>
+    Public Sub ZmenaHeslaBezPrihlaseniNicNeulozi()
+        Using obsluha = Pripoj()
+            obsluha.Pri("NastavitNoveHeslo", Sub(okno)
+                                                 Dim h = CType(okno, NastavitNoveHeslo)
+                                                 h.TextBox2.Text = "kaprik77" : h.TextBox3.Text = "kaprik77"
+                                                 h.Button1.PerformClick()
+                                             End Sub)
+            Formulare.Hlavni.ZměnaHeslaToolStripMenuItem.PerformClick()
+            Assert.StartsWith("Nepodařilo se uložit změnu hesla!", obsluha.Zpravy.Last())
+        End Using
+        Assert.Equal(0L, Hodnota(Databaze, "SELECT Heslo FROM Uzivatele WHERE Uzivatel = 'admin'"))
+    End Sub
+
+    <Fact>
     Public Sub EditaceUzivateluSpravcemANoveHeslo()
         Using obsluha = PripojSPrihlasenim()
             Formulare.Hlavni.EditaceUživatelůToolStripMenuItem.PerformClick()

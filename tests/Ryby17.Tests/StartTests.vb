@@ -123,52 +123,50 @@ Public Class StartTests
         Assert.True(Formulare.Hlavni.Visible)
     End Sub
 
-    <Fact>
-    Public Sub Konec_ZasifrujeDatabaziAZapiseOdhlaseni()
+    ''' <summary>
+    ''' Starts the program on the test database with admin's password login, logs in and presses the
+    ''' button of the Konec dialog at that point.
+    ''' </summary>
+    Private Sub PrihlasAUkonci(program As ProgramVProcesu, tlacitko As Drawing.Point)
         Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
         Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
-        Dim bezZalohy = ProgramVProcesu.StredPrvku(New KonecProgramu().Button1)
         Dim heslo = ProgramVProcesu.StredPrvku(New OveritUzivatele().TextBox1)
         NastavHesloAdmina("rybar123")
-        Using program As New ProgramVProcesu()
-            IO.File.Copy(Databaze, program.Databaze, True)
-            program.Spust()
-            program.Potvrd("Ryby17")
-            program.Potvrd("Ryby17")
-            program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
-            program.Klikni(program.CekejNaOkno("Přihlášení"), heslo)
-            program.Napis("rybar123")
-            program.Stiskni("Return")
-            program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
-            program.Klikni(program.CekejNaOkno("Ukončení programu"), bezZalohy)
-            Assert.True(program.Proces.WaitForExit(30000), "Program po Konec běží dál.")
-            Assert.Equal("DBSIFRA1", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(program.Databaze), 0, 8))
-            AdresaDatabaze = program.Databaze
-        End Using
+        IO.File.Copy(Databaze, program.Databaze, True)
+        program.Spust()
+        program.Potvrd("Ryby17")
+        program.Potvrd("Ryby17")
+        program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
+        program.Klikni(program.CekejNaOkno("Přihlášení"), heslo)
+        program.Napis("rybar123")
+        program.Stiskni("Return")
+        program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
+        program.Klikni(program.CekejNaOkno("Ukončení programu"), tlacitko)
+    End Sub
+
+    ''' <summary>The user and connection flag in the database the program encrypted at its end, read after decrypting it.</summary>
+    Private Shared Function PripojeniPoKonci(databaze As String) As Object
+        AdresaDatabaze = databaze
         JakSifrovat = "D"c
         Formulare.DialogSifrovani.ShowDialog()
-        Assert.Equal("admin|N", Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
+        Return Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni")
+    End Function
+
+    <Fact>
+    Public Sub Konec_ZasifrujeDatabaziAZapiseOdhlaseni()
+        Using program As New ProgramVProcesu()
+            PrihlasAUkonci(program, ProgramVProcesu.StredPrvku(New KonecProgramu().Button1))
+            Assert.True(program.Proces.WaitForExit(30000), "Program po Konec běží dál.")
+            Assert.Equal("DBSIFRA1", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(program.Databaze), 0, 8))
+            Assert.Equal("admin|N", PripojeniPoKonci(program.Databaze))
+        End Using
     End Sub
 
     <Fact>
     Public Sub Konec_NezasifrovanaZaloha_ZapiseOdhlaseni()
-        Dim pripojit = ProgramVProcesu.StredPolozky(New VolbaDatabaze().PřipojitDataToolStripMenuItem)
-        Dim konec = ProgramVProcesu.StredPolozky(New Hlavni().KonecToolStripMenuItem)
-        Dim nezasifrovana = ProgramVProcesu.StredPrvku(New KonecProgramu().Button2)
-        Dim heslo = ProgramVProcesu.StredPrvku(New OveritUzivatele().TextBox1)
-        NastavHesloAdmina("rybar123")
         Using program As New ProgramVProcesu()
-            IO.File.Copy(Databaze, program.Databaze, True)
             Dim zaloha = IO.Path.Combine(program.Slozka, "Zaloha.mdb")
-            program.Spust()
-            program.Potvrd("Ryby17")
-            program.Potvrd("Ryby17")
-            program.Klikni(program.CekejNaOkno("Volba datového úložiště"), pripojit)
-            program.Klikni(program.CekejNaOkno("Přihlášení"), heslo)
-            program.Napis("rybar123")
-            program.Stiskni("Return")
-            program.Klikni(program.CekejNaOkno("Ryby 17.4"), konec)
-            program.Klikni(program.CekejNaOkno("Ukončení programu"), nezasifrovana)
+            PrihlasAUkonci(program, ProgramVProcesu.StredPrvku(New KonecProgramu().Button2))
             program.Potvrd("Ryby17")
             program.CekejNaOkno("Žáloha databáze")
             program.Stiskni("ctrl+a")
@@ -177,11 +175,8 @@ Public Class StartTests
             program.Potvrd("Ryby17")
             Assert.True(program.Proces.WaitForExit(30000), "Program po záloze běží dál.")
             Assert.True(IO.File.Exists(zaloha))
-            AdresaDatabaze = program.Databaze
+            Assert.Equal("admin|N", PripojeniPoKonci(program.Databaze))
         End Using
-        JakSifrovat = "D"c
-        Formulare.DialogSifrovani.ShowDialog()
-        Assert.Equal("admin|N", Hodnota(AdresaDatabaze, "SELECT Uzivatel || '|' || Pripojen FROM Pripojeni"))
     End Sub
 
     <Fact>
